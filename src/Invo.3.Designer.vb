@@ -1,0 +1,5 @@
+Partial Class Invo
+    Inherits System.Windows.Forms.Form
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Invo
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class Tempo_Caracol
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents TextBox23 As TextBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents TextBox21 As TextBox
+    Friend WithEvents Label23 As Label
+    Friend WithEvents TextBox12 As TextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents TextBox11 As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents TextBox9 As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents TextBox5 As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents HMS2p As TextBox
+    Friend WithEvents TextBox18 As TextBox
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Button2 As Button
+    Friend WithEvents CheckBox2 As CheckBox
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents TextBox17 As TextBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents DiTCc As TextBox
+    Friend WithEvents Label27 As Label
+    Friend WithEvents AlfaTCc As TextBox
+    Friend WithEvents Label22 As Label
+    Friend WithEvents RadioButton2 As RadioButton
+    Friend WithEvents RadioButton1 As RadioButton
+    Friend WithEvents DeTCc As TextBox
+    Friend WithEvents BetaTCc As TextBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents MnTCc As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents TextBox2 As TextBox
+    Friend WithEvents ZTCc As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents HMSt As TextBox
+    Friend WithEvents HMS1p As TextBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents St As TextBox
+    Friend WithEvents S2p As TextBox
+    Friend WithEvents S1p As TextBox
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Mt As TextBox
+    Friend WithEvents Label28 As Label
+    Friend WithEvents M2p As TextBox
+    Friend WithEvents RadioButton12 As RadioButton
+End Class
