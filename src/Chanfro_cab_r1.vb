@@ -47,7 +47,7 @@ Module Chanfro_cab_r1
             Diainich1 = DiFerch1
         End If
 
-        Dim DiFerch1sr1, dFerch1sr1, DiaFerch1sr1, Betatrad1, alfatrad1, dsomaNK, divch1sr1, ubeta, Betatrad As Double
+        Dim DiFerch1sr1, dFerch1sr1, DiaFerch1sr, Betatrad1, alfatrad1, dsomaNK, divch1sr1, ubeta, Betatrad As Double
 
         ' Diainich1 must not be below DB1, or Acos returns NaN and SNK1 becomes NaN.
         DiFerch1sr = Math.Acos(DB1 / Diainich1)
@@ -108,7 +108,7 @@ Module Chanfro_cab_r1
                 Diainich2 = DiFerch2
             End If
 
-            Dim DiFerch2sr1, dFerch2sr1, DiaFerch2sr1, Betatrad2, alfatrad2, divch2sr1 As Double
+            Dim DiFerch2sr1, dFerch2sr1, DiaFerch2sr, Betatrad2, alfatrad2, divch2sr1 As Double
 
             DiFerch2sr = Math.Acos(DB2 / Diainich2)
             DiFerch2sr1 = DiFerch2sr * 180 / Math.PI

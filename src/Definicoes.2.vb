@@ -2,7 +2,7 @@
 ''' Shared state for every form and module. Values persist between calls and between the two gear
 ''' sets until something overwrites them.
 ''' </summary>
-Module Definicoes
+Partial Module Definicoes
     Public DiamextCamuse As Double
     ''' <summary>
     ''' In VB.NET every name in a comma list takes the trailing type, so both names here are Double.
@@ -44,7 +44,6 @@ Module Definicoes
     ''' Recomputed by muda_Roda1ouRoda2 as DI + 2·RP for the selected gear.
     ''' </summary>
     Public diamIntplusraio As Double
-    Public RP1, RP2 As Double
     Public hxCoroa1, hxCoroa2 As Double
     Public Dperf_pasCamuse As Double
     Public Dperf1, Dperf2 As Double
@@ -54,20 +53,17 @@ Module Definicoes
     Public RCTCabecaCremL2, ANGRCTCabecaCremL2 As Double
     Public DCAB_menorLIO As Double
 
-    Public DB1, DB2 As Double
-    Public DI1, DI2 As Double
     Public RCTMACHO1, RCTMACHO2 As Double
     Public RCTFURO1, RCTFURO2 As Double
     Public DCAB_macho1, DCAB_macho2 As Double
     Public DCAB_furo1, DCAB_furo2 As Double
-    Public ZQ1, ZQ2, Beta, beta1, beta2 As Double
+    Public ZQ1, ZQ2, beta1, beta2 As Double
     Public N1, N2 As Integer
-    Public DP1, DP2 As Double
     Public RCC1MUSICA, RCC2MUSICA As Double
     Public KTOP1, KTOP2, J1, J2 As Double
-    Public fabr1, fabr2, passo As Double
+    Public fabr1, fabr2 As Double
     Public hxCoroa As Double
-    Public DF1, DF2, RE As Double
+    Public RE As Double
 
     Public comp_seg As Double
     Public DMCcoroa As Double

@@ -6,7 +6,7 @@ Imports System.Math
 ''' (0, Nothing, Color.Empty). All field initializers here run together the first time any member is
 ''' touched, including the Preview graphics below.
 ''' </summary>
-Module Definicoes
+Partial Module Definicoes
     ''' <summary>
     ''' This is line feed followed by carriage return, the reverse of vbCrLf, so text joined with it
     ''' does not match text split or compared on vbCrLf or Environment.NewLine.
@@ -88,7 +88,6 @@ Module Definicoes
     Public FE1 As Double
     Public FE2 As Double
     Public FRP As Double
-    Public casa As Integer
     Public SSe1 As Double
     Public SSe2 As Double
     Public evoalfa As Double
@@ -143,7 +142,6 @@ Module Definicoes
     Public reserva2 As String
     Public SSo1t As Double
     Public SSo2t As Double
-    Public diamIntplusraio As Double
     Public Dlimusi As Double
     Public fundotexto As String
     Public fundotextoF2 As String
@@ -163,11 +161,6 @@ Module Definicoes
     Public EixoNome As String
     Public EixoABS As String
     Public Eixo5 As String
-    Public x1a0 As Double
-    Public y1a0 As Double
-    Public x1af As Double
-    Public y1af As Double
-    Public angrot As Double
     Public x1c0 As Double
     Public y1c0 As Double
     ''' <summary>
@@ -458,7 +451,6 @@ Module Definicoes
     Public AjusteCTRL As Integer = 1
     Public PrevSFCO As Integer = 1
     Public RadiORlong As Integer = 1
-    Public invoabertoarq As Integer = 0
     ''' <summary>
     ''' This gives 1001 points per array, indices 0 to 1000. A profile with more points than that
     ''' throws when filled.

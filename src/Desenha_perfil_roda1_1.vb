@@ -68,7 +68,7 @@ Module Desenha_perfil_roda1_1
             alfakw = Math.Tan(Betarad_primit) - Betarad_primit
             ' This is the half-tooth angle at this diameter. It shrinks as the involute of the
             ' local pressure angle grows, so the flank narrows towards the tip.
-            ffw = ((Math.PI + 4 * X1 * Math.Tan(Alfarad)) / ((2 * Z1))) + evoapf - alfa1fun
+            ffw = ((Math.PI + 4 * Definicoes.X1 * Math.Tan(Alfarad)) / ((2 * Z1))) + evoapf - alfa1fun
             ' x is the half chord across the tooth and y is the radial height. The cos powers of
             ' the local helix angle adjust x.
             x1(0) = (P_DE1(0) * (Math.Sin(ffw * Math.Pow(Math.Cos(Betarad_primit), 3)) / Math.Pow(Math.Cos(Betarad_primit), 2)) / 2)
@@ -97,7 +97,7 @@ Module Desenha_perfil_roda1_1
                 alfa1fun = Math.Tan(alfa21) - alfa21
                 Betarad_primit = Math.Atan(Math.Tan(Betarad) * (P_DE1(i) / DP1))
                 alfakw = Math.Tan(Betarad_primit) - Betarad_primit
-                ffw = ((Math.PI + 4 * X1 * Math.Tan(Alfarad)) / ((2 * Z1))) + evoapf - alfa1fun
+                ffw = ((Math.PI + 4 * Definicoes.X1 * Math.Tan(Alfarad)) / ((2 * Z1))) + evoapf - alfa1fun
 
                 x1(i) = (P_DE1(i) * (Math.Sin(ffw * Math.Pow(Math.Cos(Betarad_primit), 3)) / Math.Pow(Math.Cos(Betarad_primit), 2)) / 2)
                 y1(i) = P_DE1(i) * Math.Cos(ffw) / 2

@@ -59,7 +59,7 @@ Partial Public Class Folha1
 
         ' The recalculation and validation run before the state flags are set, and only after
         ' every range check has passed.
-        recalc_apos_abre_3()
+        recalc_apos_abre_2()
         valida()
         ligainvalida = 1
         primecalc = 1
@@ -308,8 +308,8 @@ Partial Public Class Folha1
                 titulo.Text = "Cálculo de engrenagens cilíndricas - Externa x Externa"
             End If
 
-            recalc_apos_abre_3()
-            ' This runs after recalc_apos_abre_3, so DE1 to DI2 end up holding DE1g to DI2g rather
+            recalc_apos_abre_2()
+            ' This runs after recalc_apos_abre_2, so DE1 to DI2 end up holding DE1g to DI2g rather
             ' than anything the recalculation assigned.
             DE1 = DE1g
             DE2 = DE2g

@@ -7,7 +7,7 @@ Imports System.Drawing.Printing
 Partial Public Class Folha1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Folha1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Folha1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim chavecalc As String
 
         Dim mydatafile As String

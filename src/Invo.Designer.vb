@@ -122,4 +122,28 @@ Partial Class Invo
     Friend WithEvents Label33 As System.Windows.Forms.Label
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents analisegeo As System.Windows.Forms.CheckBox
+    Friend WithEvents RcferrDc As System.Windows.Forms.TextBox
+    Friend WithEvents LferrDc As System.Windows.Forms.TextBox
+    Friend WithEvents DferrDc As System.Windows.Forms.TextBox
+    Friend WithEvents Rcferrc As System.Windows.Forms.TextBox
+    Friend WithEvents Lferrc As System.Windows.Forms.TextBox
+    Friend WithEvents Dferrc As System.Windows.Forms.TextBox
+    Friend WithEvents Sobre_corteFc As System.Windows.Forms.TextBox
+    Friend WithEvents DUeixoB1c As System.Windows.Forms.TextBox
+    Friend WithEvents SobremetalDc As System.Windows.Forms.TextBox
+    Friend WithEvents Passo_latc As System.Windows.Forms.TextBox
+    Friend WithEvents DUDesbIncl1c As System.Windows.Forms.TextBox
+    Friend WithEvents Passo_usic As System.Windows.Forms.TextBox
+    Friend WithEvents Sobre_cortec As System.Windows.Forms.TextBox
+    Friend WithEvents Compr_rodac As System.Windows.Forms.TextBox
+    Friend WithEvents Distsegc As System.Windows.Forms.TextBox
+    Friend WithEvents Ndivusic As System.Windows.Forms.TextBox
+    Friend WithEvents FolgaRCc As System.Windows.Forms.TextBox
+    Friend WithEvents DUIc As System.Windows.Forms.TextBox
+    Friend WithEvents Dlimusic As System.Windows.Forms.TextBox
+    Friend WithEvents AFferrc As System.Windows.Forms.TextBox
+    Friend WithEvents Zinic As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents EixoB_helc As System.Windows.Forms.TextBox
 End Class

@@ -31,12 +31,12 @@ Partial Class Invo
             LOGform.Height = 685
         End If
     End Sub
-    Private Sub Invo_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
+    Private Sub Invo_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         LOGform.Text = "Pontos da evolvente"
         ' 0 marks the involute form as no longer open.
         invoabertoarq = 0
     End Sub
-    Private Sub Invo_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Invo_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim arqbruto As String
         Dim finome As Integer
         Dim comp As Integer

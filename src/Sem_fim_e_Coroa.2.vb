@@ -173,7 +173,7 @@ Partial Public Class Sem_fim_e_Coroa
 
     End Sub
 
-    Private Sub Sem_fim_e_Coroa_Load(sender As Object, e As EventArgs)
+    Private Sub Sem_fim_e_Coroa_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Me.BackColor = fundocolor
         Primcalcsf = 0
@@ -272,7 +272,7 @@ Partial Public Class Sem_fim_e_Coroa
     Private Sub Label9_Click(sender As Object, e As EventArgs) Handles Label9.Click
 
     End Sub
-    Private Sub Sem_fim_e_Coroa_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub Sem_fim_e_Coroa_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Primcalcsf = 0
         ' DeleteFile throws if Matrix_SFCO.txt no longer exists in caminhosf.
         My.Computer.FileSystem.DeleteFile(caminhosf & "Matrix_SFCO.txt")

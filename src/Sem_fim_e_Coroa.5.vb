@@ -373,7 +373,7 @@ Partial Public Class Sem_fim_e_Coroa
 
     End Sub
 
-    Private Sub Sem_fim_e_Coroa_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Sem_fim_e_Coroa_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 
     End Sub

@@ -54,4 +54,34 @@ Partial Class Tempo_Caracol
     Friend WithEvents Label28 As Label
     Friend WithEvents M2p As TextBox
     Friend WithEvents RadioButton12 As RadioButton
+    Friend WithEvents GroupBox7 As GroupBox
+    Friend WithEvents Button3 As Button
+    Friend WithEvents RadioButton4 As RadioButton
+    Friend WithEvents RadioButton3 As RadioButton
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents GroupBox5 As GroupBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Helptempocaracol As HelpProvider
+    Friend WithEvents GroupBox6 As GroupBox
+    Friend WithEvents Label20 As Label
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents GroupBox8 As GroupBox
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents SalvarEstudoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SalvarEstudoToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents ConfigurarImpressãoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents VisualizarImpressãoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ImprimirToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents SairToolStripMenuItem As ToolStripMenuItem
 End Class

@@ -238,7 +238,7 @@ Partial Public Class Tempo_Caracol
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Ajuda_caracol.Show()
     End Sub
-    Private Sub Tempo_Caracol_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tempo_Caracol_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SaveFileDialog4.FileName = caminhoTempo & nomeTempo
         SaveFileDialog4.InitialDirectory = caminhoTempo
         Me.Text = caminho & nomesf & ".TXT"

@@ -1,0 +1,3 @@
+Public Class Contrato_de_uso
+    Inherits System.Windows.Forms.Form
+End Class

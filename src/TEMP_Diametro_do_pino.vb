@@ -1,0 +1,3 @@
+Public Class Diametro_do_pino
+    Inherits System.Windows.Forms.Form
+End Class

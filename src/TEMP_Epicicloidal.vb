@@ -1,0 +1,3 @@
+Public Class Epicicloidal
+    Inherits System.Windows.Forms.Form
+End Class

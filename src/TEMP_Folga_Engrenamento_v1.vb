@@ -1,0 +1,3 @@
+Public Class Folga_Engrenamento_v1
+    Inherits System.Windows.Forms.Form
+End Class

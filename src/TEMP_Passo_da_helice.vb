@@ -1,0 +1,3 @@
+Public Class Passo_da_helice
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class X_pela_EC
+    Inherits System.Windows.Forms.Form
+End Class
