@@ -252,13 +252,17 @@ Partial Public Class Tempo_Caracol
         printdoc = printdoc & "Em HMS (Horas Minutos Segundos)           : " & HMSt.Text & System.Environment.NewLine
         printdoc = printdoc & System.Environment.NewLine
 
-        ' This depends on the dialog's internal control order. Controls(1) must be its ToolStrip,
-        ' or CType throws InvalidCastException.
-        Dim obj As ToolStripItem
-        obj = CType(PrintPreviewDialog4.Controls(1), ToolStrip).Items(0)
-        ' The first toolbar item of the preview is disabled and hidden.
-        obj.Enabled = False
-        obj.Visible = False
+        ' The first toolbar item of the preview (its print button) is disabled and hidden. The
+        ' toolbar is Controls(1), a ToolStrip, on .NET; under Mono it is Controls(0), a ToolBar.
+        If TypeOf PrintPreviewDialog4.Controls(1) Is ToolStrip Then
+            Dim obj As ToolStripItem
+            obj = CType(PrintPreviewDialog4.Controls(1), ToolStrip).Items(0)
+            obj.Enabled = False
+            obj.Visible = False
+        Else
+            CType(PrintPreviewDialog4.Controls(0), ToolBar).Buttons(0).Enabled = False
+            CType(PrintPreviewDialog4.Controls(0), ToolBar).Buttons(0).Visible = False
+        End If
         ' The document is assigned before showing, so the preview renders through the same
         ' PrintPage handler as the real print.
         PrintPreviewDialog4.Document = PrintDocument4
