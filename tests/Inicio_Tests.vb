@@ -6,8 +6,9 @@ Public Class Inicio_Tests
                       Assert.Same(Forms.Folha1, System.Windows.Forms.Application.OpenForms.OfType(Of Folha1)().Single())
                       Assert.Equal("DEMO", serial)
                       Assert.Equal(casa & "\roda\", caminho)
-                      Assert.EndsWith(".rdt", Forms.Folha1.Text)
-                      Assert.Equal(Forms.Preferencias.TextBox1.Text, Forms.Folha1.AD1c.Text)
+                      Assert.Matches("^" & Text.RegularExpressions.Regex.Escape(caminho) & "roda_[0-9_]+\.rdt$", Titulo_ao_abrir)
+                      ' No rodav2.ini yet: Le_preferencia_1 leaves the Preferencias defaults, which Load copies.
+                      Assert.Equal("1", AD1_ao_abrir)
                   End Sub)
     End Sub
 End Class

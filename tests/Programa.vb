@@ -13,6 +13,8 @@ Public Module Programa
     Public Resposta As DialogResult = DialogResult.OK
     ''' <summary>Called with every other modal window (print preview, file dialogs) to close it.</summary>
     Public Outro_dialogo As Action(Of Form)
+    ''' <summary>Folha1's title and Fator addendum box as its Load left them, before any test.</summary>
+    Public Titulo_ao_abrir, AD1_ao_abrir As String
     Private principal As Form
     Private pendente As Action
     Private ReadOnly feito As New AutoResetEvent(False)
@@ -36,6 +38,8 @@ Public Module Programa
             principal = System.Windows.Forms.Application.OpenForms.OfType(Of Roda_Dentada.Folha1)().FirstOrDefault(Function(f) f.Visible)
         Loop
         principal.Invoke(Sub()
+                             Titulo_ao_abrir = principal.Text
+                             AD1_ao_abrir = CType(principal, Roda_Dentada.Folha1).AD1c.Text
                              Dim passos As New System.Windows.Forms.Timer With {.Interval = 50}
                              AddHandler passos.Tick, AddressOf Tique
                              passos.Start()
