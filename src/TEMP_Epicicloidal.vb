@@ -1,3 +1,0 @@
-Public Class Epicicloidal
-    Inherits System.Windows.Forms.Form
-End Class
