@@ -26,60 +26,29 @@ Public Class Diametro_do_pino
             xloc.Text = X1
             RadioButton2.Checked = (Internayes = 2)
         End If
-        Label1.ForeColor = Textocolor
-        Label2.ForeColor = Textocolor
-        Label3.ForeColor = Textocolor
-        Label4.ForeColor = Textocolor
-        Label5.ForeColor = Textocolor
-        Label6.ForeColor = Textocolor
-        Label7.ForeColor = Textocolor
+        For Each c As Control In Controls
+            If TypeOf c Is Label Then c.ForeColor = Textocolor
+        Next
         GroupBox1.ForeColor = Textocolor
         RadioButton1.ForeColor = Textocolor
         RadioButton2.ForeColor = Textocolor
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-        If Mloc.Text = "" Then
-            MsgBox("Módulo está faltando.")
-            Exit Sub
-        End If
-        If zloc.Text = "" Then
-            MsgBox("Número de dentes da engrenagem está faltando.")
-            Exit Sub
-        End If
-        If alfaloc.Text = "" Then
-            MsgBox("Ângulo de pressão está faltando.")
-            Exit Sub
-        End If
-        If betaloc.Text = "" Then
-            MsgBox("Ângulo de hélice está faltando.")
-            Exit Sub
-        End If
-        If xloc.Text = "" Then
-            MsgBox("Fator de correção X está faltando.")
-            Exit Sub
-        End If
+        If Mloc.Text = "" Then MsgBox("Módulo está faltando.") : Exit Sub
+        If zloc.Text = "" Then MsgBox("Número de dentes da engrenagem está faltando.") : Exit Sub
+        If alfaloc.Text = "" Then MsgBox("Ângulo de pressão está faltando.") : Exit Sub
+        If betaloc.Text = "" Then MsgBox("Ângulo de hélice está faltando.") : Exit Sub
+        If xloc.Text = "" Then MsgBox("Fator de correção X está faltando.") : Exit Sub
         Dim m As Double = Mloc.Text
         Dim z As Double = zloc.Text
         Dim alfan As Double = alfaloc.Text
         Dim betan As Double = betaloc.Text
         Dim x As Double = xloc.Text
-        If m <= 0 Then
-            MsgBox("Módulo deve ser maior que 0.")
-            Exit Sub
-        End If
-        If z < 3 Then
-            MsgBox("Número de dentes da engrenagem não pode ser menor que 3.")
-            Exit Sub
-        End If
-        If alfan <= 0 Or alfan >= 90 Then
-            MsgBox("Ângulo de pressão deve ser maior que 0 e menor que 90.")
-            Exit Sub
-        End If
-        If betan < 0 Or betan >= 90 Then
-            MsgBox("Ângulo de hélice deve ser maior ou igual a 0 e menor que 90.")
-            Exit Sub
-        End If
+        If m <= 0 Then MsgBox("Módulo deve ser maior que 0.") : Exit Sub
+        If z < 3 Then MsgBox("Número de dentes da engrenagem não pode ser menor que 3.") : Exit Sub
+        If alfan <= 0 Or alfan >= 90 Then MsgBox("Ângulo de pressão deve ser maior que 0 e menor que 90.") : Exit Sub
+        If betan < 0 Or betan >= 90 Then MsgBox("Ângulo de hélice deve ser maior ou igual a 0 e menor que 90.") : Exit Sub
 
         Dim alfar As Double = alfan * Math.PI / 180
         Dim betar As Double = betan * Math.PI / 180
@@ -99,7 +68,9 @@ Public Class Diametro_do_pino
             a5 = 180 * (a4 / a1)
             dpino = a1 * m * Math.Cos(alfar) * (Math.Tan(a5 * Math.PI / 180) - Math.Tan(a3))
         Else
-            ' Internal gear, on the virtual tooth count z / cos³(beta).
+            ' Internal gear, on the virtual tooth count z / cos³(beta). With X 0 and beta 0:
+            ' z m cos(alfa) (inv(alfa + 90°/z) + 90°/z - inv(alfa)); z 60, m 2, alfa 20 give
+            ' 112.763 * (0.018664 + 0.026180 - 0.014904) = 3.3762.
             a1 = z / (Math.Cos(betar) ^ 3)
             a2 = (Math.PI / (2 * a1)) - evoa - ((2 * x * Math.Tan(alfar)) / a1)
             a3 = Math.Acos((a1 * m * Math.Cos(alfar)) / ((a1 + 2 * x) * m))
@@ -108,10 +79,7 @@ Public Class Diametro_do_pino
             dpino = a1 * m * Math.Cos(alfar) * (a5 + a2)
         End If
         ' A profile shift too negative for the tooth count leaves the Acos argument outside -1..1.
-        If Double.IsNaN(dpino) Or dpino <= 0 Then
-            MsgBox("Fator de correção X fora da faixa para este número de dentes.")
-            Exit Sub
-        End If
+        If Double.IsNaN(dpino) Or dpino <= 0 Then MsgBox("Fator de correção X fora da faixa para este número de dentes.") : Exit Sub
         dpinoloc.Text = FormatNumber(dpino, casa, , , TriState.False)
         dpinoloc.ForeColor = Color.Blue
     End Sub

@@ -6,14 +6,9 @@ Public Class Epicicloidal
 
     Private Sub Epicicloidal_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.BackColor = fundocolor
-        Label1.ForeColor = Textocolor
-        Label2.ForeColor = Textocolor
-        Label3.ForeColor = Textocolor
-        Label4.ForeColor = Textocolor
-        Label5.ForeColor = Textocolor
-        Label6.ForeColor = Textocolor
-        Label7.ForeColor = Textocolor
-        Label8.ForeColor = Textocolor
+        For Each c As Control In Controls
+            If TypeOf c Is Label Then c.ForeColor = Textocolor
+        Next
         ' The current pair is taken as one mesh of the train: wheel 2 is the planet, and wheel 1
         ' the sun of an external pair or the ring of an internal one (Internayes = 2).
         If Internayes = 2 Then
@@ -27,43 +22,19 @@ Public Class Epicicloidal
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-        If zsloc.Text = "" Then
-            MsgBox("Número de dentes do sol está faltando.")
-            Exit Sub
-        End If
-        If zrloc.Text = "" Then
-            MsgBox("Número de dentes da coroa interna está faltando.")
-            Exit Sub
-        End If
-        If nploc.Text = "" Then
-            MsgBox("Número de planetas está faltando.")
-            Exit Sub
-        End If
+        If zsloc.Text = "" Then MsgBox("Número de dentes do sol está faltando.") : Exit Sub
+        If zrloc.Text = "" Then MsgBox("Número de dentes da coroa interna está faltando.") : Exit Sub
+        If nploc.Text = "" Then MsgBox("Número de planetas está faltando.") : Exit Sub
         Dim zs As Integer = zsloc.Text
         Dim zr As Integer = zrloc.Text
         Dim np As Integer = nploc.Text
-        If zs < 3 Then
-            MsgBox("Número de dentes do sol não pode ser menor que 3.")
-            Exit Sub
-        End If
-        If zr <= zs Then
-            MsgBox("O número de dentes da coroa interna deve ser maior que o número de dentes do sol.")
-            Exit Sub
-        End If
+        If zs < 3 Then MsgBox("Número de dentes do sol não pode ser menor que 3.") : Exit Sub
+        If zr <= zs Then MsgBox("O número de dentes da coroa interna deve ser maior que o número de dentes do sol.") : Exit Sub
         ' The planet spans the gap between sun and ring: zs + 2 zp = zr.
-        If (zr - zs) Mod 2 <> 0 Then
-            MsgBox("A diferença entre os dentes da coroa interna e do sol deve ser par.")
-            Exit Sub
-        End If
+        If (zr - zs) Mod 2 <> 0 Then MsgBox("A diferença entre os dentes da coroa interna e do sol deve ser par.") : Exit Sub
         Dim zp As Integer = (zr - zs) / 2
-        If zp < 3 Then
-            MsgBox("Número de dentes dos planetas não pode ser menor que 3.")
-            Exit Sub
-        End If
-        If np < 1 Then
-            MsgBox("Número de planetas deve ser maior que 0.")
-            Exit Sub
-        End If
+        If zp < 3 Then MsgBox("Número de dentes dos planetas não pode ser menor que 3.") : Exit Sub
+        If np < 1 Then MsgBox("Número de planetas deve ser maior que 0.") : Exit Sub
         zploc.Text = zp
         ' Ring fixed, sun to carrier: i = 1 + zr / zs. Example: zs 20, zr 70 give zp 25 and
         ' i = 1 + 3.5 = 4.5.
@@ -77,8 +48,8 @@ Public Class Epicicloidal
         End If
         ' The numbers of planets that assemble and whose tips (diameter (zp + 2) m, addendum one
         ' module) clear their neighbours on the carrier circle (zs + zp) m: (zs + zp) sin(180°/N)
-        ' > zp + 2. Example: 45 sin(60°) = 39.0 > 27 for N 3, 45 sin(45°) = 31.8 for N 4, 45
-        ' sin(36°) = 26.5 < 27 for N 5; of the divisors of 90 that leaves 2 and 3.
+        ' > zp + 2. Example: 45 sin(60°) = 39.0 > 27 for N 3, but 45 sin(36°) = 26.5 < 27 for N
+        ' 5; of the divisors of 90 that leaves 2 and 3.
         Dim lista As String = ""
         Dim n As Integer
         For n = 2 To zs + zr

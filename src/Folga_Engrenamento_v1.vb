@@ -8,13 +8,9 @@ Public Class Folga_Engrenamento_v1
 
     Private Sub Folga_Engrenamento_v1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.BackColor = fundocolor
-        Label1.ForeColor = Textocolor
-        Label2.ForeColor = Textocolor
-        Label3.ForeColor = Textocolor
-        Label4.ForeColor = Textocolor
-        Label5.ForeColor = Textocolor
-        Label6.ForeColor = Textocolor
-        Label7.ForeColor = Textocolor
+        For Each c As Control In Controls
+            If TypeOf c Is Label Then c.ForeColor = Textocolor
+        Next
         FE1loc.Text = FE1
         FE2loc.Text = FE2
         alfaloc.Text = Alfa
@@ -22,37 +18,16 @@ Public Class Folga_Engrenamento_v1
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-        If FE1loc.Text = "" Then
-            MsgBox("Folga no dente da roda 1 está faltando.")
-            Exit Sub
-        End If
-        If FE2loc.Text = "" Then
-            MsgBox("Folga no dente da roda 2 está faltando.")
-            Exit Sub
-        End If
-        If alfaloc.Text = "" Then
-            MsgBox("Ângulo de pressão está faltando.")
-            Exit Sub
-        End If
-        If betaloc.Text = "" Then
-            MsgBox("Ângulo de hélice está faltando.")
-            Exit Sub
-        End If
+        If FE1loc.Text = "" Then MsgBox("Folga no dente da roda 1 está faltando.") : Exit Sub
+        If FE2loc.Text = "" Then MsgBox("Folga no dente da roda 2 está faltando.") : Exit Sub
+        If alfaloc.Text = "" Then MsgBox("Ângulo de pressão está faltando.") : Exit Sub
+        If betaloc.Text = "" Then MsgBox("Ângulo de hélice está faltando.") : Exit Sub
         Dim fe As Double = CDbl(FE1loc.Text) + CDbl(FE2loc.Text)
         Dim alfan As Double = alfaloc.Text
         Dim betan As Double = betaloc.Text
-        If alfan <= 0 Or alfan >= 90 Then
-            MsgBox("Ângulo de pressão deve ser maior que 0 e menor que 90.")
-            Exit Sub
-        End If
-        If betan < 0 Or betan >= 90 Then
-            MsgBox("Ângulo de hélice deve ser maior ou igual a 0 e menor que 90.")
-            Exit Sub
-        End If
-        If fe < 0 Then
-            MsgBox("A soma das folgas no dente não pode ser negativa.")
-            Exit Sub
-        End If
+        If alfan <= 0 Or alfan >= 90 Then MsgBox("Ângulo de pressão deve ser maior que 0 e menor que 90.") : Exit Sub
+        If betan < 0 Or betan >= 90 Then MsgBox("Ângulo de hélice deve ser maior ou igual a 0 e menor que 90.") : Exit Sub
+        If fe < 0 Then MsgBox("A soma das folgas no dente não pode ser negativa.") : Exit Sub
         ' The normal thickness allowances open a gap fe along the pitch circle in the normal
         ' section; in the transverse plane it is fe / cos(beta), and along the line of action
         ' fe * cos(alfa n). Example: FE1 0.2 and FE2 0.1, alfa 20, beta 15: 0.3 / 0.965926 = 0.3106
