@@ -62,8 +62,9 @@ Module Grau_recobr_r1
             '---------------------------------------------------------------------------------
         Else    'RODA INTERNA E ENGRENAGEM MAIOR
             sa = (Sqrt(DE2p ^ 2 - DB2 ^ 2) - DB2 * Tan(CENRAD)) / 2
-            ' Internal pair: Abs keeps the internal wheel's term positive whatever its sign.
-            ea1 = Abs((-1 * Sqrt(DE1p ^ 2 - DB1 ^ 2) + DB1 * Tan(CENRAD)) / 2)
+            ' Internal pair: contact ends at the internal wheel's tip DI1, or at its base circle
+            ' when the tip lies inside it (DBmaior above).
+            ea1 = Abs((-1 * Sqrt(DBmaior ^ 2 - DB1 ^ 2) + DB1 * Tan(CENRAD)) / 2)
             evodif = Mn * pi / (Cos(Betarad)) * Cos(apfrad)
             Grecobr = (sa + ea1) / evodif + vda
 

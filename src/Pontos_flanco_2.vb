@@ -78,8 +78,8 @@ Module Pontos_flanco_2
                 Dim yDE0pp As String
                 xDE0pp = CStr(xDE0p(0))
                 yDE0pp = CStr(yDE0p(0))
-                xDE0pp = CStr(Val(Replace(xDE0pp, ",", ".")))
-                yDE0pp = CStr(Val(Replace(yDE0pp, ",", ".")))
+                xDE0pp = Replace(xDE0pp, ",", ".")
+                yDE0pp = Replace(yDE0pp, ",", ".")
                 pntlista = pntlista & xDE0pp & "," & yDE0pp & Environment.NewLine
 
                 Dim xDE0ppa As String
@@ -374,8 +374,8 @@ Module Pontos_flanco_2
 
                     xDI0pp = CStr(xDIp(0))
                     yDI0pp = CStr(yDIp(0))
-                    xDI0pp = CStr(Val(Replace(xDI0pp, ",", ".")))
-                    yDI0pp = CStr(Val(Replace(yDI0pp, ",", ".")))
+                    xDI0pp = Replace(xDI0pp, ",", ".")
+                    yDI0pp = Replace(yDI0pp, ",", ".")
 
                     pntlista = pntlista & xDI0pp & "," & yDI0pp & Environment.NewLine
 
