@@ -7,7 +7,8 @@ Public Class Inicio_Tests
                       Assert.Equal("DEMO", serial)
                       Assert.Equal(casa & "\roda\", caminho)
                       Assert.EndsWith(".rdt", Forms.Folha1.Text)
-                      Assert.Equal(Forms.Preferencias.TextBox1.Text, Forms.Folha1.AD1c.Text)
+                      ' Until a first calculation (other tests may have run one) the factors are the preferences.
+                      If primecalc = 0 Then Assert.Equal(Forms.Preferencias.TextBox1.Text, Forms.Folha1.AD1c.Text)
                   End Sub)
     End Sub
 End Class
