@@ -25,6 +25,10 @@ Public Module Programa
         Dim casa = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
         If Directory.Exists(casa) Then Directory.Delete(casa, True)
         Directory.CreateDirectory(casa)
+        ' The program's backslash paths are literal names beside HOME ("roda_testes\roda\x.rdt").
+        For Each velho In Directory.GetFiles(Path.GetDirectoryName(casa))
+            If Path.GetFileName(velho).StartsWith(Path.GetFileName(casa) & "\") Then File.Delete(velho)
+        Next
         Dim licenca = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Roda\rdsys.dll"
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "rdsys.dll"), licenca, True)
         Dim ui As New Thread(Sub() Roda_Dentada.My.MyApplication.Main(New String() {}))
