@@ -43,17 +43,8 @@ Public Class Dentes_a_medir
             TextBox2.Text = Alfa
         End If
         If transp19 = 1 Then
-            ' This uses the same rounding as Button1_Click, but is applied to the globals Alfa and
-            ' Z1.
-            Dim m As Single = Alfa * Z1 / 180 + 1 / 2
-            m = Alfa * Z1 / 180 + 1 / 2
-            If (m - Int(m)) >= 1 / 2 Then
-                m = Int(m) + 1
-            Else
-                m = Int(m)
-                End If
-            TextBox3.Text = m
-            TextBox3.ForeColor = Color.Blue
+            ' Computed from the values just copied from Medida_sobre_dentes, by Button1_Click's rule.
+            Button1_Click(Button1, EventArgs.Empty)
             ' Clearing this makes the next Load fill the boxes from Z1 and Alfa instead of copying
             ' from Medida_sobre_dentes.
             transp19 = 0
