@@ -84,7 +84,7 @@ Public Class Medida_sobre_pinos
             rc = rfi * 3.141592653589793 / Tan(betar)
             tetaap = Atan(a1i * 3.141592653589793 / rc)
             bi = dpino / Cos(tetaap)
-            gi = dfi / rfi
+            gi = dfi / (m * Z1)
             efp = bi / a1i
             ' The internal case subtracts the pin term, where the external case adds it.
             f = gi + ce - efp
