@@ -172,7 +172,7 @@ Public Class Angulo_da_helice_em_um_diam_qualquer
 
             ANG_DI_radianos = Math.Atan((DI2 * Math.PI) / PP)
             ANG_DI = (ANG_DI_radianos * 180) / Math.PI
-            TextBox4.Text = ANG_DI
+            TextBox4.Text = FormatNumber(ANG_DI, casaint, , , TriState.False)
             G = Int(ANG_DI)
 
             M = Int((ANG_DI - G) * 60)
@@ -181,7 +181,7 @@ Public Class Angulo_da_helice_em_um_diam_qualquer
             TextBox7.Text = G & "°" & M & "'" & S & graus
             ANG_DB_radianos = Math.Atan((DB2 * Math.PI) / PP)
             ANG_DB = (ANG_DB_radianos * 180) / Math.PI
-            TextBox5.Text = ANG_DB
+            TextBox5.Text = FormatNumber(ANG_DB, casaint, , , TriState.False)
             G = Int(ANG_DB)
 
             M = Int((ANG_DB - G) * 60)
