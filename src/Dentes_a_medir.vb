@@ -43,8 +43,17 @@ Public Class Dentes_a_medir
             TextBox2.Text = Alfa
         End If
         If transp19 = 1 Then
-            ' Computed from the values just copied from Medida_sobre_dentes, by Button1_Click's rule.
-            Button1_Click(Button1, EventArgs.Empty)
+            ' This uses the same rounding as Button1_Click, on the values just copied from
+            ' Medida_sobre_dentes.
+            Dim m As Single = TextBox2.Text * TextBox1.Text / 180 + 1 / 2
+            m = TextBox2.Text * TextBox1.Text / 180 + 1 / 2
+            If (m - Int(m)) >= 1 / 2 Then
+                m = Int(m) + 1
+            Else
+                m = Int(m)
+                End If
+            TextBox3.Text = m
+            TextBox3.ForeColor = Color.Blue
             ' Clearing this makes the next Load fill the boxes from Z1 and Alfa instead of copying
             ' from Medida_sobre_dentes.
             transp19 = 0
