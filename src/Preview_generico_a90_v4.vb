@@ -1080,7 +1080,7 @@ Module Preview_generico_a90_v4
         ' Drawn in black over everything else, read from caminhosf rather than caminho.
         If PrevSFCO = 2 Then
 
-            Using reader As System.IO.StreamReader = System.IO.File.OpenText(caminhosf & "Matrix_sfco.txt")
+            Using reader As System.IO.StreamReader = System.IO.File.OpenText(caminhosf & "Matrix_SFCO.txt")
                 Do While reader.Peek >= 0
                     transp20 = reader.ReadLine()
                     transp21 = reader.ReadLine()

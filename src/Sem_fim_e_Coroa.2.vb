@@ -274,8 +274,9 @@ Partial Public Class Sem_fim_e_Coroa
     End Sub
     Private Sub Sem_fim_e_Coroa_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Primcalcsf = 0
-        ' DeleteFile throws if Matrix_SFCO.txt no longer exists in caminhosf.
-        My.Computer.FileSystem.DeleteFile(caminhosf & "Matrix_SFCO.txt")
+        ' Once a file was saved or opened elsewhere, caminhosf holds no Matrix_SFCO.txt until a
+        ' calculation writes one there.
+        If My.Computer.FileSystem.FileExists(caminhosf & "Matrix_SFCO.txt") Then My.Computer.FileSystem.DeleteFile(caminhosf & "Matrix_SFCO.txt")
         PrevSFCO = 1
     End Sub
 

@@ -215,7 +215,7 @@ Partial Public Class Sem_fim_e_Coroa
             DECOc.Text = DECO
             DPCOROAc.Text = DPc_sf
             DICOc.Text = DICO
-            PASSOCOc.Text = Passo_sf
+            PASSOCOc.Text = Passo_nf
             ZCOROAc.Text = Zc_sf
             BETACOROAc.Text = BetaDESF_sf
             Mnc.Text = Mn_sf

@@ -84,11 +84,12 @@ Partial Public Class Sem_fim_e_Coroa
 
         ' Esconder o botao Imprimir
 
-        CType(PrintPreviewDialog2.Controls(1), ToolStrip).Items(0).Enabled = False
-        ' This depends on the preview dialog's own control order. Control 1 must be its toolbar
-        ' and item 0 its print button. If that order differs, the cast throws or a different
-        ' button is hidden. The report can be viewed here but not printed from this dialog.
-        CType(PrintPreviewDialog2.Controls(1), ToolStrip).Items(0).Visible = False
+        ' Item 0 of the dialog's ToolStrip is its print button. A dialog whose toolbar is no
+        ' ToolStrip (Mono's) keeps its print button.
+        For Each barra As ToolStrip In PrintPreviewDialog2.Controls.OfType(Of ToolStrip)()
+            barra.Items(0).Enabled = False
+            barra.Items(0).Visible = False
+        Next
 
         ' The document must be attached before ShowDialog, because the preview renders its pages
         ' by running PrintDocument2's page events while it opens.
@@ -507,7 +508,7 @@ Partial Public Class Sem_fim_e_Coroa
             ' When the name is "Semfim", the user picks the target first. The chosen path is
             ' passed to Achacaminho and Achanome, and their results become caminhosf and
             ' nomearqSFtxt before the write.
-            SaveFileDialog4.ShowDialog()
+            If SaveFileDialog4.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             Dim ts3 As String
             ts3 = SaveFileDialog4.FileName
             Definicoes.caminhosf = Achacaminho(ts3)
