@@ -359,13 +359,23 @@ Partial Public Class Folha1
 
     Private Sub ImprimirToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ImprimirToolStripMenuItem.Click
         Prepara_impressão_1()
-        ' This disables and hides the first item on the preview dialog's toolbar, which depends on
-        ' the dialog's internal control order.
-        CType(Me.PrintPreviewDialog1.Controls(1), ToolStrip).Items(0).Enabled = False
-        CType(Me.PrintPreviewDialog1.Controls(1), ToolStrip).Items(0).[Visible] = False
+        ' This disables and hides the first item (Print) on the preview dialog's toolbar: a ToolStrip
+        ' under .NET, a ToolBar under Mono.
+        For Each barra As ToolStrip In Me.PrintPreviewDialog1.Controls.OfType(Of ToolStrip)()
+            barra.Items(0).Enabled = False
+            barra.Items(0).[Visible] = False
+        Next
+        For Each barra As ToolBar In Me.PrintPreviewDialog1.Controls.OfType(Of ToolBar)()
+            barra.Buttons(0).Enabled = False
+            barra.Buttons(0).Visible = False
+        Next
 
         PrintPreviewDialog1.Document = PrintDocument1
+        ' Mono's preview leaves its own print controller on the document, so a later Imprimir would
+        ' only draw a preview: the document's own controller is put back.
+        Dim controlador = PrintDocument1.PrintController
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = controlador
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
