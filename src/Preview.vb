@@ -186,6 +186,12 @@ Public Class Preview
     Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
     End Sub
 
+    Private Sub PictureBox2_MouseEnter(sender As Object, e As EventArgs) Handles PictureBox2.MouseEnter
+        ' Mono sends the mouse wheel to the focused control only: the drawing takes the focus
+        ' under the mouse, so that the wheel zooms it.
+        PictureBox2.Focus()
+    End Sub
+
     Private Sub PictureBox2_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox2.MouseDown
         ' Only the press point is stored; the pan is applied once, on MouseUp, from the difference
         ' between press and release.
