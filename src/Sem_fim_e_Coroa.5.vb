@@ -84,17 +84,24 @@ Partial Public Class Sem_fim_e_Coroa
 
         ' Esconder o botao Imprimir
 
-        ' Item 0 of the dialog's ToolStrip is its print button. A dialog whose toolbar is no
-        ' ToolStrip (Mono's) keeps its print button.
+        ' The first item (Print) of the dialog's toolbar: a ToolStrip under .NET, a ToolBar under
+        ' Mono.
         For Each barra As ToolStrip In PrintPreviewDialog2.Controls.OfType(Of ToolStrip)()
             barra.Items(0).Enabled = False
             barra.Items(0).Visible = False
         Next
+        For Each barra As ToolBar In PrintPreviewDialog2.Controls.OfType(Of ToolBar)()
+            barra.Buttons(0).Enabled = False
+            barra.Buttons(0).Visible = False
+        Next
 
         ' The document must be attached before ShowDialog, because the preview renders its pages
-        ' by running PrintDocument2's page events while it opens.
+        ' by running PrintDocument2's page events while it opens. Mono's preview leaves its own
+        ' print controller on the document: the document's own is put back.
         PrintPreviewDialog2.Document = PrintDocument2
+        Dim controlador = PrintDocument2.PrintController
         PrintPreviewDialog2.ShowDialog()
+        PrintDocument2.PrintController = controlador
 
     End Sub
 

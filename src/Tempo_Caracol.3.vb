@@ -252,21 +252,25 @@ Partial Public Class Tempo_Caracol
         printdoc = printdoc & "Em HMS (Horas Minutos Segundos)           : " & HMSt.Text & System.Environment.NewLine
         printdoc = printdoc & System.Environment.NewLine
 
-        ' The first toolbar item of the preview (its print button) is disabled and hidden. The
-        ' toolbar is Controls(1), a ToolStrip, on .NET; under Mono it is Controls(0), a ToolBar.
-        If TypeOf PrintPreviewDialog4.Controls(1) Is ToolStrip Then
-            Dim obj As ToolStripItem
-            obj = CType(PrintPreviewDialog4.Controls(1), ToolStrip).Items(0)
+        ' The first toolbar item of the preview (its print button) is disabled and hidden: a
+        ' ToolStrip under .NET, a ToolBar under Mono.
+        Dim obj As ToolStripItem
+        For Each barra As ToolStrip In PrintPreviewDialog4.Controls.OfType(Of ToolStrip)()
+            obj = barra.Items(0)
             obj.Enabled = False
             obj.Visible = False
-        Else
-            CType(PrintPreviewDialog4.Controls(0), ToolBar).Buttons(0).Enabled = False
-            CType(PrintPreviewDialog4.Controls(0), ToolBar).Buttons(0).Visible = False
-        End If
+        Next
+        For Each barra As ToolBar In PrintPreviewDialog4.Controls.OfType(Of ToolBar)()
+            barra.Buttons(0).Enabled = False
+            barra.Buttons(0).Visible = False
+        Next
         ' The document is assigned before showing, so the preview renders through the same
-        ' PrintPage handler as the real print.
+        ' PrintPage handler as the real print. Mono's preview leaves its own print controller on
+        ' the document: the document's own is put back.
         PrintPreviewDialog4.Document = PrintDocument4
+        Dim controlador = PrintDocument4.PrintController
         PrintPreviewDialog4.ShowDialog()
+        PrintDocument4.PrintController = controlador
 
     End Sub
 

@@ -303,7 +303,7 @@ Public Class Folha1_janelas_Tests
                           Forms.Folha1.ToolStripMenuItem3.PerformClick()
                           Assert.True(Forms.legenda.Visible)
                       Finally
-                          File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "rdsys.dll"), arquivo, True)
+                          File.Copy(Licenca_DEMO, arquivo, True)
                           Forms.legenda.Visible = False
                       End Try
                   End Sub)
@@ -331,7 +331,7 @@ Public Class Folha1_janelas_Tests
                           serial = "DEMO" : licençadigitada = ""
                           janela.TextBox1.Text = "DEMO" : janela.TextBox2.Text = ""
                           janela.Visible = False
-                          File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "rdsys.dll"), arquivo, True)
+                          File.Copy(Licenca_DEMO, arquivo, True)
                       End Try
                   End Sub)
     End Sub

@@ -100,9 +100,9 @@ Public Class Janelas_ferramentas2_Tests
                           cliente = "Oficina Exemplo"
                           Forms.Folha1.SobreORodaDentadaToolStripMenuItem.PerformClick()
                           Dim j = Forms.Sobre_o_Roda_Dentada
-                          Dim montagem = GetType(Folha1).Assembly
-                          Assert.Equal(Reflection.CustomAttributeExtensions.GetCustomAttribute(Of Reflection.AssemblyTitleAttribute)(montagem).Title, j.Label1.Text)
-                          Assert.Equal("Versão " & montagem.GetName().Version.ToString, j.Label2.Text)
+                          Dim info = Roda_Dentada.My.MyProject.Application.Info
+                          Assert.Equal(info.Title, j.Label1.Text)
+                          Assert.Equal("Versão " & info.Version.ToString, j.Label2.Text)
                           Assert.Equal("Licenciado para : Oficina Exemplo", j.Label3.Text)
                           j.Button1.PerformClick()
                           Assert.True(j.IsDisposed)

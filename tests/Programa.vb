@@ -15,6 +15,8 @@ Public Module Programa
     Public Outro_dialogo As Action(Of Form)
     ''' <summary>Folha1's title and Fator addendum box as its Load left them, before any test.</summary>
     Public Titulo_ao_abrir, AD1_ao_abrir As String
+    ''' <summary>The licence file the program ships (src/rdsys.dll, serial DEMO), beside the tests.</summary>
+    Public ReadOnly Licenca_DEMO As String = Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location), "rdsys.dll")
     Private principal As Form
     Private pendente As Action
     Private ReadOnly feito As New AutoResetEvent(False)
@@ -30,7 +32,7 @@ Public Module Programa
             If Path.GetFileName(velho).StartsWith(Path.GetFileName(casa) & "\") Then File.Delete(velho)
         Next
         Dim licenca = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\Roda\rdsys.dll"
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "rdsys.dll"), licenca, True)
+        File.Copy(Licenca_DEMO, licenca, True)
         Dim ui As New Thread(Sub() Roda_Dentada.My.MyApplication.Main(New String() {}))
         ui.SetApartmentState(ApartmentState.STA)
         ui.IsBackground = True
@@ -39,7 +41,8 @@ Public Module Programa
         Do While principal Is Nothing
             If Now > limite Then Throw New TimeoutException("Folha1 não abriu")
             Thread.Sleep(100)
-            principal = System.Windows.Forms.Application.OpenForms.OfType(Of Roda_Dentada.Folha1)().FirstOrDefault(Function(f) f.Visible)
+            ' With its handle made, Invoke waits for the message loop, which runs after Load.
+            principal = System.Windows.Forms.Application.OpenForms.OfType(Of Roda_Dentada.Folha1)().FirstOrDefault(Function(f) f.Visible AndAlso f.IsHandleCreated)
         Loop
         principal.Invoke(Sub()
                              Titulo_ao_abrir = principal.Text
