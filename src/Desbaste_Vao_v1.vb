@@ -1112,13 +1112,13 @@ Module Desbaste_Vao_v1
                                     sw2.WriteLine("100")
                                     sw2.WriteLine("AcDbCircle")
                                     sw2.WriteLine("10")   'centro x
-                                    sw2.WriteLine(Xdesbtotal(index2) + fator1 - fator2)   'centro  x value
+                                    sw2.WriteLine(Replace(CStr(Xdesbtotal(index2) + fator1 - fator2), ",", "."))   'centro  x value
                                     sw2.WriteLine("20")   'centro y
-                                    sw2.WriteLine(Ydesbtotal(index2) + fator3)  'centro y value
+                                    sw2.WriteLine(Replace(CStr(Ydesbtotal(index2) + fator3), ",", "."))  'centro y value
                                     sw2.WriteLine("30")   'centro z
                                     sw2.WriteLine("0.0")  'centro z value
                                     sw2.WriteLine("40")   'radio
-                                    sw2.WriteLine(fator3)  ' radio value
+                                    sw2.WriteLine(Replace(CStr(fator3), ",", "."))  ' radio value
                                     sw2.WriteLine("100")
                                     sw2.WriteLine("AcDbArc")
                                     sw2.WriteLine("50")      ' angulo inicial
@@ -1168,13 +1168,13 @@ Module Desbaste_Vao_v1
                                     sw2.WriteLine("100")
                                     sw2.WriteLine("AcDbCircle")
                                     sw2.WriteLine("10")   'centro x
-                                    sw2.WriteLine(Xdesbtotal(index2) + fator1 - fator8)   'centro  x value
+                                    sw2.WriteLine(Replace(CStr(Xdesbtotal(index2) + fator1 - fator8), ",", "."))   'centro  x value
                                     sw2.WriteLine("20")   'centro y
-                                    sw2.WriteLine(Ydesbtotal(index2) + fator9)  'centro y value
+                                    sw2.WriteLine(Replace(CStr(Ydesbtotal(index2) + fator9), ",", "."))  'centro y value
                                     sw2.WriteLine("30")   'centro z
                                     sw2.WriteLine("0.0")  'centro z value
                                     sw2.WriteLine("40")   'radio
-                                    sw2.WriteLine(fator3)  ' radio value
+                                    sw2.WriteLine(Replace(CStr(fator3), ",", "."))  ' radio value
                                     sw2.WriteLine("100")
                                     sw2.WriteLine("AcDbArc")
                                     sw2.WriteLine("50")      ' angulo inicial
@@ -1302,13 +1302,13 @@ Module Desbaste_Vao_v1
                                 sw2.WriteLine("100")
                                 sw2.WriteLine("AcDbCircle")
                                 sw2.WriteLine("10")   'centro x
-                                sw2.WriteLine(Xdesbtotal(0) + fator1 - fator2)   'centro  x value
+                                sw2.WriteLine(Replace(CStr(Xdesbtotal(0) + fator1 - fator2), ",", "."))   'centro  x value
                                 sw2.WriteLine("20")   'centro y
-                                sw2.WriteLine(Ydesbtotal(0) + fator3)  'centro y value
+                                sw2.WriteLine(Replace(CStr(Ydesbtotal(0) + fator3), ",", "."))  'centro y value
                                 sw2.WriteLine("30")   'centro z
                                 sw2.WriteLine("0.0")  'centro z value
                                 sw2.WriteLine("40")   'radio
-                                sw2.WriteLine(fator3)  ' radio value
+                                sw2.WriteLine(Replace(CStr(fator3), ",", "."))  ' radio value
                                 sw2.WriteLine("100")
                                 sw2.WriteLine("AcDbArc")
                                 sw2.WriteLine("50")      ' angulo inicial
@@ -1358,13 +1358,13 @@ Module Desbaste_Vao_v1
                                 sw2.WriteLine("100")
                                 sw2.WriteLine("AcDbCircle")
                                 sw2.WriteLine("10")   'centro x
-                                sw2.WriteLine(Xdesbtotal(0) + fator1 - fator8)   'centro  x value
+                                sw2.WriteLine(Replace(CStr(Xdesbtotal(0) + fator1 - fator8), ",", "."))   'centro  x value
                                 sw2.WriteLine("20")   'centro y
-                                sw2.WriteLine(Ydesbtotal(0) + fator9)  'centro y value
+                                sw2.WriteLine(Replace(CStr(Ydesbtotal(0) + fator9), ",", "."))  'centro y value
                                 sw2.WriteLine("30")   'centro z
                                 sw2.WriteLine("0.0")  'centro z value
                                 sw2.WriteLine("40")   'radio
-                                sw2.WriteLine(fator3)  ' radio value
+                                sw2.WriteLine(Replace(CStr(fator3), ",", "."))  ' radio value
                                 sw2.WriteLine("100")
                                 sw2.WriteLine("AcDbArc")
                                 sw2.WriteLine("50")      ' angulo inicial

@@ -205,23 +205,23 @@ Module Desenha_ferr_DXF_1
             ' edges.
             comprimento = fator26 * Math.Cos((Math.PI / 4) - angdf)
             alt = fator26 * Math.Sin((Math.PI / 4) - angdf)
-            arquivo.WriteLine(p1dx + comprimento)
+            arquivo.WriteLine(Replace(CStr(p1dx + comprimento), ",", "."))
             arquivo.WriteLine("20")
-            arquivo.WriteLine(p1dy + alt)
+            arquivo.WriteLine(Replace(CStr(p1dy + alt), ",", "."))
             arquivo.WriteLine("30")
             arquivo.WriteLine("0.0")
 
             arquivo.WriteLine("40")
-            arquivo.WriteLine(fator3)
+            arquivo.WriteLine(Replace(CStr(fator3), ",", "."))
             'Raio
             arquivo.WriteLine("100")
             arquivo.WriteLine("AcDbArc")
             arquivo.WriteLine("50")
             ' The arc runs counter-clockwise from 180° to 270°, minus the rotation. With angdf = 0
             ' it goes from p1 + (0, r) to p1 + (r, 0), the two trimmed edge ends.
-            arquivo.WriteLine(180 - angdf * 180 / Math.PI)
+            arquivo.WriteLine(Replace(CStr(180 - angdf * 180 / Math.PI), ",", "."))
             arquivo.WriteLine("51")
-            arquivo.WriteLine(270 - angdf * 180 / Math.PI)
+            arquivo.WriteLine(Replace(CStr(270 - angdf * 180 / Math.PI), ",", "."))
         End Using
         End Using
     End Sub

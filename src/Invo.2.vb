@@ -141,6 +141,9 @@ Partial Public Class Invo
         InvEixoAngHel.Enabled = False
         InvEixoAngHel.Visible = False
 
+        Criar_CNC.Enabled = True
+        Button2.Enabled = True
+
     End Sub
 
     Private Sub Canal_central_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Canal_central.CheckedChanged
@@ -605,7 +608,7 @@ Partial Public Class Invo
         InvEixoAngHel.Enabled = False
         InvEixoAngHel.Visible = False
 
-        ' Criar_CNC and Button2 are enabled only in this machine handler.
+        ' Criar_CNC and Button2 stay disabled until a machine is chosen.
         Criar_CNC.Enabled = True
         Button2.Enabled = True
 

@@ -2,9 +2,9 @@ Partial Class Invo
     Inherits System.Windows.Forms.Form
 
     Private Sub Criar_CNC_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Criar_CNC.Click
-        ' Matrix_acab.txt must already exist here, because DeleteFile throws FileNotFoundException
-        ' when the file is missing. Invo_Load is where it gets created with its header line.
-        My.Computer.FileSystem.DeleteFile(caminho & "Matrix_acab.txt")
+        ' Matrix_acab.txt is emptied, not deleted, for each finishing run: a run with tool 162
+        ' writes no tool lines into it, and the next run and the preview still need the file.
+        My.Computer.FileSystem.WriteAllText(caminho & "Matrix_acab.txt", "", False)
         ' CInt throws InvalidCastException on empty or non-numeric text, and it rounds half to
         ' even, so "2.5" becomes 2 and "3.5" becomes 4.
         RPMacab = CInt(RPMacabc.Text)                                                           'RPMacab é a rotação usada
@@ -322,7 +322,8 @@ Partial Class Invo
 
         PB5.Visible = True
 
-
+        Criar_CNC.Enabled = True
+        Button2.Enabled = True
 
     End Sub
 

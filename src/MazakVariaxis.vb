@@ -550,10 +550,10 @@ Module MazakVariaxis
                 ' Folha1.virg is a scratch field for this text conversion; its content is
                 ' overwritten at each step.
                 Folha1.virg.Text = CStr(Xasyu(deltav1))
-                pp1 = Replace(Folha1.virg.Text, ",", ".")
+                pp1 = Val(Replace(Folha1.virg.Text, ",", "."))
 
                 Folha1.virg.Text = CStr(Yasyu(deltav1))
-                pp2 = Replace(Folha1.virg.Text, ",", ".")
+                pp2 = Val(Replace(Folha1.virg.Text, ",", "."))
                 ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
                 ' - CALCULO DO PONTO A SER USINADO DO SEGUNDO ponto'''''''''''''''''
                 ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -593,10 +593,10 @@ Module MazakVariaxis
                     Yasyu(DivFU) = -(Math.Sin(MorrB1) * RPEcor)
 
                     Folha1.virg.Text = CStr(Xasyu(DivFU))
-                    pp1 = Replace(Folha1.virg.Text, ",", ".")
+                    pp1 = Val(Replace(Folha1.virg.Text, ",", "."))
 
                     Folha1.virg.Text = CStr(Yasyu(DivFU))
-                    pp2 = Replace(Folha1.virg.Text, ",", ".")
+                    pp2 = Val(Replace(Folha1.virg.Text, ",", "."))
 
                     'angulos # (macros)
                     AngZRS = TetaF * 180 / Math.PI

@@ -10,8 +10,8 @@ Module MazakVariaxis_DESB
         progrvao = progrvao & "(DESBASTE DO VAO)" & Environment.NewLine
         progrvao = progrvao & " " & Environment.NewLine
         progrvao = progrvao & "T01 T02 M06" & Environment.NewLine
-        progrvao = progrvao & "S509 M3" & Environment.NewLine
-        progrvao = progrvao & "G94 F610" & Environment.NewLine
+        progrvao = progrvao & "S" & RPMdesb & " M3" & Environment.NewLine
+        progrvao = progrvao & "G94 F" & AVANCOdesb & Environment.NewLine
         progrvao = progrvao & " " & Environment.NewLine
         progrvao = progrvao & "G0 B-90." & Environment.NewLine
         progrvao = progrvao & " " & Environment.NewLine
@@ -61,7 +61,7 @@ Module MazakVariaxis_DESB
             progrvao = progrvao & "G0 Y" & FormatNumber(-Ev1txs, 3) & " X" & FormatNumber(Zini_rasgo, 3) & Environment.NewLine
             progrvao = progrvao & "G0 Z" & FormatNumber(Tv1txs, 3) & Environment.NewLine
             progrvao = progrvao & "G0 Y" & FormatNumber(-Ev2txs, 3) & " Z" & FormatNumber(Tv2txs, 3) & " X" & FormatNumber(Zini_rasgo, 3) & Environment.NewLine
-            progrvao = progrvao & "G1 Y" & FormatNumber(-(Xdesbtotal(j) + DLRF), 3) & " Z" & FormatNumber(yy1, 3) & EixoNome & Environment.NewLine
+            progrvao = progrvao & "G1 Y" & FormatNumber(-(Xdesbtotal(j) + DLRF), 3) & " Z" & FormatNumber(yy1, 3) & Environment.NewLine
             ' Feed axially through the face width plus the overcut.
             progrvao = progrvao & "G1 X" & FormatNumber(Zini_ABS - Compr_roda - Sobre_corte, 3) & Environment.NewLine
             progrvao = progrvao & "G0 Z" & FormatNumber(Tv1txs, 3) & Environment.NewLine 'recua pro Z+ "distseg"

@@ -53,9 +53,9 @@ Module POSmeio1_r1
 
         'Enviar para ficheiro versão1 - sem alterar formato para o utilizador
         Folha1.virg.Text = XF1(deltav1)
-        xx1 = Replace(Folha1.virg.Text, ",", ".")
+        xx1 = Val(Replace(Folha1.virg.Text, ",", "."))
         Folha1.virg.Text = YF1(deltav1)
-        yy1 = Replace(Folha1.virg.Text, ",", ".")
+        yy1 = Val(Replace(Folha1.virg.Text, ",", "."))
 
         '   Envio para o ficheiro dos pontos calculados  para gravar em DXF
         phiK1 = phiK1rad * 180 / Math.PI

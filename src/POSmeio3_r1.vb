@@ -16,9 +16,9 @@ Module POSmeio3_r1
         XF1(DivFU) = Math.Cos(afinal) * raioponto
         YF1(DivFU) = -(Math.Sin(afinal) * raioponto)
         Folha1.virg.Text = XF1(DivFU)
-        xx1 = Replace(Folha1.virg.Text, ",", ".")
+        xx1 = Val(Replace(Folha1.virg.Text, ",", "."))
         Folha1.virg.Text = YF1(DivFU)
-        yy1 = Replace(Folha1.virg.Text, ",", ".")
+        yy1 = Val(Replace(Folha1.virg.Text, ",", "."))
         '   Envio para o ficheiro dos pontos calculados  para gravar em DXF
 
         phiK1 = phiK1rad * 180 / Math.PI
