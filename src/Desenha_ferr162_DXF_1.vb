@@ -75,7 +75,7 @@ Module Desenha_ferr162_DXF_1
             fator30 = 9.1877
         End If
         Dim comprimento, alt, comprimento1, alt1 As Double
-        Dim x4 As Double
+        Dim x4 As String
         ' Only entity records are appended, so the file needs its section records around them.
         Using arquivo As System.IO.StreamWriter = System.IO.File.AppendText(caminho & nomearq & "_invo.DXF")
 

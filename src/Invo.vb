@@ -4,7 +4,7 @@ Partial Class Invo
     Private Sub Criar_CNC_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Criar_CNC.Click
         ' Matrix_acab.txt is emptied, not deleted, for each finishing run: a run with tool 162
         ' writes no tool lines into it, and the next run and the preview still need the file.
-        My.Computer.FileSystem.WriteAllText(caminho & "Matrix_acab.txt", "", False)
+        IO.File.WriteAllText(caminho & "Matrix_acab.txt", "")
         ' CInt throws InvalidCastException on empty or non-numeric text, and it rounds half to
         ' even, so "2.5" becomes 2 and "3.5" becomes 4.
         RPMacab = CInt(RPMacabc.Text)                                                           'RPMacab é a rotação usada

@@ -329,7 +329,6 @@ Module MazakIntegrexi300_r2
                 betag68 = 1
 
             End If
-            CabecalhoCNC = CabecalhoCNC + "#25 = #25+[" + FormatNumber(graugiro, 3) + "]" & Environment.NewLine
             ' #24 was just reset to half a pitch, so adding #25 carries the helical twist from
             ' every earlier pass. A plain increment would lose the reset made after the Z1 tooth
             ' advances.
