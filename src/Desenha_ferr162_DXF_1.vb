@@ -75,7 +75,7 @@ Module Desenha_ferr162_DXF_1
             fator30 = 9.1877
         End If
         Dim comprimento, alt, comprimento1, alt1 As Double
-        Dim x4 As Double
+        Dim x4 As String
         ' Only entity records are appended, so the file needs its section records around them.
         Using arquivo As System.IO.StreamWriter = System.IO.File.AppendText(caminho & nomearq & "_invo.DXF")
 
@@ -127,21 +127,21 @@ Module Desenha_ferr162_DXF_1
             comprimento = fator14 * Math.Cos((fator15 * Math.PI / 180) - angdf)
             alt = fator14 * Math.Sin((fator15 * Math.PI / 180) - angdf)
 
-            arquivo.WriteLine(p1dx + comprimento)
+            arquivo.WriteLine(Replace(CStr(p1dx + comprimento), ",", "."))
             arquivo.WriteLine("20")
-            arquivo.WriteLine(p1dy + alt)
+            arquivo.WriteLine(Replace(CStr(p1dy + alt), ",", "."))
             arquivo.WriteLine("30")
             arquivo.WriteLine("0.0")
             arquivo.WriteLine("40")
-            arquivo.WriteLine(fator3)
+            arquivo.WriteLine(Replace(CStr(fator3), ",", "."))
             arquivo.WriteLine("100")
             arquivo.WriteLine("AcDbArc")
             arquivo.WriteLine("50")
             ' This arc runs 200°–270° and the next runs 130°–200°, 70° each. Both are rotated by
             ' angdf like the points.
-            arquivo.WriteLine(200 - angdf * 180 / Math.PI)
+            arquivo.WriteLine(Replace(CStr(200 - angdf * 180 / Math.PI), ",", "."))
             arquivo.WriteLine("51")
-            arquivo.WriteLine(270 - angdf * 180 / Math.PI)
+            arquivo.WriteLine(Replace(CStr(270 - angdf * 180 / Math.PI), ",", "."))
 
             arquivo.WriteLine("0")
             arquivo.WriteLine("LINE")
@@ -195,19 +195,19 @@ Module Desenha_ferr162_DXF_1
             comprimento = fator20 * Math.Cos((fator21 * Math.PI / 180) - angdf)
             alt = fator20 * Math.Sin((fator21 * Math.PI / 180) - angdf)
 
-            arquivo.WriteLine(p1dx + comprimento)
+            arquivo.WriteLine(Replace(CStr(p1dx + comprimento), ",", "."))
             arquivo.WriteLine("20")
-            arquivo.WriteLine(p1dy + alt)
+            arquivo.WriteLine(Replace(CStr(p1dy + alt), ",", "."))
             arquivo.WriteLine("30")
             arquivo.WriteLine("0.0")
             arquivo.WriteLine("40")
-            arquivo.WriteLine(fator3)
+            arquivo.WriteLine(Replace(CStr(fator3), ",", "."))
             arquivo.WriteLine("100")
             arquivo.WriteLine("AcDbArc")
             arquivo.WriteLine("50")
-            arquivo.WriteLine(130 - angdf * 180 / Math.PI)
+            arquivo.WriteLine(Replace(CStr(130 - angdf * 180 / Math.PI), ",", "."))
             arquivo.WriteLine("51")
-            arquivo.WriteLine(200 - angdf * 180 / Math.PI)
+            arquivo.WriteLine(Replace(CStr(200 - angdf * 180 / Math.PI), ",", "."))
 
             arquivo.WriteLine("0")
             arquivo.WriteLine("LINE")
