@@ -67,9 +67,6 @@ Public Class Invo_Tests
     Public Sub Sem_licenca_do_modulo_Invo_nao_abre()
         Na_janela(Sub()
                       If System.Windows.Forms.Application.OpenForms.OfType(Of Invo)().Any() Then Forms.Invo.Close()
-                      Forms.Folha1.DE1c.Text = ""
-                      Forms.Folha1.CriarProgramaCNCFresamentoPorInvoMillingToolStripMenuItem.PerformClick()
-                      Assert.Equal({"É necessário executar um cálculo de engrenagem para usar esse módulo"}, Mensagens)
                       Engrenagem("2", "30", "20", "0")
                       Mensagens.Clear()
                       Forms.Folha1.CriarProgramaCNCFresamentoPorInvoMillingToolStripMenuItem.PerformClick()

@@ -41,8 +41,8 @@ Public Module Programa
         Do While principal Is Nothing
             If Now > limite Then Throw New TimeoutException("Folha1 não abriu")
             Thread.Sleep(100)
-            ' With its handle made, Invoke waits for the message loop, which runs after Load.
-            principal = System.Windows.Forms.Application.OpenForms.OfType(Of Roda_Dentada.Folha1)().FirstOrDefault(Function(f) f.Visible AndAlso f.IsHandleCreated)
+            ' Folha1_Load's last step works out the licence; Load may pump messages before it.
+            If licença IsNot Nothing Then principal = System.Windows.Forms.Application.OpenForms.OfType(Of Roda_Dentada.Folha1)().FirstOrDefault()
         Loop
         principal.Invoke(Sub()
                              Titulo_ao_abrir = principal.Text
