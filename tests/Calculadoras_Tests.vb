@@ -19,16 +19,6 @@ Public Class Calculadoras_Tests
         Assert.Contains(System.Windows.Forms.Application.OpenForms.Cast(Of Form)(), Function(j) j.Visible AndAlso Calculadoras.Contains(j.GetType()))
     End Sub
 
-    ' Behind the licence check: serial as a valid licence leaves it, DEMO again afterwards.
-    Private Shared Sub Licenciado(passos As Action)
-        serial = "TESTE"
-        Try
-            passos()
-        Finally
-            serial = "DEMO"
-        End Try
-    End Sub
-
     ' The shown figure, within the rounding of the casa decimals it is shown with.
     Private Shared Sub Confere(esperado As Double, caixa As TextBox)
         Dim tolerancia = 0.6 * 10 ^ -casa

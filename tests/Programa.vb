@@ -95,4 +95,14 @@ Public Module Programa
         Outro_dialogo = Nothing
         If erro IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(erro).Throw()
     End Sub
+
+    ''' <summary>Steps behind a licence check: serial as a valid licence leaves it, DEMO again after.</summary>
+    Public Sub Licenciado(passos As Action)
+        serial = "TESTE"
+        Try
+            passos()
+        Finally
+            serial = "DEMO"
+        End Try
+    End Sub
 End Module

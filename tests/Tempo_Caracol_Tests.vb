@@ -36,16 +36,6 @@ Public Class Tempo_Caracol_Tests
         Return t
     End Function
 
-    ''' <summary>Steps behind the licence check: serial as a valid licence leaves it, DEMO again after.</summary>
-    Private Shared Sub Licenciado(passos As Action)
-        serial = "TESTE"
-        Try
-            passos()
-        Finally
-            serial = "DEMO"
-        End Try
-    End Sub
-
     ''' <summary>Study A up to its times (passes and time pressed behind the licence check).</summary>
     Private Shared Function Estudo_A_calculado() As Tempo_Caracol
         Dim t = Estudo_A()
