@@ -435,6 +435,8 @@ Partial Public Class Folha1
             FPD2 = Preferencias.TextBox2.Text
             AD1 = Preferencias.TextBox1.Text
             AD2 = Preferencias.TextBox1.Text
+            ' An internal gear 1 keeps its addendum and dedendum swapped, as ButtonR1EI left them.
+            If Internayes = 2 Then FPD = AD1 : AD1 = FPD2
             FPDc.Text = FPD
             FPD2c.Text = FPD2
             AD1c.Text = AD1

@@ -352,6 +352,7 @@ Partial Public Class Folha1
             NZ1c.Text = NZ1
             NZ2c.Text = NZ2
             Me.DivFc.Text = DivF
+            CompEngc.Text = CompEng
             ' Formatting comes after all the raw values are assigned. casa sets the number of
             ' decimal places, so 2.5 with casa = 3 becomes "2.500". TriState.False turns off digit
             ' grouping, so no thousands separators end up in the fields that CDbl later reads.

@@ -89,7 +89,7 @@ Module Recal_Sobre_pinos_2
             ARG_0 = DP1 * Math.PI / Math.Tan(Betarad)
             ANG_COT = Math.Atan(DB1 * Math.PI / ARG_0)
             SSAND_COTOPP = Dpino1 / Math.Cos(ANG_COT)
-            ACO_2a = SSo1t / DP1
+            ACO_2a = SSo1t / (Mn * Z1)
             DBANDCOT = SSAND_COTOPP / DB1
             ENVSM1 = ACO_2a + evoapf - DBANDCOT
             ENVSM = ENVSM1

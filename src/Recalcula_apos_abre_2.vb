@@ -109,8 +109,9 @@ Module Recalcula_apos_abre_2
         folha1.DP1c.Text = FormatNumber(DP1, casa, TriState.UseDefault, TriState.UseDefault, TriState.False)
         folha1.DP2c.Text = FormatNumber(DP2, casa, TriState.UseDefault, TriState.UseDefault, TriState.False)
 
-        ' This centre distance is shown only until ECReal replaces it further down.
-        Ec = (DP2 + DP1) / 2
+        ' This centre distance is shown only until ECReal replaces it further down. An internal
+        ' gear 1 (Internayes = 2) holds gear 2 inside it, so the radii subtract.
+        If Internayes = 2 Then Ec = (DP1 - DP2) / 2 Else Ec = (DP2 + DP1) / 2
         folha1.ECc.Text = FormatNumber(Ec, casa, TriState.UseDefault, TriState.UseDefault, TriState.False)
 
         DPdeslo1 = DP1 + (2 * X1 * Mn)

@@ -107,9 +107,11 @@ Public Class Folha1_arquivos_Tests
                           File.Copy(nome, modelo) ' laid in roda\Modelos as a model
 
                           Folha1_calculo_Tests.Calcula_par("30", "20")
+                          Folha1_calculo_Tests.Digita(.CompEngc, "30")
                           Escolhe_arquivo(.OpenFileDialog1, modelo)
                           .AbrirModeloToolStripMenuItem.PerformClick()
                           Assert.Equal("Interna", .ButtonR1EI.Text)
+                          Assert.Equal("20", .CompEngc.Text) ' the model's face width
                           Assert.Equal({124.668, 120, 116, 115.33, 44}, { .DE1c, .DP1c, .DI1c, .MM1c, .DE2c}.Select(Function(c) CDbl(c.Text)))
                           Assert.True(File.Exists(nome & ".DXF"))
                       End With

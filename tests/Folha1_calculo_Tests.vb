@@ -64,8 +64,13 @@ Public Class Folha1_calculo_Tests
 
     ' Internal gear 1 (z = 60) with external gear 2 (z = 20): the Interna button swaps the factors,
     ' so the "outside" diameter is the internal wheel's root d + 2·1,167·m = 124,668 and the
-    ' "inside" one its tip d - 2·m = 116. Between pins of the program's dp = 3,3762: space width
-    ' e = π·m/2, inv αM = e/d + inv α - dp/db = 0,011144 -> αM = 18,21°, M = db/cos αM - dp = 115,329.
+    ' "inside" one its tip d - 2·m = 116; centre distance (120 - 40)/2 = 40. Between pins of the
+    ' program's dp = 3,3762: space width e = π·m/2, inv αM = e/d + inv α - dp/db = 0,011144
+    ' -> αM = 18,21°, M = db/cos αM - dp = 115,329.
+    ' Helical, z = 71/24, β = 15°: d = 147,009, αt = 20,647°, db = 137,567, base helix 14,076°;
+    ' inv αM = e/(m·z) + inv αt - dp/(cos βb·db) with dp = 3,3681 -> M = cos(90°/71)·db/cos αM - dp = 142,350.
+    ' Then module 3, z = 60/21, β = 0: the factors reset from the preferences stay swapped for the
+    ' internal gear: 180 + 2·1,167·3 = 187,002 and 180 - 2·3 = 174; centre distance (180 - 63)/2 = 58,5.
     <Fact>
     Public Sub Calcular_par_interno()
         Na_janela(Sub()
@@ -73,11 +78,17 @@ Public Class Folha1_calculo_Tests
                       With Forms.Folha1
                           Assert.Equal("Interna", .ButtonR1EI.Text)
                           Assert.EndsWith("Interna x Externa", .titulo.Text)
-                          Assert.Equal({"124,668", "120,000", "116,000", "112,763", "3,376", "115,329"},
-                                       { .DE1c.Text, .DP1c.Text, .DI1c.Text, .DB1c.Text, .Dpino1c.Text, .MM1c.Text})
+                          Assert.Equal({"124,668", "120,000", "116,000", "112,763", "3,376", "115,329", "40,000"},
+                                       { .DE1c.Text, .DP1c.Text, .DI1c.Text, .DB1c.Text, .Dpino1c.Text, .MM1c.Text, .ECc.Text})
                           Assert.False(.W1c.Visible)
                           Assert.False(.NZ1c.Visible)
                           Assert.Equal("44,000", .DE2c.Text)
+                          Digita(.Z1c, "71") : Digita(.Z2c, "24") : Digita(.Betac, "15")
+                          .Calcular.PerformClick()
+                          Assert.Equal({"3,368", "142,350"}, { .Dpino1c.Text, .MM1c.Text})
+                          Digita(.MNc, "3") : Digita(.Z1c, "60") : Digita(.Z2c, "21") : Digita(.Betac, "0")
+                          .Calcular.PerformClick()
+                          Assert.Equal({"187,002", "174,000", "58,500"}, { .DE1c.Text, .DI1c.Text, .ECc.Text})
                       End With
                   End Sub)
     End Sub
