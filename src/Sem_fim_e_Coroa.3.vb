@@ -219,12 +219,12 @@ Partial Public Class Sem_fim_e_Coroa
             ZCOROAc.Text = Zc_sf
             BETACOROAc.Text = BetaDESF_sf
             Mnc.Text = Mn_sf
-            ' reserva2 = 1 is the stored state of RadioButton1. Any other value leaves it
-            ' unchecked.
+            ' reserva2 = 1 is the stored state of RadioButton1. Any other value ticks
+            ' RadioButton2.
             If reserva2 = 1 Then
                 RadioButton1.Checked = True
             Else
-                RadioButton1.Checked = False
+                RadioButton2.Checked = True
             End If
             PASSOSFNC.Text = Passo_nf
             AXAP2c.Text = AXAP2

@@ -639,21 +639,21 @@ Partial Public Class Tempo_Caracol
 
     Private Sub SalvarEstudoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalvarEstudoToolStripMenuItem.Click
         ' "Tempo_Corte" stands for a study not yet tied to a file. In that case the user is asked
-        ' for a path; any other name goes to Gravar_arquivo_sf.
-        If nomesf = "Tempo_Corte" Then
+        ' for a path; any other name is written to the path held from its previous save.
+        If nomeTempo = "Tempo_Corte" Then
             If SaveFileDialog4.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim Caminho_arquivo As String = SaveFileDialog4.FileName
 
                 ' The folder part keeps its trailing backslash. The name part keeps its extension.
                 caminhoTempo = Achacaminho(Caminho_arquivo)
                 nomeTempo = Achanome(Caminho_arquivo)
-                Me.Text = "Roda dentada - " + nomesf
+                Me.Text = "Roda dentada - " + nomeTempo
                 Gravar_arquivo_Tempo_1()
             End If
 
         Else
 
-            Grava_arquivo_semfim.Gravar_arquivo_sf()
+            Gravar_arquivo_Tempo_1()
 
         End If
     End Sub
@@ -771,5 +771,11 @@ Partial Public Class Tempo_Caracol
         Dim mDialogo As New PrintDialog()
         mDialogo.Document = PrintDocument4 'coloca como documento de impressão do form
         mDialogo.ShowDialog()
+    End Sub
+
+    Private Sub SairToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SairToolStripMenuItem.Click
+        Me.Close()
+        Me.Visible = False
+
     End Sub
 End Class

@@ -167,7 +167,21 @@ Public Class Sem_fim_e_Coroa_Tests
                          For Each caixa In Caixas(f).Where(Function(t) t.Name <> "log")
                              Assert.Equal(caixa.Name & " = " & antes(caixa.Name), caixa.Name & " = " & caixa.Text)
                          Next
-                         File.Delete(arquivo)
+                         ' The pair saved as Frontal, opened after the Normal file, ticks Frontal again.
+                         Dim frontal = caminhosf & "teste_sf_frontal.sfcrdt"
+                         f.RadioButton2.Checked = True
+                         f.Button1.PerformClick()
+                         Dim externo = f.DECOc.Text
+                         Escolher(frontal)
+                         f.SalvarComoToolStripMenuItem.PerformClick()
+                         Escolher(arquivo)
+                         f.AbrirToolStripMenuItem.PerformClick()
+                         Escolher(frontal)
+                         f.AbrirToolStripMenuItem.PerformClick()
+                         Assert.True(f.RadioButton2.Checked)
+                         f.Button1.PerformClick()
+                         Assert.Equal(externo, f.DECOc.Text)
+                         File.Delete(arquivo) : File.Delete(frontal)
                      End Sub)
     End Sub
 

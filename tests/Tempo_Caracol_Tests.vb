@@ -220,6 +220,14 @@ Public Class Tempo_Caracol_Tests
                           t.SalvarEstudoComoToolStripMenuItem.PerformClick()
                           Assert.Equal(File.ReadAllLines(primeiro).Skip(4), File.ReadAllLines(segundo).Skip(4))
                           Assert.Equal("Roda dentada - " & nomeTempo, t.Text)
+                          ' The top-level Arquivo item saves the named study again, never the worm's file.
+                          Dim semfim = caminhosf & nomesf
+                          File.Delete(semfim) : File.Delete(segundo)
+                          t.SalvarEstudoToolStripMenuItem.PerformClick()
+                          Assert.True(File.Exists(segundo))
+                          Assert.False(File.Exists(semfim))
+                          t.SairToolStripMenuItem.PerformClick()
+                          Assert.True(t.IsDisposed)
                       Finally
                           caminhoTempo = Nothing
                           nomeTempo = "Tempo_Corte"
