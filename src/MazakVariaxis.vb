@@ -14,12 +14,12 @@ Module MazakVariaxis
         ' the Try.
         If Invo.RadioButton1.Checked = True Then 'diametro de base em relação ao ângulo de pressão
             If Invo.Dlimusic.Text < DB1 Then
-                Invo.Dlimusic.Text = FormatNumber(DB1, casa)
+                Invo.Dlimusic.Text = FormatNumber(DB1 + 0.013, casa, , , TriState.False)
                 MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
             End If
         Else
             If Invo.Dlimusic.Text < DB2 Then
-                Invo.Dlimusic.Text = FormatNumber(DB2, casa)
+                Invo.Dlimusic.Text = FormatNumber(DB2 + 0.013, casa, , , TriState.False)
                 MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
             End If
         End If

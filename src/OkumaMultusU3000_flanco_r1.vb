@@ -68,15 +68,15 @@ Module OkumaMultusU3000_flanco_r1
 
         If Invo.RadioButton1.Checked = True Then
             ' The machining diameter may not go below the base diameter of gear 1 or gear 2,
-            ' chosen by RadioButton1. A smaller entry is replaced with that base diameter,
-            ' formatted to casa decimals.
+            ' chosen by RadioButton1. A smaller entry is replaced with that base diameter plus
+            ' 0.013, so that its rounding to casa decimals stays above it.
             If Invo.Dlimusic.Text < DB1 Then
-                Invo.Dlimusic.Text = FormatNumber(DB1, casa)
+                Invo.Dlimusic.Text = FormatNumber(DB1 + 0.013, casa, , , TriState.False)
                 MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
             End If
         Else
             If Invo.Dlimusic.Text < DB2 Then
-                Invo.Dlimusic.Text = FormatNumber(DB2, casa)
+                Invo.Dlimusic.Text = FormatNumber(DB2 + 0.013, casa, , , TriState.False)
                 MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
             End If
         End If

@@ -63,12 +63,12 @@ Module OkumaMultusU3000_r1
 
         MsgBox("Usando Okuma Multus U3000 P300s Radial")
 
-        ' The involute starts at the base circle, so the machining diameter is raised to the base
-        ' diameter of the selected gear (DB1 or DB2) and the user is told.
+        ' The involute starts at the base circle, so the machining diameter is raised just above
+        ' the base diameter of the selected gear (DB1 or DB2) and the user is told.
         If Invo.RadioButton1.Checked = True Then
-            If CDbl(Invo.Dlimusic.Text) < DB1 Then Invo.Dlimusic.Text = FormatNumber(DB1, casa) : MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
+            If CDbl(Invo.Dlimusic.Text) < DB1 Then Invo.Dlimusic.Text = FormatNumber(DB1 + 0.013, casa, , , TriState.False) : MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
         Else
-            If CDbl(Invo.Dlimusic.Text) < DB2 Then Invo.Dlimusic.Text = FormatNumber(DB2, casa) : MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
+            If CDbl(Invo.Dlimusic.Text) < DB2 Then Invo.Dlimusic.Text = FormatNumber(DB2 + 0.013, casa, , , TriState.False) : MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
         End If
         ' DivFU is the number of radial steps. It is the upper bound of the radial loop and the
         ' index that holds the central slot angle in AngAtual.

@@ -309,7 +309,9 @@ Public Class Invo_Tests
                   End Sub)
     End Sub
 
-    ' Gear A: DB1 = 56.382, so a limit of 50 is raised to the base diameter before any point.
+    ' m 3, z 24/40, 15° helix: DB1 = 74.540·cos 20.647° = 69.7523, shown rounded down as 69.752.
+    ' A limit of 60 is raised above the base diameter, to 69.7523 + 0.013 = 69.765, before any
+    ' point, so that every point of the flank has a real angle.
     <Theory>
     <InlineData("Variaxis")>
     <InlineData("i300")>
@@ -317,12 +319,15 @@ Public Class Invo_Tests
     <InlineData("Okuma longitudinal")>
     Public Sub Diametro_limite_sobe_ao_diametro_de_base(nome As String)
         Na_janela(Sub()
-                      Atras_da_licenca("2", "30", "20", "0")
+                      Atras_da_licenca("3", "24", "40", "15")
                       Maquina(nome)
-                      Forms.Invo.Dlimusic.Text = "50"
+                      Forms.Invo.Dlimusic.Text = "60"
+                      Forms.LOGform.Lista_de_pontos.Text = ""
                       Forms.Invo.Criar_CNC.PerformClick()
-                      Assert.Equal("56,382", Forms.Invo.Dlimusic.Text)
+                      Assert.Equal("69,765", Forms.Invo.Dlimusic.Text)
                       Assert.Contains("diâmetro de usinagem não pode ser menor que o diâmetro de base", Mensagens)
+                      Assert.Contains("G1", Programa_CNC())
+                      Assert.DoesNotContain("NaN", Programa_CNC())
                   End Sub)
     End Sub
 
