@@ -74,7 +74,7 @@ Module Chanfro_cab_r1
         SNK1 = (DE1 * Math.Cos(Betarad)) * (divch1sr1 + dFerch1srz1 - alfatrad1)
 
         ' The second wheel is calculated only when it has teeth. Otherwise Diainich2 and chang2
-        ' keep their earlier values and are still written out below.
+        ' are set to zero before being written out below.
         If Z2 > 0 Then
             'Chanfro à cabeça roda2
 
@@ -133,6 +133,9 @@ Module Chanfro_cab_r1
 
             SNK2 = (DE2 * Math.Cos(Betarad)) * (divch2sr1 + dFerch2srz2 - alfatrad2)
 
+        Else
+            Diainich2 = 0
+            chang2 = 0
         End If
 
         '===========END OF CHAMFER CABEÇA RODA 2============================================================================
