@@ -52,11 +52,11 @@ Public Class Desbaste_Elipse
         Call Redesenha_elipse_r1.redesenha_elipse_1()
     End Sub
     ''' <summary>
-    ''' Only a delta of exactly 120 zooms in; every other delta, including larger positive ones,
+    ''' Any positive delta zooms in one step; every other delta
     ''' zooms out one step. The scale never drops below 1.
     ''' </summary>
     Private Sub PictureBox1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseWheel
-        If (e.Delta = 120) Then
+        If (e.Delta > 0) Then
             escform += 1
             escformc.Text = escform
         Else
