@@ -220,6 +220,8 @@ Module Desenha_perfil_roda1_1
                     ' angle. For example, an angle of 0.1 rad with DI1 = 80 gives x = 3.99 and y =
                     ' 39.80.
                     alfakw = Math.Atan(x1(i) / y1(i))
+                    Dim xflanco As Double = x1(i)
+                    Dim yflanco As Double = y1(i)
                     ' x1(DivF) and y1(DivF) are reused to hold the root point, which is safe only
                     ' because the loop exits right after.
                     x1(DivF) = (DI1 / 2 * (Math.Sin(alfakw)))
@@ -239,11 +241,11 @@ Module Desenha_perfil_roda1_1
                         writer2.WriteLine("8")
                         writer2.WriteLine("0")
                         writer2.WriteLine("10")
-                        Folha1.virg.Text = y1(i)
+                        Folha1.virg.Text = yflanco
                         strx2 = Replace(Folha1.virg.Text, ",", ".")
                         writer2.WriteLine(strx2)
                         writer2.WriteLine("20")
-                        Folha1.virg.Text = x1(i)
+                        Folha1.virg.Text = xflanco
                         stry2 = Replace(Folha1.virg.Text, ",", ".")
                         writer2.WriteLine(stry2)
                         writer2.WriteLine("11")
@@ -270,11 +272,11 @@ Module Desenha_perfil_roda1_1
                         writer2.WriteLine("8")
                         writer2.WriteLine("0")
                         writer2.WriteLine("10")
-                        Folha1.virg.Text = 1 * y1(i)
+                        Folha1.virg.Text = 1 * yflanco
                         strx2 = Replace(Folha1.virg.Text, ",", ".")
                         writer2.WriteLine(strx2)
                         writer2.WriteLine("20")
-                        Folha1.virg.Text = -1 * x1(i)
+                        Folha1.virg.Text = -1 * xflanco
                         stry2 = Replace(Folha1.virg.Text, ",", ".")
                         writer2.WriteLine(stry2)
                         writer2.WriteLine("11")
@@ -293,8 +295,8 @@ Module Desenha_perfil_roda1_1
                         ' Each rotated end point needs its own Gira_pontos_1 call. The start is
                         ' written before the end point is loaded.
                         angrot = (360 / Z1)
-                        x1a0 = x1(i)
-                        y1a0 = y1(i)
+                        x1a0 = xflanco
+                        y1a0 = yflanco
 
                         Call Gira_pontos_1()
                         writer2.WriteLine("0")
