@@ -29,6 +29,11 @@ Public Class ER_M_pelo_W
             Exit Sub
         End If
 
+        If Not IsNumeric(TextBox2.Text) Then
+            MsgBox("Ângulo de pressão inválido.")
+            Exit Sub
+        End If
+
         Dim AP As Double = CType(TextBox2.Text, String)      'Ângulo de pressão
 
         Dim n2 As Single
@@ -103,6 +108,16 @@ Public Class ER_M_pelo_W
 
             ' Conversion from text to Double throws InvalidCastException if the text is not a
             ' number, for example a lone separator.
+            If Not IsNumeric(TextBox2.Text) Then
+                MsgBox("Ângulo de pressão inválido.")
+                Exit Sub
+            End If
+
+            If Not IsNumeric(TextBox6.Text) Or Not IsNumeric(TextBox7.Text) Then
+                MsgBox("Medida sobre dentes inválida.")
+                Exit Sub
+            End If
+
             Dim MS1 As Double = CType(TextBox6.Text, String)
             Dim MS2 As Double = CType(TextBox7.Text, String)
 
