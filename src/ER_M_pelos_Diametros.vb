@@ -30,9 +30,11 @@ Public Class ER_M_pelos_Diametros
                 MsgBox("Diâmetro Externo faltando")
             ElseIf TextBox3.Text = "" Then
                 MsgBox("Diâmetro Interno faltando")
+            ElseIf Not IsNumeric(TextBox1.Text) Or Not IsNumeric(TextBox2.Text) Or Not IsNumeric(TextBox3.Text) Then
+                MsgBox("Valor inválido")
             Else
                 ' The text is converted implicitly using the current culture. Text that is not a
-                ' number, such as a lone separator, raises InvalidCastException here.
+                ' number, such as a lone separator, is rejected above.
                 NumerodeDentes = TextBox1.Text
                 DiametroExterno = TextBox2.Text
                 DiametroInterno = TextBox3.Text
@@ -80,6 +82,8 @@ Public Class ER_M_pelos_Diametros
                 MsgBox("Diâmetro Interno faltando")
             ElseIf TextBox4.Text = "" Then
                 MsgBox("Ângulo de Hélice faltando")
+            ElseIf Not IsNumeric(TextBox1.Text) Or Not IsNumeric(TextBox2.Text) Or Not IsNumeric(TextBox3.Text) Or Not IsNumeric(TextBox4.Text) Then
+                MsgBox("Valor inválido")
             Else
                 NumerodeDentes = TextBox1.Text
                 DiametroExterno = TextBox2.Text
