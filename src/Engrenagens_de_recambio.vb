@@ -90,7 +90,7 @@ Public Class Engrenagens_de_recambio
         Dim cont As Integer = 1
 
         Dim erro As Double
-        erro = 0.00001
+        erro = precdivc.Text
 
         Dim resultadosfinais As String = ""
 
@@ -138,6 +138,7 @@ Public Class Engrenagens_de_recambio
                             ' The whole accumulated text is put back in the box on every match, so
                             ' the list grows while the search runs.
                             TextBoxDIV1.Text = resultados
+                            resultadosfinais = ""
                             If cont > numresultados Then
                                 ' GoTo is the only way out of all four loops at once. Without it,
                                 ' the search keeps going after the limit.
@@ -246,6 +247,7 @@ ultimo:
                             resultados = resultados & "Erro relação = " & FormatNumber(d, 8) & vbNewLine
 
                             TextBoxdif2.Text = resultados
+                            resultadosfinais = ""
                             If cont > numresultados Then
                                 GoTo ultimo
                             End If

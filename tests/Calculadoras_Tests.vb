@@ -170,6 +170,8 @@ Public Class Calculadoras_Tests
 
     ' Division: 12 · 1/30 = 0,4; first set 22/23 · 23/55 = 22/55 = 0,4.
     ' Differential: 4 sin 20°/(2 · 1) = 0,68404029; first set 22/27 · 68/81, z3/z4 off by 0,0000022.
+    ' Division to a precision of 0,01, 3 results: 22/23 needs z3/z4 = 0,41818; 39/92, 38/92 and 38/91
+    ' (off by 0,00059940), the last two found one after the other, each under its own header.
     <Fact>
     Public Sub Engrenagens_de_recambio_da_divisao_e_diferencial()
         Na_janela(Sub()
@@ -183,6 +185,10 @@ Public Class Calculadoras_Tests
                       j.Button2.PerformClick()
                       Assert.Equal("0,68404029", j.Reldifc.Text)
                       Assert.Contains("z1 = 22 z2 = 27 z3 = 68 z4 = 81" & vbNewLine & "Erro relação = 0,00000218", j.TextBoxdif2.Text)
+                      Digita({j.precdivc, j.Numresulc}, "0,01", "3")
+                      j.Button1.PerformClick()
+                      Assert.EndsWith("z1 = 22 z2 = 23 z3 = 38 z4 = 91" & vbNewLine & "Erro relação = 0,00059940" & vbNewLine, j.TextBoxDIV1.Text)
+                      Assert.Equal(3, Split(j.TextBoxDIV1.Text, "relação z1/z2").Length - 1)
                       Assert.Empty(Mensagens)
                   End Sub)
     End Sub
