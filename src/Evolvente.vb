@@ -18,6 +18,7 @@ Public Class Evolvente
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If Not IsNumeric(AngTextBox1.Text) Then Exit Sub
         alfacalc = AngTextBox1.Text
         ' Degrees to radians before Math.Tan. Example: 20° gives 0.349066 rad, tan is 0.363970, so
         ' the involute is 0.014904.
