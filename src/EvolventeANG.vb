@@ -12,7 +12,7 @@ Public Class EvolventeANG
         If ANGTextBox2.Text = "" Then
             angr = 0
         Else
-            angr = ANGTextBox2.Text
+            If Not Double.TryParse(ANGTextBox2.Text, angr) Then angr = 0
         End If
         ' An empty field becomes 0, so it gets the range message. 90 is excluded because the
         ' tangent diverges there.
