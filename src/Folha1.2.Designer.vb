@@ -524,7 +524,7 @@ Partial Class Folha1
         Me.W2c.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.W2c.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.W2c.ForeColor = System.Drawing.Color.Blue
-        Me.HelpProvider1.SetHelpKeyword(Me.W2c, "Valor em mm. Medida sobre o número de dentes indicado. Serve para o controle dimen" & _
+        Me.HelpProvider1.SetHelpString(Me.W2c, "Valor em mm. Medida sobre o número de dentes indicado. Serve para o controle dimen" & _
         "sional da engrenagem.")
         Me.W2c.Location = New System.Drawing.Point(345, 535)
         Me.W2c.Name = "W2c"
