@@ -22,6 +22,7 @@ Partial Module Definicoes
     Public caminhoinvo As String
     Public caminhosf As String
     Public caminhomodelo As String
+    Public caminhoajuda As String
     Public nomearq As String = "roda"
     Public nomeinvo As String = "Fresamento"
     Public nomesf As String = "Semfim"

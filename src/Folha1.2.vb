@@ -23,6 +23,8 @@ Partial Public Class Folha1
 
         ' The last argument turns off digit grouping, so the text can be read back as a number.
         ' With casa = 3, 1234.5 becomes "1234.500" instead of "1,234.500".
+        Dim eraprimecalc As Boolean = (primecalc = 1)
+        primecalc = 0
         MNc.Text = FormatNumber(MNc.Text, casa, , , TriState.False)
         Z1c.Text = FormatNumber(Z1c.Text, casa, , , TriState.False)
         Z2c.Text = FormatNumber(Z2c.Text, casa, , , TriState.False)
@@ -32,6 +34,7 @@ Partial Public Class Folha1
         X1c.Text = FormatNumber(X1c.Text, casa, , , TriState.False)
         X2c.Text = FormatNumber(X2c.Text, casa, , , TriState.False)
         CompEngc.Text = FormatNumber(CompEngc.Text, casa, , , TriState.False)
+        If eraprimecalc Then primecalc = 1
         AD1 = AD1c.Text
         AD2 = AD2c.Text
         FPD = FPDc.Text
@@ -217,10 +220,6 @@ Partial Public Class Folha1
     End Sub
 
     Private Sub AbrirToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AbrirToolStripMenuItem.Click
-        ' Cleared first so that filling the text boxes below does not fire the TextChanged
-        ' handlers' recalculation path, which would reset the loaded addendum and dedendum factors
-        ' to the preference values. It is set back to 1 at the end.
-        primecalc = 0
         Dim st As String
         OpenFileDialog1.InitialDirectory = caminho
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -232,6 +231,10 @@ Partial Public Class Folha1
             ' A module above 100 is treated as a file written with a comma as the decimal
             ' separator.
             If Mn > 100 Then MsgBox("Arquivo da versão 2.0.0.25 ou inferior. Favor mudar o Windows para trabalhar para ponto como divisor decimal. Acesse painel de controle, opções regionais, setagens adicionais.") : Exit Sub
+            ' Cleared here so that filling the text boxes below does not fire the TextChanged
+            ' handlers' recalculation path, which would reset the loaded addendum and dedendum factors
+            ' to the preference values. It is set back to 1 at the end.
+            primecalc = 0
             MNc.Text = Mn
             Z1c.Text = Z1
             Z2c.Text = Z2
@@ -387,6 +390,7 @@ Partial Public Class Folha1
 
 
         e.Graphics.DrawString(printdoc, printFont, Brushes.Black, 100, 100)
+        printFont.Dispose()
 
         ' On the last page the counters are reset for the next print. Every page after the first
         ' prints printdoc2.
@@ -494,7 +498,7 @@ Partial Public Class Folha1
     End Sub
 
     Private Sub AjudaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AjudaToolStripMenuItem1.Click
-        System.Diagnostics.Process.Start(caminho & "\ajuda\Manual_do_usuario_v1.pdf")
+        System.Diagnostics.Process.Start(caminhoajuda & "Manual_do_usuario_v1.pdf")
     End Sub
 
 End Class

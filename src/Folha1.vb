@@ -28,6 +28,7 @@ Partial Public Class Folha1
         caminhomodelo = mydatafilep & "\roda\Modelos\"
         caminhoinvo = mydatafilep & "\roda\"
         caminhosf = mydatafilep & "\roda\"
+        caminhoajuda = caminho & "\ajuda\"
 
         SaveFileDialog1.FileName = caminho & "roda.rdt"
         SaveFileDialog1.InitialDirectory = caminho

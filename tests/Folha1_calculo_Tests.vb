@@ -210,6 +210,21 @@ Public Class Folha1_calculo_Tests
                   End Sub)
     End Sub
 
+    ' A module typed as 2,5 resets the factors to the preferences; the addendum typed after it, 1,1,
+    ' stays when Calcular rounds the module's text to 2,500: da1 = 2,5·30 + 2·1,1·2,5 = 80,5.
+    <Fact>
+    Public Sub Calcular_guarda_o_fator_digitado_depois_do_modulo()
+        Na_janela(Sub()
+                      Calcula_par("30", "20")
+                      With Forms.Folha1
+                          Digita(.MNc, "2,5")
+                          Digita(.AD1c, "1,1")
+                          .Calcular.PerformClick()
+                          Assert.Equal({"2,500", "80,500"}, { .MNc.Text, .DE1c.Text})
+                      End With
+                  End Sub)
+    End Sub
+
     ' Contact ratio εα = (√(ra1² - rb1²) + √(ra2² - rb2²) - a·sin αw)/(π·m·cos α), π·m·cos α = 5,9043:
     '   Sem chanfro, tip circles 32 and 22: (15,142 + 11,436 - 17,101)/5,9043 = 1,605;
     '   with the tip chamfer contact ends at its starts 63,865 and 43,825: (14,999 + 11,267 - 17,101)/5,9043 = 1,552;
