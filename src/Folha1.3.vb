@@ -651,6 +651,7 @@ Partial Public Class Folha1
         Button5.Visible = True 'avisa que desenho não corresponde aos valores
         SSe1c.ForeColor = Color.Red 'avisa que desenho não corresponde aos valores
         Recalcular.Visible = False 'avisa que desenho não corresponde aos valores
+        If Not IsNumeric(DE1c.Text) Then Exit Sub
         ' Digit grouping is turned off (TriState.False), so the formatted value has no thousands
         ' separators.
         DE1g = FormatNumber(DE1c.Text, casa, TriState.UseDefault, TriState.UseDefault, TriState.False) 'Diametro externo para cálculo
@@ -703,6 +704,7 @@ Partial Public Class Folha1
         ligainvalida = 0 'Variavel usada  para evitar updade duplo dos dados quando calculo acaba
         Button5.ForeColor = Color.Red 'avisa que desenho não corresponde aos valores
         Button5.Visible = True 'avisa que desenho não corresponde aos valores
+        If Not IsNumeric(DI1c.Text) Then Exit Sub
         DI1g = FormatNumber(DI1c.Text, casa, TriState.UseDefault, TriState.UseDefault, TriState.False) 'Diametro interno para cálculo
         Dim FP As Double 'fator pé do dente
         ' For example, with DPdeslo1 = 48, DI1g = 43 and Mn = 2, FP = (48 - 43) / 2 / 2 = 1.25. A

@@ -191,6 +191,7 @@ Public Class Folha1_calculo_Tests
                       With Forms.Folha1
                           .Ajustar.PerformClick()
                           Assert.False(.DE1c.ReadOnly)
+                          .DE1c.Text = ""
                           .DE1c.Text = "64,5"
                           Assert.Equal("1,125", .AD1c.Text)
                           .DI1c.Text = "55"
