@@ -31,8 +31,9 @@ Partial Public Class Folha1
         Button5.Visible = True
         SSe2c.ForeColor = Color.Red
         Recalcular.Visible = False
-        ' The text must convert to a number here. DE2g receives it rounded to casa decimals
-        ' without digit grouping, so al below uses the rounded diameter.
+        ' Text that does not convert to a number is left until it does. DE2g receives it rounded to
+        ' casa decimals without digit grouping, so al below uses the rounded diameter.
+        If Not IsNumeric(DE2c.Text) Then Exit Sub
         DE2g = FormatNumber(DE2c.Text, casa, TriState.UseDefault, TriState.UseDefault, TriState.False)
         Diainich2c.ForeColor = Color.Red
         ' al = (DE2g - DPdeslo2) / 2 / Mn. For example, DE2g 104, DPdeslo2 100 and Mn 2 give 4 / 2
@@ -82,8 +83,9 @@ Partial Public Class Folha1
         ligainvalida = 0
         Button5.ForeColor = Color.Red
         Button5.Visible = True
-        ' The text must convert to a number. DI2g receives the value rounded to casa decimals, as
-        ' DE2g does.
+        ' Text that does not convert to a number is left until it does. DI2g receives the value
+        ' rounded to casa decimals, as DE2g does.
+        If Not IsNumeric(DI2c.Text) Then Exit Sub
         DI2g = FormatNumber(DI2c.Text, casa, TriState.UseDefault, TriState.UseDefault, TriState.False)
         Dim al As Double
         ' al = (DPdeslo2 - DI2g) / 2 / Mn. For example, DPdeslo2 100, DI2g 95 and Mn 2 give 5 / 2
