@@ -119,8 +119,9 @@ Partial Public Class Folha1
     End Sub
 
     Private Sub Dpino2c_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Dpino2c.MouseMove
-        ' The picture here depends only on the parity of Z1, whatever Internayes holds.
-        If Z1 / 2 = Int(Z1 / 2) Then PictureBox3.Visible = True Else PictureBox8.Visible = True
+        ' The picture here depends only on the parity of Z2: gear 2 is external whatever Internayes
+        ' holds.
+        If Z2 / 2 = Int(Z2 / 2) Then PictureBox3.Visible = True Else PictureBox8.Visible = True
     End Sub
 
     Private Sub Dpino2c_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dpino2c.MouseLeave
@@ -132,7 +133,7 @@ Partial Public Class Folha1
     End Sub
 
     Private Sub MM2c_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MM2c.MouseMove
-        If Z1 / 2 = Int(Z1 / 2) Then PictureBox3.Visible = True Else PictureBox8.Visible = True
+        If Z2 / 2 = Int(Z2 / 2) Then PictureBox3.Visible = True Else PictureBox8.Visible = True
 
     End Sub
 
@@ -197,8 +198,8 @@ Partial Public Class Folha1
     End Sub
 
     ''' <summary>
-    ''' A salvofinal of 0 means the data has not been saved. Every branch ends with End, which stops
-    ''' the application at once, so no form closing events run.
+    ''' A salvofinal of 0 means the data has not been saved. Every branch except a cancelled save
+    ''' dialog ends with End, which stops the application at once, so no form closing events run.
     ''' </summary>
     Private Sub Sair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sair.Click
         If salvofinal = 0 Then
@@ -218,7 +219,7 @@ Partial Public Class Folha1
             ' The chosen file name is split into caminho and nomearq before Gravar_arquivo runs,
             ' because the save uses those globals rather than the full name.
             If response = MsgBoxResult.Yes Then
-                SaveFileDialog1.ShowDialog()
+                If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
                 Dim nomecompletoarquivo As String
 
                 nomecompletoarquivo = SaveFileDialog1.FileName
@@ -251,7 +252,7 @@ Partial Public Class Folha1
             If Not nomearqtxt = "roda" Then
                 Gravar_arquivo_Texto_1()
             Else
-                SaveFileDialog2.ShowDialog()
+                If SaveFileDialog2.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
                 Dim nomecompletoarquivotxt As String
                 nomecompletoarquivotxt = SaveFileDialog2.FileName
                 caminho = Achacaminho(nomecompletoarquivotxt)
