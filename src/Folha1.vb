@@ -51,9 +51,8 @@ Partial Public Class Folha1
 
         End Using
         nomearq = nomearq + Now.ToString("_dd_MM_yyyy_HH_mm_ss") & ".rdt"
-        ' Built from nomearq after the line above, so the image name carries the .rdt name and two
-        ' timestamps.
-        nomeimage = nomearq + Now.ToString("_dd_MM_yyyy_HH_mm_ss") & ".jpg"
+        ' Built from its own base name, like the data and text file names.
+        nomeimage = nomeimage + Now.ToString("_dd_MM_yyyy_HH_mm_ss") & ".jpg"
         nomearqtxt = nomearqtxt + Now.ToString("_dd_MM_yyyy_HH_mm_ss") & ".txt"
 
 
