@@ -7,20 +7,13 @@ Module GROB
     Public Sub Grob_siemens840D()
         MsgBox("Usando GROB")
 
-        ' The machining limit must not fall below the base diameter of the chosen gear,
-        ' because a ratio of base diameter to DiamLim above 1 makes Math.Acos return NaN. Text
-        ' is converted to Double for the comparison, so empty or non-numeric text raises
-        ' InvalidCastException before anything is written.
-        If Invo.RadioButton1.Checked = True Then
-            If Invo.Dlimusic.Text < DB1 Then
-                Invo.Dlimusic.Text = FormatNumber(DB1, casa)
-                MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
-            End If
-        Else
-            If Invo.Dlimusic.Text < DB2 Then
-                Invo.Dlimusic.Text = FormatNumber(DB2, casa)
-                MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
-            End If
+        ' The machining limit must not fall below DB1, the base diameter that every calculation
+        ' below uses whichever gear is chosen, because a ratio of base diameter to DiamLim above
+        ' 1 makes Math.Acos return NaN. Text is converted to Double for the comparison, so empty
+        ' or non-numeric text raises InvalidCastException before anything is written.
+        If Invo.Dlimusic.Text < DB1 Then
+            Invo.Dlimusic.Text = FormatNumber(DB1, casa)
+            MsgBox("diâmetro de usinagem não pode ser menor que o diâmetro de base")
         End If
 
         DivFU = Invo.Ndivusic.Text
@@ -439,7 +432,7 @@ Module GROB
                 Flanco1 = Flanco1 & "G0 " & EixoABS & FormatNumber(0, 3) & System.Environment.NewLine
                 Flanco1 = Flanco1 & "G0 Z" & FormatNumber(YR, 3) & System.Environment.NewLine
                 Flanco1 = Flanco1 & "G0 Y" & FormatNumber(-YL2, 3) & " X" & FormatNumber(ZIN, 3) & " Z" & FormatNumber(ZOUT2, 3) & System.Environment.NewLine
-                Flanco1 = Flanco1 & "G1 Y" & FormatNumber(-(CDbl(textox) + RaioFerr), 3) & " X" & FormatNumber(textoy, 3) & EixoNome & FormatNumber(DBEXTR1(0), 3) & PARENT & System.Environment.NewLine
+                Flanco1 = Flanco1 & "; Inicio corte evolvente Flanco 1" & System.Environment.NewLine
                 Flanco1 = Flanco1 & "G1 Y" & FormatNumber(-(CDbl(textox) + RaioFerr), 3) & " X" & FormatNumber(textoy, 3) & EixoNome & FormatNumber((PhiB - INV - ALFAS) * 180 / Math.PI, 3) & PARENT & System.Environment.NewLine
                 DISTUS01 = DBEXTR1(0)
                 DBEXTR2(0) = (Math.PI - (PhiB - INV - ALFAS)) * 180 / Math.PI
@@ -447,7 +440,7 @@ Module GROB
                 Flanco2 = Flanco2 & "G0 " & EixoABS & FormatNumber(0, 3) & System.Environment.NewLine
                 Flanco2 = Flanco2 & "G0 Z" & FormatNumber(YR4, 3) & System.Environment.NewLine
                 Flanco2 = Flanco2 & "G0 Y" & FormatNumber(-colX6, 3) & " X" & FormatNumber(colX7, 3) & " Z" & FormatNumber(ZOUT2, 3) & System.Environment.NewLine
-                Flanco2 = Flanco2 & "G1 Y" & FormatNumber(CDbl(textox) + RaioFerr, 3) & " Z" & FormatNumber(textoy, 3) & EixoNome & FormatNumber(DBEXTR2(0), 3) & PARENT & System.Environment.NewLine
+                Flanco2 = Flanco2 & "G1 Y" & FormatNumber(CDbl(textox) + RaioFerr, 3) & " X" & FormatNumber(textoy, 3) & EixoNome & FormatNumber(DBEXTR2(0), 3) & PARENT & System.Environment.NewLine
                 DISTUS02 = DBEXTR2(0)
             End If
             If Invo.PlanoF5X.Checked = True Then
@@ -512,12 +505,12 @@ Module GROB
                 M(nd) = (Math.Cos(PhiB)) * (Raiz) + XC
                 M11(nd) = (Math.Sin(PhiB)) * (Raiz) + YC
                 ' Assigning a Double to Text formats it in the current culture, so a comma is
-                ' replaced with a dot before the value is written. The box keeps the last
-                ' value assigned.
+                ' replaced with a dot and the text is read back with Val, as for the start
+                ' point. The box keeps the last value assigned.
                 Folha1.virg.Text = M(nd)
-                textox = Replace(Folha1.virg.Text, ",", ".")
+                textox = Val(Replace(Folha1.virg.Text, ",", "."))
                 Folha1.virg.Text = M11(nd)
-                textoy = Replace(Folha1.virg.Text, ",", ".")
+                textoy = Val(Replace(Folha1.virg.Text, ",", "."))
                 ang1 = INV * 180 / Math.PI
                 ang2 = alfaDiam * 180 / Math.PI
                 ANGLEA1 = INV
@@ -755,7 +748,7 @@ Module GROB
             ' The slot blocks are always computed but are put into the program only when
             ' Canal_central is checked, and then ahead of the flanks.
             If Invo.Canal_central.Checked = False Then
-                CMG = CabecalhoCNC & Flanco1 & Flanco2 & finalCNC
+                CMG = CabecalhoCNC & "LBL3:" & System.Environment.NewLine & "MARCA:" & System.Environment.NewLine & Flanco1 & Flanco2 & finalCNC
             Else
                 CMG = CabecalhoCNC & fundotexto & fundotextoF2 & Flanco1 & Flanco2 & finalCNC
             End If
