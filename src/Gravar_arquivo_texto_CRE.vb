@@ -118,8 +118,8 @@ Module Gravar_arquivo_texto_CRE
                 stream.WriteLine("Evolvente âng. pressão         : " & FormatNumber(evoalfapc, 10, , , TriState.False))
                 stream.WriteLine("Passo da hélice Cremalheira    : " & FormatNumber(passohel1pc, casapc, , , TriState.False))
                 stream.WriteLine("Passo da hélice Pinhão         : " & FormatNumber(passohel2pc, casapc, , , TriState.False))
-                stream.WriteLine("Espess. circ. frontal Cremal.  : " & FormatNumber(SSo1tpc, casa, , , TriState.False))
-                stream.WriteLine("Espess. circ. frontal Pinhão   : " & FormatNumber(SSo2tpc, casa, , , TriState.False))
+                stream.WriteLine("Espess. circ. frontal Cremal.  : " & FormatNumber(SSo1tpc, casapc, , , TriState.False))
+                stream.WriteLine("Espess. circ. frontal Pinhão   : " & FormatNumber(SSo2tpc, casapc, , , TriState.False))
                 stream.Flush()
             End If
 
