@@ -3,8 +3,8 @@ Partial Public Class Invo
 
     ''' <summary>
     ''' Selects the Mazak Variaxis J300 and unchecks every other machine item, so only one machine
-    ''' is checked at a time. Only Visible and Checked are set here. Enabled keeps whatever an
-    ''' earlier machine selection left.
+    ''' is checked at a time. The axis, plane, incremental and helical options that other machine
+    ''' selections hide or disable are shown and enabled again here.
     ''' </summary>
     Private Sub MazakVariaxisJ300ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MazakVariaxisJ300ToolStripMenuItem.Click
 
@@ -29,22 +29,31 @@ Partial Public Class Invo
         MAQCOM = 6
 
         IncrementalOPT.Checked = False
+        IncrementalOPT.Enabled = True
+        IncrementalOPT.Visible = True
 
         EixoA.Visible = True
         EixoA.Checked = False
+        EixoA.Enabled = True
         EixoB.Visible = True
         EixoB.Checked = False
+        EixoB.Enabled = True
         EixoC.Visible = True
         EixoC.Checked = True
+        EixoC.Enabled = True
         InvEixoAng.Visible = True
+        InvEixoAng.Enabled = True
 
         Planoxyz.Visible = True
         Planoxyz.Checked = False
+        Planoxyz.Enabled = True
         ' For this machine the default plane is PlanoF5X, with XYZ and YZX still offered.
         PlanoF5X.Checked = True
         PlanoF5X.Visible = True
+        PlanoF5X.Enabled = True
         Planoyzx.Visible = True
         Planoyzx.Checked = False
+        Planoyzx.Enabled = True
 
         PictureBox1.Visible = False
         PictureBox2.Visible = False
@@ -55,6 +64,14 @@ Partial Public Class Invo
         Label22.Visible = True
 
         PB5.Visible = True
+
+        EixoAHel.Visible = True
+        EixoAHel.Enabled = True
+        EixoBHel.Visible = True
+        EixoBHel.Enabled = True
+        EixoCHel.Visible = True
+        InvEixoAngHel.Visible = True
+        InvEixoAngHel.Enabled = True
 
 
     End Sub
@@ -283,7 +300,7 @@ Partial Public Class Invo
         PictureBox5.Visible = False
         PictureBox6.Visible = False
         PictureBox7.Visible = False
-        PictureOKUMA13.Visible = False
+        PictureOKUMA13.Visible = OkumaMultusU300ToolStripMenuItem.Checked
 
     End Sub
 
@@ -307,6 +324,7 @@ Partial Public Class Invo
         PictureBox5.Visible = False
         PictureBox6.Visible = False
         PictureBox7.Visible = False
+        PictureOKUMA13.Visible = OkumaMultusU300ToolStripMenuItem.Checked
 
     End Sub
 
@@ -329,7 +347,7 @@ Partial Public Class Invo
         PictureBox5.Visible = False
         PictureBox6.Visible = False
         PictureBox7.Visible = False
-        PictureOKUMA13.Visible = False
+        PictureOKUMA13.Visible = OkumaMultusU300ToolStripMenuItem.Checked
 
     End Sub
 
@@ -631,7 +649,7 @@ Partial Public Class Invo
         ODP1pic.Visible = True
 
         Label23.Visible = True
-        Label25.Visible = True
+        Label12.Visible = True
         SobremetalDc.Visible = True
         Passo_latc.Visible = True
         Label33.Visible = False
@@ -653,7 +671,7 @@ Partial Public Class Invo
         ODP2pic.Visible = True
 
         Label23.Visible = True
-        Label25.Visible = True
+        Label12.Visible = True
         SobremetalDc.Visible = True
         Passo_latc.Visible = True
         Label33.Visible = False

@@ -80,7 +80,8 @@ Partial Class Invo
     End Sub
     Private Sub Dlimusic_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles Dlimusic.GotFocus
         ' While Dlimusic has focus only PictureBox9 is shown. Leaving the field hides every
-        ' picture, including the tool picture the tool buttons had shown.
+        ' picture, including the tool picture the tool buttons had shown, and shows the Okuma
+        ' picture again while that machine is chosen.
         PictureBox9.Visible = True
         PictureBox5.Visible = False
         PictureBox6.Visible = False
@@ -92,7 +93,7 @@ Partial Class Invo
         PictureBox5.Visible = False
         PictureBox6.Visible = False
         PictureBox7.Visible = False
-        PictureOKUMA13.Visible = False
+        PictureOKUMA13.Visible = OkumaMultusU300ToolStripMenuItem.Checked
     End Sub
     Private Sub Dlimusic_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Dlimusic.TextChanged
 
