@@ -63,6 +63,7 @@ Public Class LOGONOFFFORM
 
         ' Prevent other pages from printing.
         e.HasMorePages = False
+        fontx.Dispose()
     End Sub
 
     Private Sub ImprimirToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ImprimirToolStripMenuItem.Click
