@@ -281,7 +281,6 @@ Module MazakIntegrexi300
                 CabecalhoCNC = CabecalhoCNC & "#25 = #25+[" & FormatNumber(CompEixo1, 3) & "]" & Environment.NewLine
             End If
 
-            CabecalhoCNC = CabecalhoCNC & "#25 = #25+[" & FormatNumber(CompEixo1, 3) & "]" & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & "#24 = #24+#25" & Environment.NewLine
 
             CabecalhoCNC = CabecalhoCNC & "M99" & Environment.NewLine
