@@ -145,9 +145,10 @@ Module MazakIntegrexi300_desb_1
             ' Rotation in degrees for the approach distance along the helix lead. With Zini_rasgo
             ' = 10 and passohel1 = 360, coorc = 10.
             coorc = 360 * Zini_rasgo / passohel1
-            ' Rotation over the full cut length. With Zini_ABS = 5, Compr_roda = 30, Sobre_corte =
-            ' 5 and passohel1 = 720, this is 360*40/720 = 20 degrees.
-            passodeg = 360 * (Zini_ABS + Compr_roda + Sobre_corte) / passohel1
+            ' Rotation from 0 to the X end of the cut, -(Zini_ABS - Compr_roda - Sobre_corte). With
+            ' Zini_ABS = 5, Compr_roda = 30, Sobre_corte = 5 and passohel1 = 720, this is
+            ' 360*30/720 = 15 degrees.
+            passodeg = 360 * (-Zini_ABS + Compr_roda + Sobre_corte) / passohel1
 
             ' Rotary words are only added for helical gears. Otherwise both stay empty and the
             ' moves are purely linear.
