@@ -114,7 +114,7 @@ Module MazakVariaxisJ300_r1
         ' The closing parenthesis goes after every angle written with EixoNome. Absolute mode
         ' clears it so no stray ")" is emitted.
         If Invo.IncrementalOPT.Checked = True Then
-            prts = prts & ")"
+            prts = ")"
         Else
             prts = ""
         End If
