@@ -133,9 +133,10 @@ Module OkumaMultusU3000_desb_1
             LRTtxs = (DGtxs * Math.PI) / Math.Tan(alfatxs)
 
             ' C rotation in degrees for an axial travel over one lead: lead 600 and Zini_rasgo 10
-            ' give 6 degrees. teta2txs covers Zini_ABS + Compr_roda + Sobre_corteF.
+            ' give 6 degrees. teta2txs covers the travel from 0 to the Z end of the cut,
+            ' Zini_ABS - Compr_roda - Sobre_corteF.
             teta1grtxs = (360 * Zini_rasgo) / LRTtxs
-            teta2txs = (360 * (Zini_ABS + Compr_roda + Sobre_corteF)) / LRTtxs
+            teta2txs = (360 * (-Zini_ABS + Compr_roda + Sobre_corteF)) / LRTtxs
 
             If Helicoidal = 1 Then
                 If Invo.InvEixoAng.Checked = False Then
