@@ -134,10 +134,9 @@ Module OkumaMultusU3000_flanco_r1
                     NegB = -1
                 Else
                     'trocar mais negativo e incremental
-                    EixoNome = " B=IC(-"
-                    ' In this branch the minus is written into the axis names themselves, so B
-                    ' values go out with a literal leading minus.
-                    EixoABS = " B-"
+                    EixoNome = NomeBincr
+                    ' In this branch the inversion comes from NegB, as for the other axes.
+                    EixoABS = NomeB
                     NegB = -1
                 End If
             End If
@@ -208,7 +207,7 @@ Module OkumaMultusU3000_flanco_r1
         ' With incremental output, prts closes the "=IC(" that EixoNome opened, so an angle reads
         ' like " C=IC([12.000+V136])". In absolute mode prts is empty.
         If Invo.IncrementalOPT.Checked = True Then
-            prts = prts & ")"
+            prts = ")"
         Else
             prts = ""
         End If
@@ -368,7 +367,7 @@ Module OkumaMultusU3000_flanco_r1
                 ' Zini_rasgo 10 with a lead of 863.1 gives 4.171°. Spur gears get 0, so the slot
                 ' is cut straight.
                 angZinico_rasgo = 360 * Zini_rasgo / passohelDI
-                angZfim_rasgo = 360 * (Zini_ABS + Compr_roda + Sobre_corte) / passohelDI
+                angZfim_rasgo = 360 * (-Zini_ABS + Compr_roda + Sobre_corte) / passohelDI
             Else
                 angZinico_rasgo = 0
                 angZfim_rasgo = 0
@@ -379,16 +378,16 @@ Module OkumaMultusU3000_flanco_r1
 
             '--------------------------------------------------------------------------------------------
             fundotexto = fundotexto & " " & Environment.NewLine
-            ' The slot loop runs V135 times. Each round, V136 grows by one tooth pitch (360/Z1,
-            ' which is 18° for 20 teeth), so every gap is cut once.
-            fundotexto = fundotexto & "V139=1 (CONTADOR INICIO=1)" & Environment.NewLine
-            fundotexto = fundotexto & "NLOP3 " & Environment.NewLine
-            fundotexto = fundotexto & "IF [V139 GT V135] NEND3" & Environment.NewLine
-            fundotexto = fundotexto & " " & Environment.NewLine
 
             DUI = Invo.DUIc.Text
 
             If Invo.Planoxyz.Checked Then
+                ' The slot loop runs V135 times. Each round, V136 grows by one tooth pitch (360/Z1,
+                ' which is 18° for 20 teeth), so every gap is cut once.
+                fundotexto = fundotexto & "V139=1 (CONTADOR INICIO=1)" & Environment.NewLine
+                fundotexto = fundotexto & "NLOP3 " & Environment.NewLine
+                fundotexto = fundotexto & "IF [V139 GT V135] NEND3" & Environment.NewLine
+                fundotexto = fundotexto & " " & Environment.NewLine
 
                 AngAnterior = 0
 
@@ -481,16 +480,16 @@ Module OkumaMultusU3000_flanco_r1
 
                 fundotextoF2 = fundotextoF2 & "G0" & NomeZ & FormatNumber(ponto1y * NegZ, 3) & Environment.NewLine
 
-            End If
+                ' ajuste da rampa de retorno
+                fundotextoF2 = fundotextoF2 & " " & Environment.NewLine
+                fundotextoF2 = fundotextoF2 & "( RETORNA AO CICLO COM REPETICAO )" & Environment.NewLine
+                fundotextoF2 = fundotextoF2 & "V139 = V139 + 1" & Environment.NewLine
+                fundotextoF2 = fundotextoF2 & "V136 = V136 + [360/" & Z1 & "]" & Environment.NewLine
+                fundotextoF2 = fundotextoF2 & "GOTO NLOP4 " & Environment.NewLine
+                fundotextoF2 = fundotextoF2 & "NEND4" & Environment.NewLine
+                fundotextoF2 = fundotextoF2 & " " & Environment.NewLine
 
-            ' ajuste da rampa de retorno
-            fundotextoF2 = fundotextoF2 & " " & Environment.NewLine
-            fundotextoF2 = fundotextoF2 & "( RETORNA AO CICLO COM REPETICAO )" & Environment.NewLine
-            fundotextoF2 = fundotextoF2 & "V139 = V139 + 1" & Environment.NewLine
-            fundotextoF2 = fundotextoF2 & "V136 = V136 + [360/" & Z1 & "]" & Environment.NewLine
-            fundotextoF2 = fundotextoF2 & "GOTO NLOP4 " & Environment.NewLine
-            fundotextoF2 = fundotextoF2 & "NEND4" & Environment.NewLine
-            fundotextoF2 = fundotextoF2 & " " & Environment.NewLine
+            End If
 
             ' Corte rasgo de separação
 
