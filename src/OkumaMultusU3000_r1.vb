@@ -119,9 +119,9 @@ Module OkumaMultusU3000_r1
                 EixoABS = NomeB
                 NegB = -1
             Else
-                ' In this branch the minus is put into the word text as well as into NegB.
-                EixoNome = " B=IC(-"
-                EixoABS = " B-"
+                ' In this branch the minus comes from NegB alone, as for the other axes.
+                EixoNome = NomeBincr
+                EixoABS = NomeB
                 NegB = -1
             End If
         End If
@@ -187,7 +187,7 @@ Module OkumaMultusU3000_r1
         ' The incremental words open with "=IC(", so prts carries the ")" that closes them. In
         ' absolute mode it must be empty so nothing stray is written.
         If Invo.IncrementalOPT.Checked = True Then
-            prts = prts & ")"
+            prts = ")"
         Else
             prts = ""
         End If
@@ -281,8 +281,8 @@ Module OkumaMultusU3000_r1
             CabecalhoCNC = CabecalhoCNC & "G94 " & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & "G15 H1 " & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & "M13 SB= " & RPMacab & " M242 F" & AVANCOacab & Environment.NewLine
-            ' G121 is only written for helical gears, and the matching G120 lines below carry the
-            ' same condition.
+            ' G121 is only written here for helical gears. The G120 at the program end is written
+            ' for every gear, because the flank part always writes G121.
             If Helicoidal = 1 Then
                 CabecalhoCNC = CabecalhoCNC & " " & Environment.NewLine
                 CabecalhoCNC = CabecalhoCNC & "G121 " & Environment.NewLine
@@ -729,9 +729,7 @@ Module OkumaMultusU3000_r1
             finalCNC = finalCNC & "G00 X2000 " & Environment.NewLine
             finalCNC = finalCNC & "G20 HP=4" & Environment.NewLine
             finalCNC = finalCNC & "M12" & Environment.NewLine
-            If Helicoidal = 1 Then
-                finalCNC = finalCNC & "G120 " & Environment.NewLine
-            End If
+            finalCNC = finalCNC & "G120 " & Environment.NewLine
             finalCNC = finalCNC & " " & Environment.NewLine
             finalCNC = finalCNC & "M30" & Environment.NewLine
             finalCNC = finalCNC & "( FIM DO PROGRAMA)" & Environment.NewLine
