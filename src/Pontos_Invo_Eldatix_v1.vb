@@ -294,7 +294,7 @@ Module Pontos_Invo_Eldatix_v1
                 Gline2 = Gline2 + "G0 Z" & FormatNumber(pontoUCX4, 3) & System.Environment.NewLine
 
                 Gline2 = Gline2 + "G0 Y" & FormatNumber(-pontoUCZ, 3) & " X" & FormatNumber(pontoUCX5, 3) & " Z" & FormatNumber(pontoUZ, 3) & System.Environment.NewLine
-                Gline2 = Gline2 + "G1 Y" & FormatNumber(cY1 + ferr, 3) & " Z" & FormatNumber(cX1, 3) & EixoNome & FormatNumber(DprimF2(0), 3) & apAA & System.Environment.NewLine
+                Gline2 = Gline2 + "G1 Y" & FormatNumber(cY1 + ferr, 3) & " X" & FormatNumber(cX1, 3) & EixoNome & FormatNumber(DprimF2(0), 3) & apAA & System.Environment.NewLine
             End If
 
 
@@ -378,9 +378,9 @@ Module Pontos_Invo_Eldatix_v1
                 ' Folha1.virg serves as a conversion buffer. Its Text holds the number in the
                 ' current culture, and the Replace gives the "." decimal that DXF needs.
                 Folha1.virg.Text = rdis(deltav1)
-                cY1 = Replace(Folha1.virg.Text, ",", ".")
+                cY1 = Val(Replace(Folha1.virg.Text, ",", "."))
                 Folha1.virg.Text = ang1(deltav1)
-                cX1 = Replace(Folha1.virg.Text, ",", ".")
+                cX1 = Val(Replace(Folha1.virg.Text, ",", "."))
 
                 angFresa = gamaU * 180 / Math.PI
                 angberr = betau1 * 180 / Math.PI
@@ -388,14 +388,16 @@ Module Pontos_Invo_Eldatix_v1
                 deltagama = gamaU
 
                 'escrita do texto no Bloco de Notas
+                ' In incremental output k and n add up the increments written so far, so they hold
+                ' the previous point's absolute angle. Absolute output does not use them.
                 If Invo.Planoxyz.Checked = True Then
-                    k = DprimZ(deltav1)
+                    k = k + DprimZ(deltav1 - 1)
                     DprimZ(deltav1) = (Betatotal2 - gamaU - AngFerr) * 180 / Math.PI
                     If Invo.IncrementalOPT.Checked Then DprimZ(deltav1) = DprimZ(deltav1) - k
 
                     Gline1 = Gline1 + "G1 Y" & FormatNumber(cY1 + ferr, 3) & " Z" & FormatNumber(cX1, 3) & EixoNome & FormatNumber(DprimZ(deltav1), 3) & apAA & System.Environment.NewLine
 
-                    n = DprimF2(deltav1)
+                    n = n + DprimF2(deltav1 - 1)
                     DprimF2(deltav1) = ((3.141592653589793 - (Betatotal2 - gamaU - AngFerr)) * 180) / Math.PI
                     If Invo.IncrementalOPT.Checked Then DprimF2(deltav1) = DprimF2(deltav1) - n
 
@@ -403,13 +405,13 @@ Module Pontos_Invo_Eldatix_v1
                 End If
 
                 If Invo.Planoyzx.Checked = True Then
-                    k = DprimZ(deltav1)
+                    k = k + DprimZ(deltav1 - 1)
                     DprimZ(deltav1) = (Betatotal2 - gamaU - AngFerr) * 180 / Math.PI
                     If Invo.IncrementalOPT.Checked Then DprimZ(deltav1) = DprimZ(deltav1) - k
 
                     Gline1 = Gline1 + "G1 Y" & FormatNumber(-(cY1 + ferr), 3) & " X" & FormatNumber(cX1, 3) & EixoNome & FormatNumber(DprimZ(deltav1), 3) & apAA & System.Environment.NewLine
 
-                    n = DprimF2(deltav1)
+                    n = n + DprimF2(deltav1 - 1)
                     DprimF2(deltav1) = ((3.141592653589793 - (Betatotal2 - gamaU - AngFerr)) * 180) / Math.PI
                     If Invo.IncrementalOPT.Checked Then DprimF2(deltav1) = DprimF2(deltav1) - n
 
@@ -417,13 +419,13 @@ Module Pontos_Invo_Eldatix_v1
                 End If
 
                 If Invo.PlanoF5X.Checked = True Then
-                    k = DprimZ(deltav1)
+                    k = k + DprimZ(deltav1 - 1)
                     DprimZ(deltav1) = (Betatotal2 - gamaU - AngFerr) * 180 / Math.PI
                     If Invo.IncrementalOPT.Checked Then DprimZ(deltav1) = DprimZ(deltav1) - k
 
                     Gline1 = Gline1 + "G1 X" & FormatNumber(-(cY1 + ferr), 3) & " Z" & FormatNumber(cX1, 3) & EixoNome & FormatNumber(DprimZ(deltav1), 3) & apAA & System.Environment.NewLine
 
-                    n = DprimF2(deltav1)
+                    n = n + DprimF2(deltav1 - 1)
                     DprimF2(deltav1) = ((3.141592653589793 - (Betatotal2 - gamaU - AngFerr)) * 180) / Math.PI
                     If Invo.IncrementalOPT.Checked Then DprimF2(deltav1) = DprimF2(deltav1) - n
 
@@ -516,9 +518,9 @@ Module Pontos_Invo_Eldatix_v1
                     ang1(DivFU) = -(Math.Sin((Betatotal2)) * dasg11)
 
                     Folha1.virg.Text = rdis(DivFU)
-                    cY1 = Replace(Folha1.virg.Text, ",", ".")
+                    cY1 = Val(Replace(Folha1.virg.Text, ",", "."))
                     Folha1.virg.Text = ang1(DivFU)
-                    cX1 = Replace(Folha1.virg.Text, ",", ".")
+                    cX1 = Val(Replace(Folha1.virg.Text, ",", "."))
 
                     angFresa = gamaU * 180 / Math.PI
                     angberr = betau1 * 180 / Math.PI
@@ -680,6 +682,7 @@ Module Pontos_Invo_Eldatix_v1
 
             'texto no bloco de notas na final da passagem lateral
             folgarc = Invo.FolgaRCc.Text
+            If passagens = 0 Then cX1 = ang1(DivFU)
 
             If Invo.Planoxyz.Checked = True Then
                 ' The tool lifts by FolgaRC before moving out to the clearance point.
