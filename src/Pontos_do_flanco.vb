@@ -110,7 +110,7 @@ Module Pontos_do_flanco
                 ss1 = Val(Replace(ss1, ",", "."))
                 ss2 = Val(Replace(ss2, ",", "."))
 
-                valor = valor & ss1 & "," & ss2 & Environment.NewLine
+                valor = valor & Replace(ss1, ",", ".") & "," & Replace(ss2, ",", ".") & Environment.NewLine
                 Dim TEMPx1 As String
                 Dim TEMPy1 As String
 
@@ -221,6 +221,10 @@ Module Pontos_do_flanco
                         ' Atan(x / y) is the angle from the vertical axis, which matches Sin for x
                         ' and Cos for y below.
                         biis = Math.Atan(re2r1(ponto1) / unred2(ponto1))
+                        ' The flank point is kept before slot DivF takes the root point, since ponto1
+                        ' may be DivF.
+                        Dim xflanco As Double = re2r1(ponto1)
+                        Dim yflanco As Double = unred2(ponto1)
                         re2r1(DivF) = (DI1 / 2) * Math.Sin(biis)
                         unred2(DivF) = (DI1 / 2) * Math.Cos(biis)
                         Folha1.virg.Text = re2r1(DivF)
@@ -239,11 +243,11 @@ Module Pontos_do_flanco
                             outputFile.WriteLine("8")
                             outputFile.WriteLine("0")
                             outputFile.WriteLine("10")
-                            Folha1.virg.Text = re2r1(ponto1)
+                            Folha1.virg.Text = xflanco
                             x = Replace(Folha1.virg.Text, ",", ".")
                             outputFile.WriteLine(x)
                             outputFile.WriteLine("20")
-                            Folha1.virg.Text = unred2(ponto1)
+                            Folha1.virg.Text = yflanco
                             y = Replace(Folha1.virg.Text, ",", ".")
                             outputFile.WriteLine(y)
                             outputFile.WriteLine("11")
@@ -265,11 +269,11 @@ Module Pontos_do_flanco
                             outputFile.WriteLine("8")
                             outputFile.WriteLine("0")
                             outputFile.WriteLine("10")
-                            Folha1.virg.Text = -1 * re2r1(ponto1)
+                            Folha1.virg.Text = -1 * xflanco
                             x = Replace(Folha1.virg.Text, ",", ".")
                             outputFile.WriteLine(x)
                             outputFile.WriteLine("20")
-                            Folha1.virg.Text = unred2(ponto1)
+                            Folha1.virg.Text = yflanco
                             y = Replace(Folha1.virg.Text, ",", ".")
                             outputFile.WriteLine(y)
                             outputFile.WriteLine("11")
@@ -421,9 +425,13 @@ Module Pontos_do_flanco
                         If nreta2 = 1 Then
                             Dim biis As Double
                             biis = Math.Atan(re2r2(ponto2) / unred2(ponto2))
+                            ' The flank point is kept before slot DivF takes the root point, since ponto2
+                            ' may be DivF.
+                            Dim xflanco As Double = re2r2(ponto2)
+                            Dim yflanco As Double = unred2(ponto2)
                             re2r2(DivF) = (DI2 / 2) * Math.Sin(biis)
                             unred2(DivF) = (DI2 / 2) * Math.Cos(biis)
-                            valor = valor & re2r2(DivF) & "," & unred2(DivF) & Environment.NewLine
+                            valor = valor & Replace(re2r2(DivF), ",", ".") & "," & Replace(unred2(DivF), ",", ".") & Environment.NewLine
                             If ponto2 > 1 Then
                                 outputFile.WriteLine("0")
                                 outputFile.WriteLine("LINE")
@@ -432,11 +440,11 @@ Module Pontos_do_flanco
                                 outputFile.WriteLine("8")
                                 outputFile.WriteLine("0")
                                 outputFile.WriteLine("10")
-                                Folha1.virg.Text = re2r2(ponto2) + ECReal
+                                Folha1.virg.Text = xflanco + ECReal
                                 x = Replace(Folha1.virg.Text, ",", ".")
                                 outputFile.WriteLine(x)
                                 outputFile.WriteLine("20")
-                                Folha1.virg.Text = unred2(ponto2)
+                                Folha1.virg.Text = yflanco
                                 y = Replace(Folha1.virg.Text, ",", ".")
                                 outputFile.WriteLine(y)
                                 outputFile.WriteLine("11")
@@ -458,11 +466,11 @@ Module Pontos_do_flanco
                                 outputFile.WriteLine("8")
                                 outputFile.WriteLine("0")
                                 outputFile.WriteLine("10")
-                                Folha1.virg.Text = -1 * re2r2(ponto2) + ECReal
+                                Folha1.virg.Text = -1 * xflanco + ECReal
                                 x = Replace(Folha1.virg.Text, ",", ".")
                                 outputFile.WriteLine(x)
                                 outputFile.WriteLine("20")
-                                Folha1.virg.Text = unred2(ponto2)
+                                Folha1.virg.Text = yflanco
                                 y = Replace(Folha1.virg.Text, ",", ".")
                                 outputFile.WriteLine(y)
                                 outputFile.WriteLine("11")
