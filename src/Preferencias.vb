@@ -109,6 +109,8 @@ Public Class Preferencias
 
         Catch ex As IO.IOException
             MsgBox("Não foi possivel salvar a configuração.")
+        Catch ex As UnauthorizedAccessException
+            MsgBox("Não foi possivel salvar a configuração.")
 
         End Try
 
