@@ -38,11 +38,11 @@ Public Class Preview
         Else
             PrintGerar = 1
         End If
-        ' Re-rounding the check fields before drawing; text that is not numeric makes FormatNumber
-        ' throw here.
-        DiaQQc1.Text = FormatNumber(DiaQQc1.Text, casa)
-        DiaQQc2.Text = FormatNumber(DiaQQc2.Text, casa)
-        FatorAjEscc.Text = FormatNumber(FatorAjEscc.Text, casa)
+        ' Re-rounding the check fields before drawing; text that is not numeric is left as it
+        ' is.
+        If IsNumeric(DiaQQc1.Text) Then DiaQQc1.Text = FormatNumber(DiaQQc1.Text, casa)
+        If IsNumeric(DiaQQc2.Text) Then DiaQQc2.Text = FormatNumber(DiaQQc2.Text, casa)
+        If IsNumeric(FatorAjEscc.Text) Then FatorAjEscc.Text = FormatNumber(FatorAjEscc.Text, casa)
         ' PrintImagem is sized to PictureBox2, 600 by 450, and replaced on every unfrozen redraw;
         ' both wheels below are then drawn with PrintGerar = 1.
         If PrintGerar = 0 Then
@@ -860,8 +860,9 @@ Public Class Preview
                 Dim ResultSEMxx As Single
                 ' Int truncates the zoom to a whole number. For example, SSoG3 = 3.14 and
                 ' FatorAjEsc = 3.837 give 100 / 12.048 = 8.3, so the scale is 8. A product above
-                ' 100 gives a scale of 0.
+                ' 100 keeps the fractional scale.
                 ResultSEMxx = Int(100 / (SSoG3 * FatorAjEsc))
+                If ResultSEMxx = 0 Then ResultSEMxx = 100 / (SSoG3 * FatorAjEsc)
                 escform = ResultSEMxx
                 escformc.Text = escform
                 ' With Fatorinter = 5, escform = 8 and FatorAjEsc = 3.837, the shift is -5 * 8 *
@@ -1053,7 +1054,7 @@ Public Class Preview
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        Process.Start("Explorer.exe", "C:\Users\renvatra\Documents\Roda\")
+        Process.Start("Explorer.exe", caminho)
     End Sub
 
     Private Sub GroupBox3_Enter(sender As Object, e As EventArgs) Handles GroupBox3.Enter
