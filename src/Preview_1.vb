@@ -78,12 +78,12 @@ Module Preview_1
 
             ' Parametros de escala dos preview
 
-            DXform = CSng(Preview.DXformc.Text)
-            DYform = CSng(Preview.DYformc.Text)
-            escform = CSng(Preview.escformc.Text)
-            FatorAjEsc = CSng(Preview.FatorAjEscc.Text)
+            DXform = LerSingle(Preview.DXformc.Text, DXform)
+            DYform = LerSingle(Preview.DYformc.Text, DYform)
+            escform = LerSingle(Preview.escformc.Text, escform)
+            FatorAjEsc = LerSingle(Preview.FatorAjEscc.Text, FatorAjEsc)
             ' Pixels per drawing unit. Example: escform = 2 and FatorAjEsc = 1.5 draw 1 unit as 3
-            ' px. CSng throws InvalidCastException if a box holds non-numeric text.
+            ' px. A box that holds non-numeric text keeps its previous value.
             escformdes = escform * FatorAjEsc
 
             Dim DxF1escalaPRE(ptsp), DyF1escalaPRE(ptsp) As Single
@@ -221,6 +221,14 @@ Module Preview_1
 
             Next
 
+            If NpontSuptF1 = 0 Then
+                transp7 = ptsp
+                transp11 = XF1escalaPRE(ptsp)
+                transp12 = YF1escalaPRE(ptsp)
+                transp13 = XF1escalaPRE(ptsp)
+                transp14 = YF1escalaPRE(ptsp)
+            End If
+
 
             'desenha o diamaetro exterior
             Dim Destino3 As Rectangle
@@ -262,7 +270,7 @@ Module Preview_1
 
                 transp6 = k
 
-                For j = 1 To transp7 + 1
+                For j = 1 To transp7
 
                     transp9 = j
 
@@ -654,8 +662,25 @@ Module Preview_1
 
             End If
 
+            myPen.Dispose()
+            myPen4.Dispose()
+            myPen4b.Dispose()
+            myPen3.Dispose()
+            myPen3b.Dispose()
+            myPen5.Dispose()
+            myPen6.Dispose()
+            myPen7.Dispose()
+
         End If
 
     End Sub
+
+    Private Function LerSingle(ByVal texto As String, ByVal atual As Single) As Single
+        Dim valor As Single
+        If Single.TryParse(texto, valor) Then
+            Return valor
+        End If
+        Return atual
+    End Function
 
 End Module
