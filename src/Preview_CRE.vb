@@ -46,6 +46,10 @@ Public Class Preview_CRE
             i = MsgBox("É necessário executar um cálculo de pinhão e cremalheira para usar esse módulo")
             Exit Sub
         End If
+        If Not IsNumeric(DiaQQc2_CRE.Text) Or Not IsNumeric(FatorAjEscc_CRE.Text) Then
+            i = MsgBox("Informe valores numéricos para o diâmetro e o fator")
+            Exit Sub
+        End If
         ' Refresh repaints the box and erases the previous drawing. When Congelar is checked, the
         ' old drawing stays and the new one is drawn over it.
         If Congel_CkBox6_CRE.Checked = False Then
@@ -222,7 +226,7 @@ Public Class Preview_CRE
             If CheckBox1_CRE.Checked = True Then
                 MG4 = Mnpc
                 ZG4 = Z1pc
-                DPG4 = DP2pc
+                DPG4 = DP1pc
                 DEG4 = DE1pc
                 DIG4 = DI1pc
                 DBG4 = DB1pc
