@@ -11,46 +11,46 @@ Module Preview_generico
         ' green for RODAG3 = 1 and blue for 2, and any other value keeps the red default. The same
         ' rule applies to the pens below.
         If Preview.CheckBox4.Checked = True Then
-            CorVermelha = New Pen(Color.Red, 2)
+            CorVermelha.Dispose() : CorVermelha = New Pen(Color.Red, 2)
         Else
-            If RODAG3 = 1 Then CorVermelha = New Pen(Color.Green, 1)
-            If RODAG3 = 2 Then CorVermelha = New Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then CorVermelha.Dispose() : CorVermelha = New Pen(Color.Green, 1)
+            If RODAG3 = 2 Then CorVermelha.Dispose() : CorVermelha = New Pen(Color.Blue, 1)
         End If
 
 
         Dim CorVermelhatransparente As New Pen(Color.Red, 2)
         If Preview.CheckBox4.Checked = True Then
-            CorVermelhatransparente = New Pen(Color.Red, 2)
+            CorVermelhatransparente.Dispose() : CorVermelhatransparente = New Pen(Color.Red, 2)
         Else
-            If RODAG3 = 1 Then CorVermelhatransparente = New Pen(Color.Green, 1)
-            If RODAG3 = 2 Then CorVermelhatransparente = New Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then CorVermelhatransparente.Dispose() : CorVermelhatransparente = New Pen(Color.Green, 1)
+            If RODAG3 = 2 Then CorVermelhatransparente.Dispose() : CorVermelhatransparente = New Pen(Color.Blue, 1)
         End If
 
         Dim CorLaranja As New Pen(Color.Orange, 2)
 
 
         If Preview.CheckBox3.Checked = True Then
-            CorLaranja = New Pen(Color.Orange, 2)
+            CorLaranja.Dispose() : CorLaranja = New Pen(Color.Orange, 2)
         Else
-            If RODAG3 = 1 Then CorLaranja = New Pen(Color.Green, 1)
-            If RODAG3 = 2 Then CorLaranja = New Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then CorLaranja.Dispose() : CorLaranja = New Pen(Color.Green, 1)
+            If RODAG3 = 2 Then CorLaranja.Dispose() : CorLaranja = New Pen(Color.Blue, 1)
         End If
 
         Dim CorLaranjatransparente As New Pen(Color.Orange, 2)
         If Preview.CheckBox3.Checked = True Then
-            CorLaranjatransparente = New Pen(Color.Orange, 2)
+            CorLaranjatransparente.Dispose() : CorLaranjatransparente = New Pen(Color.Orange, 2)
         Else
-            If RODAG3 = 1 Then CorLaranjatransparente = New Pen(Color.Green, 1)
-            If RODAG3 = 2 Then CorLaranjatransparente = New Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then CorLaranjatransparente.Dispose() : CorLaranjatransparente = New Pen(Color.Green, 1)
+            If RODAG3 = 2 Then CorLaranjatransparente.Dispose() : CorLaranjatransparente = New Pen(Color.Blue, 1)
         End If
 
         Dim CorAzul As New Pen(Color.LightBlue, 2)
 
         If Preview.CheckBox5.Checked = True Then
-            CorAzul = New Pen(Color.LightBlue, 2)
+            CorAzul.Dispose() : CorAzul = New Pen(Color.LightBlue, 2)
         Else
-            If RODAG3 = 1 Then CorAzul = New Pen(Color.Green, 1)
-            If RODAG3 = 2 Then CorAzul = New Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then CorAzul.Dispose() : CorAzul = New Pen(Color.Green, 1)
+            If RODAG3 = 2 Then CorAzul.Dispose() : CorAzul = New Pen(Color.Blue, 1)
         End If
 
         Dim CorCinzenta As New Pen(Color.LightGreen, 1)
@@ -66,10 +66,10 @@ Module Preview_generico
         Dim numberofpointsprofile As Integer
         Dim desloftoolsign As Single
         numberofpointsprofile = 100
-        DXform = Preview.DXformc.Text  'DXform is in the graphics horizontal direction
-        DYform = Preview.DYformc.Text  'DYform is in the graphics vertical direction
-        escform = Preview.escformc.Text
-        FatorAjEsc = Preview.FatorAjEscc.Text
+        DXform = LerValor(Preview.DXformc.Text, DXform)  'DXform is in the graphics horizontal direction
+        DYform = LerValor(Preview.DYformc.Text, DYform)  'DYform is in the graphics vertical direction
+        escform = LerValor(Preview.escformc.Text, escform)
+        FatorAjEsc = LerValor(Preview.FatorAjEscc.Text, FatorAjEsc)
         ' The final preview scale is the product of both fields. escform = 2 and FatorAjEsc = 1.5
         ' give 3.
         escformdes = escform * FatorAjEsc
@@ -163,6 +163,14 @@ Module Preview_generico
                 Exit For
             End If
         Next i1
+        If M1 = 0 Then
+            ' The profile never reached the base circle, so the flank ends at the last point.
+            transp7 = numberofpointsprofile
+            transp11 = XF1escalaPRE(numberofpointsprofile - 1)
+            transp12 = YF1escalaPRE(numberofpointsprofile - 1)
+            transp13 = XF1escalaPRE(numberofpointsprofile)
+            transp14 = YF1escalaPRE(numberofpointsprofile)
+        End If
 
         Dim circ0 As Rectangle      ' It corresponds to the D external circle in the preview windows
         ' Rectangle fields are Integer, so the scaled circle bounds round to whole pixels.
@@ -194,14 +202,15 @@ Module Preview_generico
 
             transp6 = loope
 
-            For loopt = 1.0 To (transp7 + 1)  ' Start the cycle of pontos for the teeth
+            For loopt = 1.0 To Math.Min(transp7 + 1, numberofpointsprofile)  ' Start the cycle of pontos for the teeth
                 ' Below only is presented the rotation cycle when is to generate the complete tooth because the tooth flank does not reach the tooth tip diameter
                 ' The flank could have reached the diamater but the value of XG3 polyshed profile modification was excessive 
 
                 ' Here below are the non dependent variable values for posterior rotation and trasnlation
                 transp9 = loopt
-                x1a0 = XF1escalaPRE(loopt)
-                y1a0 = YF1escalaPRE(loopt)
+                ' The point after the last flank point is the root point kept in slot 100.
+                x1a0 = XF1escalaPRE(If(loopt > transp7, 100, loopt))
+                y1a0 = YF1escalaPRE(If(loopt > transp7, 100, loopt))
 
                 ' The tooth pitch is 360/ZG3 degrees. ZG3 = 20 gives -18° per tooth, and tooth ZG3
                 ' lands one full turn from the start, plus deslangprev.
@@ -487,6 +496,20 @@ Module Preview_generico
                 myGraphicsr2.DrawArc(CorVermelha, circ111, centrox3, centrox3 - centroy3)
             End If
         End If
+        CorVerde.Dispose()
+        CorVermelha.Dispose()
+        CorVermelhatransparente.Dispose()
+        CorLaranja.Dispose()
+        CorLaranjatransparente.Dispose()
+        CorAzul.Dispose()
+        CorCinzenta.Dispose()
+        If CorTranspgreen IsNot Nothing Then CorTranspgreen.Dispose()
         contag3 = 1.0
     End Sub
+
+    Private Function LerValor(ByVal texto As String, ByVal atual As Double) As Double
+        Dim valor As Double
+        If Double.TryParse(texto, valor) Then Return valor
+        Return atual
+    End Function
 End Module
