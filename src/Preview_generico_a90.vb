@@ -27,49 +27,49 @@ Module Preview_generico_a90
         ' A checked box gives the highlight color; otherwise the pen takes the gear's color, green
         ' for gear 1 and blue for gear 2.
         If Preview.CheckBox4.Checked = True Then
-            MyPenftg = New Drawing.Pen(Color.Red, 2)
+            MyPenftg.Color = Color.Red
         Else
-            If RODAG3 = 1 Then MyPenftg = New Drawing.Pen(Color.Green, 1)
-            If RODAG3 = 2 Then MyPenftg = New Drawing.Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then MyPenftg.Color = Color.Green : MyPenftg.Width = 1
+            If RODAG3 = 2 Then MyPenftg.Color = Color.Blue : MyPenftg.Width = 1
         End If
 
         MyPeng02 = New Drawing.Pen(Color.Red, 2)
         If Preview.CheckBox4.Checked = True Then
-            MyPeng02 = New Drawing.Pen(Color.Red, 2)
+            MyPeng02.Color = Color.Red
         Else
-            If RODAG3 = 1 Then MyPeng02 = New Drawing.Pen(Color.Green, 1)
-            If RODAG3 = 2 Then MyPeng02 = New Drawing.Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then MyPeng02.Color = Color.Green : MyPeng02.Width = 1
+            If RODAG3 = 2 Then MyPeng02.Color = Color.Blue : MyPeng02.Width = 1
         End If
 
         MyPeng2 = New Drawing.Pen(Color.Orange, 2)
         If Preview.CheckBox3.Checked = True Then
-            MyPeng2 = New Drawing.Pen(Color.Orange, 2)
+            MyPeng2.Color = Color.Orange
         Else
-            If RODAG3 = 1 Then MyPeng2 = New Drawing.Pen(Color.Green, 1)
-            If RODAG3 = 2 Then MyPeng2 = New Drawing.Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then MyPeng2.Color = Color.Green : MyPeng2.Width = 1
+            If RODAG3 = 2 Then MyPeng2.Color = Color.Blue : MyPeng2.Width = 1
         End If
 
         MyPeng21 = New Drawing.Pen(Color.Orange, 2)
         If Preview.CheckBox3.Checked = True Then
-            MyPeng21 = New Drawing.Pen(Color.Orange, 2)
+            MyPeng21.Color = Color.Orange
         Else
-            If RODAG3 = 1 Then MyPeng21 = New Drawing.Pen(Color.Green, 1)
-            If RODAG3 = 2 Then MyPeng21 = New Drawing.Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then MyPeng21.Color = Color.Green : MyPeng21.Width = 1
+            If RODAG3 = 2 Then MyPeng21.Color = Color.Blue : MyPeng21.Width = 1
         End If
 
         MyPeng2ap = New Drawing.Pen(Color.LightBlue, 2)
         If Preview.CheckBox5.Checked = True Then
-            MyPeng2ap = New Drawing.Pen(Color.LightBlue, 2)
+            MyPeng2ap.Color = Color.LightBlue
         Else
-            If RODAG3 = 1 Then MyPeng2ap = New Drawing.Pen(Color.Green, 1)
-            If RODAG3 = 2 Then MyPeng2ap = New Drawing.Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then MyPeng2ap.Color = Color.Green : MyPeng2ap.Width = 1
+            If RODAG3 = 2 Then MyPeng2ap.Color = Color.Blue : MyPeng2ap.Width = 1
         End If
 
         MyPeng0 = New Drawing.Pen(Color.LightGreen, 1)
 
         MyPeng1a = New Drawing.Pen(Color.Green, 1)
-        If RODAG3 = 1 Then MyPeng1a = New Drawing.Pen(Color.Green, 1)
-        If RODAG3 = 2 Then MyPeng1a = New Drawing.Pen(Color.Blue, 1)
+        If RODAG3 = 1 Then MyPeng1a.Color = Color.Green
+        If RODAG3 = 2 Then MyPeng1a.Color = Color.Blue
 
         ' This is the number of radial steps; the arrays run from 0 to 100, and slot 100 is reused
         ' for the root point.
@@ -512,6 +512,15 @@ Module Preview_generico_a90
                 End Using
             End If
         End If  'prev invo o ve vao
+
+        myPen.Dispose()
+        MyPenftg.Dispose()
+        MyPeng02.Dispose()
+        MyPeng2.Dispose()
+        MyPeng21.Dispose()
+        MyPeng2ap.Dispose()
+        MyPeng0.Dispose()
+        MyPeng1a.Dispose()
 
     End Sub
 
