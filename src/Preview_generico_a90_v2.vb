@@ -14,59 +14,74 @@ Module Preview_generico_a90_v2
         ' and blue for gear 2. Any other RODAG3 keeps the highlight pen.
         Dim myPenrodadentada As New Pen(Color.Red, 2)
         If Preview.CheckBox4.Checked = True Then
+            myPenrodadentada.Dispose()
             myPenrodadentada = New Pen(Color.Red, 2)
         Else
             If RODAG3 = 1 Then
+                myPenrodadentada.Dispose()
                 myPenrodadentada = New Pen(Color.Green, 1)
             End If
             If RODAG3 = 2 Then
+                myPenrodadentada.Dispose()
                 myPenrodadentada = New Pen(Color.Blue, 1)
             End If
         End If
 
         Dim myPenrodadentadapm As New Pen(Color.Red, 2)
         If Preview.CheckBox4.Checked = True Then
+            myPenrodadentadapm.Dispose()
             myPenrodadentadapm = New Pen(Color.Red, 2)
         Else
             If RODAG3 = 1 Then
+                myPenrodadentadapm.Dispose()
                 myPenrodadentadapm = New Pen(Color.Green, 1)
             End If
             If RODAG3 = 2 Then
+                myPenrodadentadapm.Dispose()
                 myPenrodadentadapm = New Pen(Color.Blue, 1)
             End If
         End If
 
         Dim myPenrcnt As New Pen(Color.Orange, 2) 'rgd rcnt Verde
         If Preview.CheckBox3.Checked = True Then
+            myPenrcnt.Dispose()
             myPenrcnt = New Pen(Color.Orange, 2)
         Else
             If RODAG3 = 1 Then
+                myPenrcnt.Dispose()
                 myPenrcnt = New Pen(Color.Green, 1)
             End If
             If RODAG3 = 2 Then
+                myPenrcnt.Dispose()
                 myPenrcnt = New Pen(Color.Blue, 1)
             End If
         End If
         Dim myPenrcntpm As New Pen(Color.Orange, 2) 'rgd rcnt Verde
         If Preview.CheckBox3.Checked = True Then
+            myPenrcntpm.Dispose()
             myPenrcntpm = New Pen(Color.Orange, 2)
         Else
             If RODAG3 = 1 Then
+                myPenrcntpm.Dispose()
                 myPenrcntpm = New Pen(Color.Green, 1)
             End If
             If RODAG3 = 2 Then
+                myPenrcntpm.Dispose()
                 myPenrcntpm = New Pen(Color.Blue, 1)
             End If
         End If
 
         Dim myPendca As New Pen(Color.LightBlue, 2) ' rgd A Verde
         If Preview.CheckBox5.Checked = True Then
+            myPendca.Dispose()
             myPendca = New Pen(Color.LightBlue, 2)
         Else
             If RODAG3 = 1 Then
+                myPendca.Dispose()
                 myPendca = New Pen(Color.Green, 1)
             End If
             If RODAG3 = 2 Then
+                myPendca.Dispose()
                 myPendca = New Pen(Color.Blue, 1)
             End If
         End If
@@ -74,18 +89,24 @@ Module Preview_generico_a90_v2
         Dim myPenDIG3 As New Pen(Color.LightGreen, 1) 'rgd A Verde ok preto
         Dim myPenDBG3 As New Pen(Color.Green, 1) 'rgd A Verde ok
         If RODAG3 = 1 Then
+            myPenDBG3.Dispose()
             myPenDBG3 = New Pen(Color.Green, 1)
         End If
         If RODAG3 = 2 Then
+            myPenDBG3.Dispose()
             myPenDBG3 = New Pen(Color.Blue, 1)
         End If
         Dim myPenDPG3 As New Pen(Color.Black, 1) 'rgd A Verde ok
         If RODAG3 = 1 Then
+            myPenDPG3.Dispose()
             myPenDPG3 = New Pen(Color.Black, 1)
         End If
         If RODAG3 = 2 Then
+            myPenDPG3.Dispose()
             myPenDPG3 = New Pen(Color.Black, 1)
         End If
+
+        Try
 
         Dim ponto7 As Double, cont7 As Double, cont8 As Int32
         Dim n As Int32 = 100
@@ -707,11 +728,11 @@ Module Preview_generico_a90_v2
                             Irange3cnt2.Height = (2 * RPG3) * escformdes
 
                             If RODAG3 = 2 Then
-                                angxx = ((90 + (xxa * 180 / Math.PI)) + ((360 / ZG3) * i2 + deslangprev)) + 180
-                                angycc = (90 - (xxa * 2 * 180 / Math.PI))
+                                v1 = (90 + (xxa * 180 / Math.PI) - ((360 / ZG3) * i2 + deslangprev)) + 180
+                                v2 = (90 - (xxa * 2 * 180 / Math.PI))
                             Else
-                                angxx = (90 + (xxa * 180 / Math.PI)) + ((360 / ZG3) * i2 + deslangprev)
-                                angycc = (90 - (xxa * 2 * 180 / Math.PI))
+                                v1 = ((90 + (xxa * 180 / Math.PI)) - ((360 / ZG3) * i2 + deslangprev))
+                                v2 = (90 - (xxa * 2 * 180 / Math.PI))
                             End If
 
                             myGraphicsr2.DrawArc(myPenrodadentada, Irange3cnt2, v1, v2)
@@ -828,8 +849,8 @@ Module Preview_generico_a90_v2
                         Irange3cnt2.Height = (2 * RPG3) * escformdes
 
                         If RODAG3 = 2 Then
-                            v1 = (90 + (xxa * 2 * 180 / Math.PI) - ((360 / ZG3) * i2 + deslangprev)) + 180
-                            v2 = (90 - (xxa * 180 / Math.PI))
+                            v1 = (90 + (xxa * 180 / Math.PI) - ((360 / ZG3) * i2 + deslangprev)) + 180
+                            v2 = (90 - (xxa * 2 * 180 / Math.PI))
                         Else
                             ' For the mirrored arc the rotation is subtracted from the start
                             ' angle, because negating y reverses the direction of angles.
@@ -886,6 +907,18 @@ Module Preview_generico_a90_v2
             End If
 
         End If
+
+        Finally
+            myPen.Dispose()
+            myPenrodadentada.Dispose()
+            myPenrodadentadapm.Dispose()
+            myPenrcnt.Dispose()
+            myPenrcntpm.Dispose()
+            myPendca.Dispose()
+            myPenDIG3.Dispose()
+            myPenDBG3.Dispose()
+            myPenDPG3.Dispose()
+        End Try
 
     End Sub
 
