@@ -11,46 +11,46 @@ Module Preview_generico_a90_v3
         Dim myPenLineColorEvo As New Pen(Color.Green, 1)
         Dim myPenLineColorExt As New Pen(Color.Red, 2)
         If Preview.CheckBox4.Checked = True Then
-            myPenLineColorExt = New Pen(Color.Red, 2)
+            myPenLineColorExt.Dispose() : myPenLineColorExt = New Pen(Color.Red, 2)
         Else
-            If RODAG3 = 1 Then myPenLineColorExt = New Pen(Color.Green, 1)
-            If RODAG3 = 2 Then myPenLineColorExt = New Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then myPenLineColorExt.Dispose() : myPenLineColorExt = New Pen(Color.Green, 1)
+            If RODAG3 = 2 Then myPenLineColorExt.Dispose() : myPenLineColorExt = New Pen(Color.Blue, 1)
         End If
         Dim myPenLineColorExtd As New Pen(Color.Red, 2)
         If Preview.CheckBox4.Checked = True Then
-            myPenLineColorExtd = New Pen(Color.Red, 2)
+            myPenLineColorExtd.Dispose() : myPenLineColorExtd = New Pen(Color.Red, 2)
         Else
-            If RODAG3 = 1 Then myPenLineColorExtd = New Pen(Color.Green, 1)
-            If RODAG3 = 2 Then myPenLineColorExtd = New Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then myPenLineColorExtd.Dispose() : myPenLineColorExtd = New Pen(Color.Green, 1)
+            If RODAG3 = 2 Then myPenLineColorExtd.Dispose() : myPenLineColorExtd = New Pen(Color.Blue, 1)
         End If
         Dim myPenLineColor1 As New Pen(Color.Orange, 2)
         If Preview.CheckBox3.Checked = True Then
-            myPenLineColor1 = New Pen(Color.Orange, 2)
+            myPenLineColor1.Dispose() : myPenLineColor1 = New Pen(Color.Orange, 2)
         Else
-            If RODAG3 = 1 Then myPenLineColor1 = New Pen(Color.Green, 1)
-            If RODAG3 = 2 Then myPenLineColor1 = New Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then myPenLineColor1.Dispose() : myPenLineColor1 = New Pen(Color.Green, 1)
+            If RODAG3 = 2 Then myPenLineColor1.Dispose() : myPenLineColor1 = New Pen(Color.Blue, 1)
         End If
         Dim myPenLineColor1d As New Pen(Color.Orange, 2)
         If Preview.CheckBox3.Checked = True Then
-            myPenLineColor1d = New Pen(Color.Orange, 2)
+            myPenLineColor1d.Dispose() : myPenLineColor1d = New Pen(Color.Orange, 2)
         Else
-            If RODAG3 = 1 Then myPenLineColor1d = New Pen(Color.Green, 1)
-            If RODAG3 = 2 Then myPenLineColor1d = New Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then myPenLineColor1d.Dispose() : myPenLineColor1d = New Pen(Color.Green, 1)
+            If RODAG3 = 2 Then myPenLineColor1d.Dispose() : myPenLineColor1d = New Pen(Color.Blue, 1)
         End If
         Dim myPenLineColor2 As New Pen(Color.LightBlue, 2)
         If Preview.CheckBox5.Checked = True Then
-            myPenLineColor2 = New Pen(Color.LightBlue, 2)
+            myPenLineColor2.Dispose() : myPenLineColor2 = New Pen(Color.LightBlue, 2)
         Else
-            If RODAG3 = 1 Then myPenLineColor2 = New Pen(Color.Green, 1)
-            If RODAG3 = 2 Then myPenLineColor2 = New Pen(Color.Blue, 1)
+            If RODAG3 = 1 Then myPenLineColor2.Dispose() : myPenLineColor2 = New Pen(Color.Green, 1)
+            If RODAG3 = 2 Then myPenLineColor2.Dispose() : myPenLineColor2 = New Pen(Color.Blue, 1)
         End If
         Dim myPenLineColor3 As New Pen(Color.LightGreen, 1)
         Dim myPenLineColor4 As New Pen(Color.Green, 1)
-        If RODAG3 = 1 Then myPenLineColor4 = New Pen(Color.Green, 1)
-        If RODAG3 = 2 Then myPenLineColor4 = New Pen(Color.Blue, 1)
+        If RODAG3 = 1 Then myPenLineColor4.Dispose() : myPenLineColor4 = New Pen(Color.Green, 1)
+        If RODAG3 = 2 Then myPenLineColor4.Dispose() : myPenLineColor4 = New Pen(Color.Blue, 1)
         Dim myPenLineColorQQ As New Pen(Color.Black, 1)
-        If RODAG3 = 1 Then myPenLineColorQQ = New Pen(Color.Black, 1)
-        If RODAG3 = 2 Then myPenLineColorQQ = New Pen(Color.Black, 1)
+        If RODAG3 = 1 Then myPenLineColorQQ.Dispose() : myPenLineColorQQ = New Pen(Color.Black, 1)
+        If RODAG3 = 2 Then myPenLineColorQQ.Dispose() : myPenLineColorQQ = New Pen(Color.Black, 1)
 
         ' Point arrays are sized 0..np, and the root point is written to the fixed index 100
         ' further down. If np changes, that index must change with it.
@@ -266,6 +266,9 @@ Module Preview_generico_a90_v3
         Dim ddd, ABC123 As Single
         If RODAG3 = 1 Then
             If Internayes = 1 Then deslangprev = 0 Else deslangprev = (180 / ZG3)
+            If PrevInvoyn = 1 Then
+                If PrevInvoVao = 1 Then deslangprev = (180 / ZG3) Else deslangprev = 0
+            End If
             ddd = CSng(deslangprev)
             ' GDI+ DrawArc takes the start angle and sweep in degrees, with 0 on the +x axis. This
             ' draws the land of the unrotated tooth, and the loop repeats it at every further
@@ -690,11 +693,11 @@ Module Preview_generico_a90_v3
 
 
                             If RODAG3 = 2 Then
-                                ABGN_INICIAL = 90 + (FD1 * 180 / Math.PI) + ((360 / ZG3) * (pa) + deslangprev) + 180
-                                ABGN_FINAL = 90 - (FD1 * 2 * 180 / Math.PI)
+                                ABGN_INICIAL2 = 90 + (FD1 * 180 / Math.PI) - ((360 / ZG3) * (pa) + deslangprev) + 180
+                                ABGN_FINAL2 = 90 - (FD1 * 2 * 180 / Math.PI)
                             Else
-                                ABGN_INICIAL = 90 + (FD1 * 180 / Math.PI) + ((360 / ZG3) * (pa) + deslangprev)
-                                ABGN_FINAL = 90 - (FD1 * 2 * 180 / Math.PI)
+                                ABGN_INICIAL2 = 90 + (FD1 * 180 / Math.PI) - ((360 / ZG3) * (pa) + deslangprev)
+                                ABGN_FINAL2 = 90 - (FD1 * 2 * 180 / Math.PI)
                             End If
 
                             myGraphicsr2.DrawArc(myPenLineColorExt, FR_ARCO_mach12, ABGN_INICIAL2, ABGN_FINAL2)                ' DESENHA OS ARCOS do lado  + ANG_x1ME
@@ -833,8 +836,8 @@ Module Preview_generico_a90_v3
 
 
                         If RODAG3 = 2 Then
-                            ABGN_INICIAL2 = 90 + (FD1 * 2 * 180 / Math.PI) - ((360 / ZG3) * (pa) + deslangprev) + 180
-                            ABGN_FINAL2 = 90 - (FD1 * 180 / Math.PI)
+                            ABGN_INICIAL2 = 90 + (FD1 * 180 / Math.PI) - ((360 / ZG3) * (pa) + deslangprev) + 180
+                            ABGN_FINAL2 = 90 - (FD1 * 2 * 180 / Math.PI)
                         Else
                             ABGN_INICIAL2 = 90 + (FD1 * 180 / Math.PI) - ((360 / ZG3) * (pa) + deslangprev)
                             ABGN_FINAL2 = 90 - (FD1 * 2 * 180 / Math.PI)
@@ -881,6 +884,16 @@ Module Preview_generico_a90_v3
                 End Using
             End If
         End If
+
+        myPenLineColorEvo.Dispose()
+        myPenLineColorExt.Dispose()
+        myPenLineColorExtd.Dispose()
+        myPenLineColor1.Dispose()
+        myPenLineColor1d.Dispose()
+        myPenLineColor2.Dispose()
+        myPenLineColor3.Dispose()
+        myPenLineColor4.Dispose()
+        myPenLineColorQQ.Dispose()
 
     End Sub
 
