@@ -12,61 +12,61 @@ Module Preview_generico_a90_v4
         ' than 1 or 2 keeps the highlight pen.
         Dim Canetag3vd As New Pen(Color.Red, 2)
         If Preview.CheckBox4.Checked = True Then
-            Canetag3vd = New Pen(Color.Red, 2)
+            Canetag3vd.Color = Color.Red : Canetag3vd.Width = 2
         Else
             If RODAG3 = 1 Then
-                Canetag3vd = New Pen(Color.Green, 1)
+                Canetag3vd.Color = Color.Green : Canetag3vd.Width = 1
             End If
             If RODAG3 = 2 Then
-                Canetag3vd = New Pen(Color.Blue, 1)
+                Canetag3vd.Color = Color.Blue : Canetag3vd.Width = 1
             End If
         End If
 
         Dim Canetag3vdexterno As New Pen(Color.Red, 2)
         If Preview.CheckBox4.Checked = True Then
-            Canetag3vdexterno = New Pen(Color.Red, 2)
+            Canetag3vdexterno.Color = Color.Red : Canetag3vdexterno.Width = 2
         Else
             If RODAG3 = 1 Then
-                Canetag3vdexterno = New Pen(Color.Green, 1)
+                Canetag3vdexterno.Color = Color.Green : Canetag3vdexterno.Width = 1
             End If
             If RODAG3 = 2 Then
-                Canetag3vdexterno = New Pen(Color.Blue, 1)
+                Canetag3vdexterno.Color = Color.Blue : Canetag3vdexterno.Width = 1
             End If
         End If
 
         Dim Canetag3la As New Pen(Color.Orange, 2)
         If Preview.CheckBox3.Checked = True Then
-            Canetag3la = New Pen(Color.Orange, 2)
+            Canetag3la.Color = Color.Orange : Canetag3la.Width = 2
         Else
             If RODAG3 = 1 Then
-                Canetag3la = New Pen(Color.Green, 1)
+                Canetag3la.Color = Color.Green : Canetag3la.Width = 1
             End If
             If RODAG3 = 2 Then
-                Canetag3la = New Pen(Color.Blue, 1)
+                Canetag3la.Color = Color.Blue : Canetag3la.Width = 1
             End If
         End If
 
         Dim Canetag3lainterno As New Pen(Color.Orange, 2)
         If Preview.CheckBox3.Checked = True Then
-            Canetag3lainterno = New Pen(Color.Orange, 2)
+            Canetag3lainterno.Color = Color.Orange : Canetag3lainterno.Width = 2
         Else
             If RODAG3 = 1 Then
-                Canetag3lainterno = New Pen(Color.Green, 1)
+                Canetag3lainterno.Color = Color.Green : Canetag3lainterno.Width = 1
             End If
             If RODAG3 = 2 Then
-                Canetag3lainterno = New Pen(Color.Blue, 1)
+                Canetag3lainterno.Color = Color.Blue : Canetag3lainterno.Width = 1
             End If
         End If
 
         Dim Canetag3ct As New Pen(Color.LightBlue, 2)
         If Preview.CheckBox5.Checked = True Then
-            Canetag3ct = New Pen(Color.LightBlue, 2)
+            Canetag3ct.Color = Color.LightBlue : Canetag3ct.Width = 2
         Else
             If RODAG3 = 1 Then
-                Canetag3ct = New Pen(Color.Green, 1)
+                Canetag3ct.Color = Color.Green : Canetag3ct.Width = 1
             End If
             If RODAG3 = 2 Then
-                Canetag3ct = New Pen(Color.Blue, 1)
+                Canetag3ct.Color = Color.Blue : Canetag3ct.Width = 1
             End If
         End If
 
@@ -74,18 +74,18 @@ Module Preview_generico_a90_v4
 
         Dim Canetag3center As New Pen(Color.Green, 1)
         If RODAG3 = 1 Then
-            Canetag3center = New Pen(Color.Green, 1)
+            Canetag3center.Color = Color.Green : Canetag3center.Width = 1
         End If
         If RODAG3 = 2 Then
-            Canetag3center = New Pen(Color.Blue, 1)
+            Canetag3center.Color = Color.Blue : Canetag3center.Width = 1
         End If
 
         Dim Canetag3eci As New Pen(Color.Black, 1)
         If RODAG3 = 1 Then
-            Canetag3eci = New Pen(Color.Black, 1)
+            Canetag3eci.Color = Color.Black : Canetag3eci.Width = 1
         End If
         If RODAG3 = 2 Then
-            Canetag3eci = New Pen(Color.Black, 1)
+            Canetag3eci.Color = Color.Black : Canetag3eci.Width = 1
         End If
 
 
@@ -383,13 +383,15 @@ Module Preview_generico_a90_v4
         Dim angmudg3 As Single
         Dim dentadog3i As Single
 
-        ' This overrides the deslangprev set above for gear 1. The PrevInvoyn choice therefore no
-        ' longer applies to the teeth drawn from here on.
+        ' This resets the deslangprev for gear 1 from Internayes unless the file overlay is on, in
+        ' which case the PrevInvoVao phase set above is kept.
         If RODAG3 = 1 Then
-            If Internayes = 1 Then
-                deslangprev = 0
-            Else
-                deslangprev = 180 / (ZG3)
+            If PrevInvoyn <> 1 Then
+                If Internayes = 1 Then
+                    deslangprev = 0
+                Else
+                    deslangprev = 180 / (ZG3)
+                End If
             End If
             angmudg3 = deslangprev
             ' GDI+ angles are in degrees, clockwise from the +X axis. Each arc runs from
@@ -878,11 +880,11 @@ Module Preview_generico_a90_v4
                             CirculoX3dentado.Height = 2 * RPG3 * escformdes
 
                             If RODAG3 = 2 Then
-                                ang_c0 = 90 + anguloevoXAP_INVOLUTE3 * 180 / Math.PI + (360 / ZG3 * (v_grgA) + deslangprev) + 180
-                                deslang_p0 = 90 - anguloevoXAP_INVOLUTE3 * 2 * 180 / Math.PI
+                                ang_c0X = 90 + anguloevoXAP_INVOLUTE3 * 180 / Math.PI - (360 / ZG3 * (v_grgA) + deslangprev) + 180
+                                deslang_p0X = 90 - anguloevoXAP_INVOLUTE3 * 2 * 180 / Math.PI
                             Else
-                                ang_c0 = 90 + anguloevoXAP_INVOLUTE3 * 180 / Math.PI + (360 / ZG3 * (v_grgA) + deslangprev)
-                                deslang_p0 = 90 - anguloevoXAP_INVOLUTE3 * 2 * 180 / Math.PI
+                                ang_c0X = 90 + anguloevoXAP_INVOLUTE3 * 180 / Math.PI - (360 / ZG3 * (v_grgA) + deslangprev)
+                                deslang_p0X = 90 - anguloevoXAP_INVOLUTE3 * 2 * 180 / Math.PI
                             End If
 
                             myGraphicsr3.DrawArc(Canetag3vd, CirculoX3dentado, ang_c0X, deslang_p0X)
@@ -1026,8 +1028,8 @@ Module Preview_generico_a90_v4
                         CirculoX3dentado.Height = 2 * RPG3 * escformdes
 
                         If RODAG3 = 2 Then
-                            ang_c0X = 90 + anguloevoXAP_INVOLUTE3 * 2 * 180 / Math.PI - (360 / ZG3 * (v_grg) + deslangprev) + 180
-                            deslang_p0X = 90 - anguloevoXAP_INVOLUTE3 * 180 / Math.PI
+                            ang_c0X = 90 + anguloevoXAP_INVOLUTE3 * 180 / Math.PI - (360 / ZG3 * (v_grg) + deslangprev) + 180
+                            deslang_p0X = 90 - anguloevoXAP_INVOLUTE3 * 2 * 180 / Math.PI
                         Else
                             ang_c0X = 90 + anguloevoXAP_INVOLUTE3 * 180 / Math.PI - (360 / ZG3 * (v_grg) + deslangprev)
                             deslang_p0X = 90 - anguloevoXAP_INVOLUTE3 * 2 * 180 / Math.PI
@@ -1092,6 +1094,17 @@ Module Preview_generico_a90_v4
             End Using
 
         End If
+
+        Canetag3.Dispose()
+        Canetag3vd.Dispose()
+        Canetag3vdexterno.Dispose()
+        Canetag3la.Dispose()
+        Canetag3lainterno.Dispose()
+        Canetag3ct.Dispose()
+        Canetag3auxg3.Dispose()
+        Canetag3center.Dispose()
+        Canetag3eci.Dispose()
+        Canetag3eca.Dispose()
 
         ' Assigning PrintImagem hands the finished bitmap to the preview box.
         Preview.PictureBox2.Image = PrintImagem
