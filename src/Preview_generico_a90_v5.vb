@@ -12,6 +12,7 @@ Module Preview_generico_a90_v5
 
         ' Drawing goes onto PrintImagem without clearing it. The image is shown only when it is
         ' assigned at 1003.
+        If myGraphicsr3 IsNot Nothing Then myGraphicsr3.Dispose()
         myGraphicsr3 = Graphics.FromImage(PrintImagem)
         primeiraimg = 1
         Espess_linha = Preview.TrackBar1.Value
@@ -704,7 +705,7 @@ Module Preview_generico_a90_v5
                             If y1 = 1 Then
                                 ' For the first position only, the fillet points are appended
                                 ' after the flank segments as segment end points. The loop at 657
-                                ' then chains each start to the previous end.
+                                ' then turns each pair of consecutive points into a segment.
                                 XFMatriztotal(transp28 + erv) = XaposROT
                                 YFMatriztotal(transp28 + erv) = YaposROT
 
@@ -728,8 +729,10 @@ Module Preview_generico_a90_v5
                         aux10x1 = " "
                         For erv2 = 1 To 30
                             If y1 = 1 Then
-                                XIMatriztotal(transp28 + erv2) = XFMatriztotal(transp28 + erv2 - 1)
-                                YIMatriztotal(transp28 + erv2) = YFMatriztotal(transp28 + erv2 - 1)
+                                XIMatriztotal(transp28 + erv2) = XFMatriztotal(transp28 + erv2)
+                                YIMatriztotal(transp28 + erv2) = YFMatriztotal(transp28 + erv2)
+                                XFMatriztotal(transp28 + erv2) = XFMatriztotal(transp28 + erv2 + 1)
+                                YFMatriztotal(transp28 + erv2) = YFMatriztotal(transp28 + erv2 + 1)
                             End If
                             myGraphicsr3.DrawLine(PenRetaXmin, (X1troc(50 + erv2)) + centroformxpr + DXform + ajuRZ, (-1 * Y1troc(50 + erv2)) + centroformypr + DYform, (X1troc(50 + erv2 + 1)) + centroformxpr + DXform + ajuRZ, (-1 * Y1troc(50 + erv2 + 1)) + centroformypr + DYform)
 
@@ -838,8 +841,8 @@ Module Preview_generico_a90_v5
 
                         ' Positive 360 / ZG3 steps still visit all ZG3 tooth positions, like the
                         ' negative steps in the flank loop.
-                        If RODAG3 = 1 Then angrot = (((360) / ZG3) * cont21) + deslangprev + Ang_animacao
-                        If RODAG3 = 2 Then angrot = (((360) / ZG3) * cont21) + deslangprev + Ang_animacao + 180
+                        If RODAG3 = 1 Then angrot = (((360) / ZG3) * cont21) + deslangprev
+                        If RODAG3 = 2 Then angrot = (((360) / ZG3) * cont21) + deslangprev + 180
                         Gira_pontos_1()
                         myrec1x.X = ((x1af - RPG3) * escformdes + centroformxpr + DXform + ajuRZ)
                         myrec1x.Y = ((y1af - RPG3) * escformdes + centroformypr + DYform)  'raio ponto origem com y1
@@ -867,6 +870,11 @@ Module Preview_generico_a90_v5
                         myrec1t.Y = ((-(y1af + RPG3)) * escformdes + centroformypr + DYform)  'raio ponto origem com y1
                         myrec1t.Width = 2 * RPG3 * escformdes
                         myrec1t.Height = 2 * RPG3 * escformdes
+                        If RODAG3 = 2 Then
+                            deltacorang2 = 90 + ((deslanggGS * 180 / Math.PI)) - (((360) / ZG3) * cont22 + deslangprev) + 180
+                        Else
+                            deltacorang2 = 90 + ((deslanggGS * 180 / Math.PI)) - (((360) / ZG3) * cont22 + deslangprev)
+                        End If
 
                         myGraphicsr3.DrawArc(PenRetaXmin, myrec1t, deltacorang2, deltacorang3)
 
@@ -976,12 +984,12 @@ Module Preview_generico_a90_v5
                     myrec1sd.Height = 2 * RPG3 * escformdes
 
                     If RODAG3 = 2 Then
-                        deltacorang4 = 90 + ((Aux0 * 2 * 180 / Math.PI)) - ((360 / ZG3) * k1i + deslangprev + Ang_animacao) + 180
-                        deltacorang5 = 90 - ((Aux0 * 180 / Math.PI))
+                        deltacorang4 = 90 + ((Aux0 * 180 / Math.PI)) - ((360 / ZG3) * k1i + deslangprev) + 180
+                        deltacorang5 = 90 - ((Aux0 * 2 * 180 / Math.PI))
 
                     Else
 
-                        deltacorang4 = 90 + ((Aux0 * 180 / Math.PI)) - ((360 / ZG3) * k1i + deslangprev + Ang_animacao)
+                        deltacorang4 = 90 + ((Aux0 * 180 / Math.PI)) - ((360 / ZG3) * k1i + deslangprev)
                         deltacorang5 = 90 - ((Aux0 * 2 * 180 / Math.PI))
                     End If
 
@@ -1092,6 +1100,10 @@ saltoescalonexterno:
                 End While
             End Using
         End If
+
+        PenCirculoP.Dispose() : PenRetaXmin.Dispose() : PenRetaXmin1Z.Dispose() : PenRetaEscalon.Dispose() : PenRetaEscalon1Z.Dispose()
+        PenCirDb.Dispose() : PenCirculoHeelP.Dispose() : PenCirculoExtP.Dispose() : PenCirDs.Dispose() : PenCirDa.Dispose()
+        PenCirDp.Dispose() : PenCirDh.Dispose() : PenMuestra.Dispose() : PenAnimada1.Dispose() : PenAnimada2.Dispose()
 
         Preview.PictureBox2.Image = PrintImagem
 
