@@ -20,46 +20,46 @@ Module Preview_generico_a90_v5_CRE
         Dim drawPenv_CRE As New Pen(Color.Green, 1)
         Dim drawPen1_CRE As New Pen(Color.Red, 2)
         If Preview_CRE.CheckBox4_CRE.Checked Then
-            drawPen1_CRE = New Pen(Color.Red, 2)
+            drawPen1_CRE.Dispose() : drawPen1_CRE = New Pen(Color.Red, 2)
         Else
-            If RODAG4 = 1 Then drawPen1_CRE = New Pen(Color.Green, Espess_linha_CRE)
-            If RODAG4 = 2 Then drawPen1_CRE = New Pen(Color.Blue, Espess_linha_CRE)
+            If RODAG4 = 1 Then drawPen1_CRE.Dispose() : drawPen1_CRE = New Pen(Color.Green, Espess_linha_CRE)
+            If RODAG4 = 2 Then drawPen1_CRE.Dispose() : drawPen1_CRE = New Pen(Color.Blue, Espess_linha_CRE)
         End If
         Dim drawPen1_ANT_CRE As New Pen(Color.Red, 2)
         If Preview_CRE.CheckBox4_CRE.Checked Then
-            drawPen1_ANT_CRE = New Pen(Color.Red, 2)
+            drawPen1_ANT_CRE.Dispose() : drawPen1_ANT_CRE = New Pen(Color.Red, 2)
         Else
-            If RODAG4 = 1 Then drawPen1_ANT_CRE = New Pen(Color.Green, Espess_linha_CRE)
-            If RODAG4 = 2 Then drawPen1_ANT_CRE = New Pen(Color.Blue, Espess_linha_CRE)
+            If RODAG4 = 1 Then drawPen1_ANT_CRE.Dispose() : drawPen1_ANT_CRE = New Pen(Color.Green, Espess_linha_CRE)
+            If RODAG4 = 2 Then drawPen1_ANT_CRE.Dispose() : drawPen1_ANT_CRE = New Pen(Color.Blue, Espess_linha_CRE)
         End If
         Dim drawPen2_ANT_CRE As New Pen(Color.Orange, 2)
         If Preview_CRE.CheckBox3_CRE.Checked Then
-            drawPen2_ANT_CRE = New Pen(Color.Orange, 2)
+            drawPen2_ANT_CRE.Dispose() : drawPen2_ANT_CRE = New Pen(Color.Orange, 2)
         Else
-            If RODAG4 = 1 Then drawPen2_ANT_CRE = New Pen(Color.Green, Espess_linha_CRE)
-            If RODAG4 = 2 Then drawPen2_ANT_CRE = New Pen(Color.Blue, Espess_linha_CRE)
+            If RODAG4 = 1 Then drawPen2_ANT_CRE.Dispose() : drawPen2_ANT_CRE = New Pen(Color.Green, Espess_linha_CRE)
+            If RODAG4 = 2 Then drawPen2_ANT_CRE.Dispose() : drawPen2_ANT_CRE = New Pen(Color.Blue, Espess_linha_CRE)
         End If
         Dim drawPen2_CRE As New Pen(Color.Orange, 2)
         If Preview_CRE.CheckBox3_CRE.Checked Then
-            drawPen2_CRE = New Pen(Color.Orange, 2)
+            drawPen2_CRE.Dispose() : drawPen2_CRE = New Pen(Color.Orange, 2)
         Else
-            If RODAG4 = 1 Then drawPen2_CRE = New Pen(Color.Green, Espess_linha_CRE)
-            If RODAG4 = 2 Then drawPen2_CRE = New Pen(Color.Blue, Espess_linha_CRE)
+            If RODAG4 = 1 Then drawPen2_CRE.Dispose() : drawPen2_CRE = New Pen(Color.Green, Espess_linha_CRE)
+            If RODAG4 = 2 Then drawPen2_CRE.Dispose() : drawPen2_CRE = New Pen(Color.Blue, Espess_linha_CRE)
         End If
         Dim drawPen4_CRE As New Pen(Color.LightBlue, 2)
         If Preview_CRE.CheckBox5_CRE.Checked Then
-            drawPen4_CRE = New Pen(Color.LightBlue, 2)
+            drawPen4_CRE.Dispose() : drawPen4_CRE = New Pen(Color.LightBlue, 2)
         Else
-            If RODAG4 = 1 Then drawPen4_CRE = New Pen(Color.Green, Espess_linha_CRE)
-            If RODAG4 = 2 Then drawPen4_CRE = New Pen(Color.Blue, Espess_linha_CRE)
+            If RODAG4 = 1 Then drawPen4_CRE.Dispose() : drawPen4_CRE = New Pen(Color.Green, Espess_linha_CRE)
+            If RODAG4 = 2 Then drawPen4_CRE.Dispose() : drawPen4_CRE = New Pen(Color.Blue, Espess_linha_CRE)
         End If
         Dim drawPen5_CRE As New Pen(Color.LightGreen, 1)
         Dim drawPen3_CRE As New Pen(Color.Green, Espess_linha_CRE)
-        If RODAG4 = 1 Then drawPen3_CRE = New Pen(Color.Green, Espess_linha_CRE)
-        If RODAG4 = 2 Then drawPen3_CRE = New Pen(Color.Blue, Espess_linha_CRE)
+        If RODAG4 = 1 Then drawPen3_CRE.Dispose() : drawPen3_CRE = New Pen(Color.Green, Espess_linha_CRE)
+        If RODAG4 = 2 Then drawPen3_CRE.Dispose() : drawPen3_CRE = New Pen(Color.Blue, Espess_linha_CRE)
         Dim drawPen6_CRE As New Pen(Color.Black, 1)
-        If RODAG4 = 1 Then drawPen6_CRE = New Pen(Color.Black, 1)
-        If RODAG4 = 2 Then drawPen6_CRE = New Pen(Color.Black, 1)
+        If RODAG4 = 1 Then drawPen6_CRE.Dispose() : drawPen6_CRE = New Pen(Color.Black, 1)
+        If RODAG4 = 2 Then drawPen6_CRE.Dispose() : drawPen6_CRE = New Pen(Color.Black, 1)
         Dim drawPen9_CRE As New Pen(Color.Black, Espess_linha_CRE)
         Dim drawPen10_CRE As New Pen(Color.Orange, 1)
         Dim drawPen11_CRE As New Pen(Color.Black, 1)
@@ -589,7 +589,7 @@ Module Preview_generico_a90_v5_CRE
                             ' The degree factors cancel, so the result is in radians.
                             Dim ANG2final_CRE As Double = ((180 / Math.PI) * ((Math.PI / ZG3_CRE) - (ANG2fini_CRE / (DPG3_CRE / 2)) - involYfaca_CRE)) * Math.PI / 180
 
-                            Ppoint_CRE(i_CRE) = P1_CRE * Math.Sin(ANG2final_CRE) / Math.Cos(AHRADG3) * escformdes_CRE
+                            Ppoint_CRE(i_CRE) = P1_CRE * Math.Sin(ANG2final_CRE) / Math.Cos(AHRADG4) * escformdes_CRE
                             XPPoint_CRE(i_CRE) = P1_CRE * Math.Cos(ANG2final_CRE) * escformdes_CRE
 
                             strpontosMD_CRE = strpontosMD_CRE & XPPoint_CRE(i_CRE) & "," & Ppoint_CRE(i_CRE) & Environment.NewLine
@@ -635,7 +635,7 @@ Module Preview_generico_a90_v5_CRE
                                 X1troc_CRE(50 + i_CRE) = x1af
                                 Y1troc_CRE(50 + i_CRE) = y1af
 
-                                Gira_pontos_1_ANI(X1troc(i_CRE), 1 * Y1troc(i_CRE), 0)
+                                Gira_pontos_1_ANI(X1troc_CRE(i_CRE), 1 * Y1troc_CRE(i_CRE), 0)
 
                                 If j_CRE = 1 Then
                                     XFMatriztotal_CRE(transp28cre + i_CRE) = XaposROT
@@ -760,8 +760,8 @@ Module Preview_generico_a90_v5_CRE
                         For j_CRE As Integer = 1 To ZG4
                             x1a0 = deltaX_CRE
                             y1a0 = deltaY_CRE
-                            If RODAG4 = 1 Then angrot = ((360 / ZG4) * j_CRE) + deslangprev_CRE + Ang_animacao_CRE
-                            If RODAG4 = 2 Then angrot = ((360 / ZG4) * j_CRE) + deslangprev_CRE + Ang_animacao_CRE + 180
+                            If RODAG4 = 1 Then angrot = ((360 / ZG4) * j_CRE) + deslangprev_CRE
+                            If RODAG4 = 2 Then angrot = ((360 / ZG4) * j_CRE) + deslangprev_CRE + 180
                             Gira_pontos_1()
                             myRectangle4_CRE.X = ((x1af - RPG4) * escformdes_CRE) + centroformxpr_CRE + DXform_CRE + desigualdentedesenho
                             myRectangle4_CRE.Y = ((y1af - RPG4) * escformdes_CRE) + centroformypr_CRE + DYform_CRE
@@ -787,11 +787,11 @@ Module Preview_generico_a90_v5_CRE
                             myRectangle5_CRE.Width = 2 * (RPG4) * escformdes_CRE
                             myRectangle5_CRE.Height = 2 * (RPG4) * escformdes_CRE
                             If RODAG4 = 2 Then
-                                Dim tetgg_CRE As Single = ((90 + (TetYFE_CRE * 180 / Math.PI)) + ((360 / ZG4) * j_CRE + deslangprev_CRE)) + 180
-                                Dim tetgrr_CRE As Single = 90 - (TetYFE_CRE * 2 * 180 / Math.PI)
+                                tetrad2_CRE = ((90 + (TetYFE_CRE * 180 / Math.PI)) - ((360 / ZG4) * j_CRE + deslangprev_CRE)) + 180
+                                tetgraus2_CRE = 90 - (TetYFE_CRE * 2 * 180 / Math.PI)
                             Else
-                                Dim tetgg_CRE As Single = ((90 + (TetYFE_CRE * 180 / Math.PI)) + ((360 / ZG4) * j_CRE + deslangprev_CRE))
-                                Dim tetgrr_CRE As Single = 90 - (TetYFE_CRE * 2 * 180 / Math.PI)
+                                tetrad2_CRE = ((90 + (TetYFE_CRE * 180 / Math.PI)) - ((360 / ZG4) * j_CRE + deslangprev_CRE))
+                                tetgraus2_CRE = 90 - (TetYFE_CRE * 2 * 180 / Math.PI)
                             End If
                             myGraphicsr4.DrawArc(drawPen1_CRE, myRectangle5_CRE, tetrad2_CRE, tetgraus2_CRE)
                         Next
@@ -909,12 +909,13 @@ Module Preview_generico_a90_v5_CRE
                         myRectangle5_1_CRE.Width = 2 * (RPG4) * escformdes_CRE
                         myRectangle5_1_CRE.Height = 2 * (RPG4) * escformdes_CRE
                         If RODAG4 = 2 Then
-                            VARINT1_CRE = ((90 + (TetYFE1_CRE * 2 * 180 / Math.PI)) - ((360 / ZG4) * j_CRE + deslangprev_CRE + Ang_animacao)) + 180
-                            VARINT2_CRE = (90 - (TetYFE1_CRE * 180 / Math.PI))
+                            VARINT1_CRE = ((90 + (TetYFE1_CRE * 180 / Math.PI)) - ((360 / ZG4) * j_CRE + deslangprev_CRE)) + 180
+                            VARINT2_CRE = (90 - (TetYFE1_CRE * 2 * 180 / Math.PI))
                         Else
-                            VARINT1_CRE = ((90 + (TetYFE1_CRE * 180 / Math.PI)) - ((360 / ZG4) * j_CRE + deslangprev_CRE + Ang_animacao))
+                            VARINT1_CRE = ((90 + (TetYFE1_CRE * 180 / Math.PI)) - ((360 / ZG4) * j_CRE + deslangprev_CRE))
                             VARINT2_CRE = (90 - (TetYFE1_CRE * 2 * 180 / Math.PI))
                         End If
+                        myGraphicsr4.DrawArc(drawPen1_CRE, myRectangle5_1_CRE, VARINT1_CRE, VARINT2_CRE)
 
                     Next
 
@@ -973,7 +974,7 @@ Module Preview_generico_a90_v5_CRE
                     XF2Matriztotal_CRE(j_CRE) = XaposROT
                     YF2Matriztotal_CRE(j_CRE) = YaposROT
 
-                    myGraphicsr3.DrawLine(pen32_CRE, XI2Matriztotal_CRE(j_CRE) + centroformxpr_CRE + DXform_CRE + desigualdentedesenho, YI2Matriztotal_CRE(j_CRE) + centroformypr_CRE + DYform_CRE, XF2Matriztotal_CRE(j_CRE) + centroformxpr_CRE + DXform_CRE + desigualdentedesenho, YF2Matriztotal_CRE(j_CRE) + centroformypr_CRE + DYform_CRE)
+                    myGraphicsr4.DrawLine(pen32_CRE, XI2Matriztotal_CRE(j_CRE) + centroformxpr_CRE + DXform_CRE + desigualdentedesenho, YI2Matriztotal_CRE(j_CRE) + centroformypr_CRE + DYform_CRE, XF2Matriztotal_CRE(j_CRE) + centroformxpr_CRE + DXform_CRE + desigualdentedesenho, YF2Matriztotal_CRE(j_CRE) + centroformypr_CRE + DYform_CRE)
 
                 Next
 
@@ -990,6 +991,10 @@ Module Preview_generico_a90_v5_CRE
 
         ' Assigning the image is what makes the new drawing appear.
         Preview_CRE.PictureBox2_CRE.Image = PrintImagem_CRE
+
+        For Each caneta_CRE As Pen In New Pen() {drawPenv_CRE, drawPen1_CRE, drawPen1_ANT_CRE, drawPen2_ANT_CRE, drawPen2_CRE, drawPen4_CRE, drawPen5_CRE, drawPen3_CRE, drawPen6_CRE, drawPen9_CRE, drawPen10_CRE, drawPen11_CRE, drawPen12_CRE, pen32_CRE, pen31_CRE}
+            caneta_CRE.Dispose()
+        Next
 
     End Sub
 End Module
