@@ -156,7 +156,8 @@ Module Preview_r2
 
                 If Preview.CheckBox7.Checked = False Then
                 End If
-                ' transp7 is set only when the profile crosses DB2, which needs DI2 below DB2.
+                ' transp7 is set here when the profile crosses DB2, which needs DI2 below DB2;
+                ' otherwise it is set after the loop to the last point.
                 transp7 = z_I_2_cnt
                 transp11 = XF1escalaPRE(z_I_2_cnt - 1)
                 transp12 = YF1escalaPRE(z_I_2_cnt - 1)
@@ -166,6 +167,13 @@ Module Preview_r2
             End If
 
         Next
+        If transp_tm_2 = 0 Then
+            transp7 = ntpr
+            transp11 = XF1escalaPRE(ntpr)
+            transp12 = YF1escalaPRE(ntpr)
+            transp13 = XF1escalaPRE(ntpr)
+            transp14 = YF1escalaPRE(ntpr)
+        End If
 
         'DESENHAR O CIRCULO DE CABEÇA
         Dim rectcirclehead As Rectangle
@@ -199,7 +207,7 @@ Module Preview_r2
 
             'tracar face esquerda (voadura do FB ate ao FT)
             transp6 = prev_2_z2 'este transporta o z2 p a rotina de desenho do dente basico
-            For prev_2_z_2 As Double = 1 To transp7 + 1 'este varia do k=2 ao transp7-1 do desenho na face de Fr1=circ de pontas e sube para aface direita tambem
+            For prev_2_z_2 As Double = 1 To transp7 'este varia do k=2 ao transp7-1 do desenho na face de Fr1=circ de pontas e sube para aface direita tambem
                 transp9 = prev_2_z_2
                 x1a0 = XF1escalaPRE(prev_2_z_2)
                 y1a0 = YF1escalaPRE(prev_2_z_2)
@@ -438,6 +446,14 @@ Module Preview_r2
 
         '************************************************************************************************************************************************
         'END DRAWING
+        estilo_lin_prev_2.Dispose()
+        estilo_lin_prev_2_cab.Dispose()
+        estilo_lin_prev_2_cab_tr.Dispose()
+        estilo_lin_prev_2_rp.Dispose()
+        estilo_lin_prev_2_rp_tr.Dispose()
+        estilo_lin_prev_2_cir_pri.Dispose()
+        estilo_lin_prev_2_cir_bas.Dispose()
+        estilo_lin_prev_2_int.Dispose()
     End Sub
 
 
