@@ -203,6 +203,9 @@ Module Redesenha_elipse_r1
         ELIPSEI2.Width = DI1 * escformdes
         ELIPSEI2.Height = DI1 * escformdes
         teste.DrawArc(ELIPSE1, ELIPSEI2, 0, 360)
+        teste.Dispose()
+        ELIPSE1.Dispose()
+        Elipse_Agua_1.Dispose()
 
     End Sub
 
