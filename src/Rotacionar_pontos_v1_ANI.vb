@@ -13,7 +13,7 @@ Module Rotacionar_pontos_v1_ANI
         ' ********* angulo fi normal dos pontos inicial e final
         ' **************************************************
         Intere_ang = (Math.Sqrt((P1XI ^ 2) + (P1YI ^ 2)))
-        Alfares1 = Math.Atan(P1XI / P1YI)
+        Alfares1 = Math.Atan2(P1YI, P1XI)
         ' Alfares2 is a Single, so the rotated angle keeps only about 7 significant digits.
         Alfares2 = Alfares1 + angine
         ' Results go out through the module fields afinal3, XaposROT and YaposROT, which the
