@@ -109,9 +109,6 @@ Partial Public Class Sem_fim_e_Coroa
                 ' ProgressBar1.Maximum must be at least 100000, or setting Value throws
                 ' ArgumentOutOfRangeException.
                 ProgressBar1.Value = A
-                ' Set after the exit check, so when the loop breaks on pass A this still holds A -
-                ' 1 from the previous pass.
-                transpsf1 = A
             Next
 
             ' For...Next leaves A at 100001 when it runs out without Exit For, so this test means
@@ -124,6 +121,7 @@ Partial Public Class Sem_fim_e_Coroa
                 ProgressBar1.Visible = False
                 Exit Sub
             Else
+                transpsf1 = A
                 MsgBox("Módulo alcançado depois de " & transpsf1 & " tentativas.")
             End If
 

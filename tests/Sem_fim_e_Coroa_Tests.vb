@@ -90,11 +90,11 @@ Public Class Sem_fim_e_Coroa_Tests
                      End Sub, licenca:=False)
     End Sub
 
-    ''' <summary>Target 3,9: centre distance 99,5268 (4732 steps of 0,0001) gives wheel pitch
+    ''' <summary>Target 3,9: centre distance 99,5268 (4732 steps of 0,0001, the 4733rd attempt) gives wheel pitch
     ''' diameter 159,0536, transverse module 3,9763, tan β = 3,9763×2/40, β = 11,245°, normal module
     ''' 3,9763 × cos β = 3,9000. Target 2 lies beyond the 10 mm the search may move.</summary>
     <Theory>
-    <InlineData("3,9", "Módulo alcançado depois de 4732 tentativas.", "99,5268", "3,9000")>
+    <InlineData("3,9", "Módulo alcançado depois de 4733 tentativas.", "99,5268", "3,9000")>
     <InlineData("2", "Módulo não alcançado. Tente um valor mais próximo.", "100,000", "3,922")>
     Public Sub Pesquisar_busca_o_entre_centros_do_modulo_desejado(alvo As String, mensagem As String, entre_centros As String, modulo As String)
         Na_janela_sf(Sub(f)
