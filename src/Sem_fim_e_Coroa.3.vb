@@ -50,7 +50,7 @@ Partial Public Class Sem_fim_e_Coroa
         printdoc &= String.Format("Version {0}", My.Application.Info.Version.ToString) + Environment.NewLine
         printdoc &= "Licenciado para : " & cliente + Environment.NewLine
         printdoc &= Environment.NewLine
-        printdoc &= "Arquivo                 : " & caminho + nomearq + Environment.NewLine
+        printdoc &= "Arquivo                 : " & caminhosf + nomesf + Environment.NewLine
         printdoc &= "Data/hora da impressão  : " & System.DateTime.Now.ToString + Environment.NewLine
         printdoc &= Environment.NewLine
         printdoc &= "Dados Gerais   " + Environment.NewLine
@@ -109,6 +109,7 @@ Partial Public Class Sem_fim_e_Coroa
         ' The whole report is drawn in one call at 100,100 and HasMorePages is left false, so it
         ' always comes out as a single page.
         e.Graphics.DrawString(printdoc, printFont, Brushes.Black, 100, 100)
+        printFont.Dispose()
     End Sub
 
     ''' <summary>
