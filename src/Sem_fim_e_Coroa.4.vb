@@ -99,11 +99,10 @@ Partial Public Class Sem_fim_e_Coroa
     End Sub
 
     ''' <summary>
-    ''' Unlike the other boxes, this one logs on MouseMove rather than DoubleClick. Every mouse-move
-    ''' event over Alfac while logging is on appends another "Ângulo de pressão" line, even without
-    ''' a click.
+    ''' Like the other boxes, this one logs on a double-click. Each double-click on Alfac while
+    ''' logging is on appends one "Ângulo de pressão" line.
     ''' </summary>
-    Private Sub Alfac_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Alfac.MouseMove
+    Private Sub Alfac_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Alfac.MouseDoubleClick
         If logonoff = 1 Then
             logrd = logrd & "Sem Fim e Coroa - Ângulo de pressão = " & Alfac.Text & Environment.NewLine
             LOGONOFFFORM.LOGRDC.Text = logrd
