@@ -12,8 +12,8 @@ Partial Public Class Sem_fim_e_Coroa
 #Region "Calculo"
 
     ''' <summary>
-    ''' CDbl and CInt throw on text that is not a number. That leaves the method before Button1 is
-    ''' disabled, after the output and profile-shift fields may already have been cleared.
+    ''' Inputs that are not numbers are reported before any field is cleared, and the method returns
+    ''' with Button1 still enabled.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
@@ -22,6 +22,11 @@ Partial Public Class Sem_fim_e_Coroa
             MsgBox("Você precisa comprar a licença para usar essa função")
         Else
 
+
+            If Not (IsNumeric(Relacaoc.Text) AndAlso IsNumeric(Nentradasc.Text) AndAlso IsNumeric(ECc.Text) AndAlso IsNumeric(DPSFc.Text) AndAlso IsNumeric(Alfac.Text) AndAlso (PrimeSF = 1 OrElse IsNumeric(XCOROAC.Text)) AndAlso IsNumeric(TextBox1.Text) AndAlso IsNumeric(TextBox2.Text)) Then
+                MsgBox("Preencha todos os campos com valores numéricos")
+                Exit Sub
+            End If
 
             ' PrimeSF = 1 means no calculation has run yet, so the profile shift starts at 0. It
             ' becomes 2 at the end of a successful run.
@@ -81,8 +86,6 @@ Partial Public Class Sem_fim_e_Coroa
 
             End If
 
-            DPcx_sf = DPc_sf + (2 * Xcoroa * Mn_sf)
-
             Mfc.Text = Mf_sf
             Passoc.Text = Passo_sf
 
@@ -99,12 +102,14 @@ Partial Public Class Sem_fim_e_Coroa
 
             Betarad_sf = Math.Atan((Passo_sf * Nentradas_sf) / (DPSF_sf * Math.PI)) 'angulo em radiano PARA COROA E SEM FIM
 
-            ECC_sf = (DPcx_sf / 2) + (DPSF_sf / 2) 'entre centro 
-
             Beta_sf = (Betarad_sf * 180) / Math.PI 'angulo da hélice
 
             ' Example: 4 × cos 11.31° = 3.922.
             Mn_sf = Mf_sf * Cos(Betarad_sf) 'módulo normal
+
+            DPcx_sf = DPc_sf + (2 * Xcoroa * Mn_sf)
+
+            ECC_sf = (DPcx_sf / 2) + (DPSF_sf / 2) 'entre centro 
 
             Mnc.Text = Mn_sf
             ECCc.Text = ECC_sf
@@ -113,6 +118,8 @@ Partial Public Class Sem_fim_e_Coroa
 
             'Calculo para a ESPEÇURA FRONTAL DA COROA (requerido no calculo do entre centro ajustado)(BASEADO EM ARTIGO ONLINE Calculation and verification to the teeth contact of spiral bevel at 21 degrees pressure angle)
 
+            Alfarad_sf = (Alfa_sf * (Math.PI) / 180)
+
             SSocoroa = Mn_sf * (((Math.PI / 2) + (2 * Xcoroa * Tan(Alfarad_sf))))
 
             'ESPESSURA FRONTAL DO SEM FIM ***EFT1*** (BASEADO EM ARTIGO )
@@ -120,8 +127,6 @@ Partial Public Class Sem_fim_e_Coroa
             EFSF = Passo_sf / 2
 
             'calculos para o angulo de pressão aparente
-
-            Alfarad_sf = (Alfa_sf * (Math.PI) / 180)
 
             ' Normal-to-transverse pressure angle conversion. Example: tan 20° / cos 11.31° =
             ' 0.3712, so about 20.36°.
