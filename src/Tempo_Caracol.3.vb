@@ -280,9 +280,10 @@ Partial Public Class Tempo_Caracol
     ''' </summary>
     Private Sub PrintDocument4_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument4.PrintPage
         ' A monospaced font is required so the space-padded labels keep their colons aligned.
-        Dim prtFont As New Font("Courier New", 9, GraphicsUnit.Point)
-        ' With the default print units of hundredths of an inch, 100,100 places the text one inch
-        ' from the top and left of the page.
-        e.Graphics.DrawString(printdoc, prtFont, Brushes.Black, 100, 100)
+        Using prtFont As New Font("Courier New", 9, GraphicsUnit.Point)
+            ' With the default print units of hundredths of an inch, 100,100 places the text one inch
+            ' from the top and left of the page.
+            e.Graphics.DrawString(printdoc, prtFont, Brushes.Black, 100, 100)
+        End Using
     End Sub
 End Class
