@@ -517,6 +517,7 @@ Partial Public Class Tempo_Caracol
                 HMS2p.ForeColor = Color.Red
                 HMSt.ForeColor = Color.Red
                 Button1.Visible = False
+                tempoinvalido = 2
             End If
 
         End If
@@ -579,6 +580,7 @@ Partial Public Class Tempo_Caracol
                 HMS2p.ForeColor = Color.Red
                 HMSt.ForeColor = Color.Red
                 Button1.Visible = False
+                tempoinvalido = 2
             End If
         End If
     End Sub
