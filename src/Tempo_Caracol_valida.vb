@@ -9,8 +9,8 @@ Module Tempo_caracol_valida
             .TextBox9.ForeColor = Color.Blue 'Profundidade 1a. passada
             .TextBox11.ForeColor = Color.Blue 'Dist Apox
             .TextBox12.ForeColor = Color.Blue 'dist saida
-            ' Second-pass depth returns to black here, unlike the others, which turn blue.
-            .TextBox10.ForeColor = Color.Black 'Profundidade 2a. passada
+            ' Second-pass depth turns blue here, like the others.
+            .TextBox10.ForeColor = Color.Blue 'Profundidade 2a. passada
             .TextBox14.ForeColor = Color.Blue 'Dist Apox
             .TextBox13.ForeColor = Color.Blue 'dist saida
             'Tempo
