@@ -83,8 +83,8 @@ Module GROB_DESB
             ' The current culture turns the number into text, the comma is swapped for a dot, and
             ' Val parses it independent of culture. The list therefore always uses a dot decimal,
             ' with a comma between X and Y.
-            pontos_tx = Val(Replace(pontos_tx, ",", "."))
-            pontos_ty = Val(Replace(pontos_ty, ",", "."))
+            pontos_tx = Val(Replace(pontos_tx, ",", ".")).ToString(Globalization.CultureInfo.InvariantCulture)
+            pontos_ty = Val(Replace(pontos_ty, ",", ".")).ToString(Globalization.CultureInfo.InvariantCulture)
             data = data + pontos_tx + "," + pontos_ty + Environment.NewLine
 
 
@@ -159,7 +159,7 @@ Module GROB_DESB
                 ' A pass is placed once the profile's lateral coordinate comes within tol_posic of
                 ' the pass position or falls below it. cg only moves down after a hit, so passes
                 ' are taken from index NPDV downward, at most one per profile step.
-                If Math.Abs(Es(k)) - Math.Abs(PRV(cg)) < tol_posic Then
+                If cg >= 0 AndAlso Math.Abs(Es(k)) - Math.Abs(PRV(cg)) < tol_posic Then
 
                     ' The pass moves onto the profile plus the stock SOBRE_US, and its radius
                     ' comes from the profile point. This replaces the straight-step value set
@@ -445,19 +445,22 @@ Module GROB_DESB
                 If flaG = 1 Then
 
                     ' The last profile point is projected along its own ray onto the root circle
-                    ' DI1/2. Slot Mx holds this point even when k < Mx.
+                    ' DI1/2. Slot Mx holds this point even when k < Mx; the profile point is kept
+                    ' first, since k may be Mx.
                     Dim Angfg As Double = Math.Atan(Es(k) / DB(k))
+                    Dim DBflanco As Double = DB(k)
+                    Dim Esflanco As Double = Es(k)
                     Es(Mx) = Definicoes.DI1 / 2 * Math.Sin(Angfg)
                     DB(Mx) = Definicoes.DI1 / 2 * Math.Cos(Angfg)
 
 
-                    Folha1.virg.Text = -1 * DB(Mx)
+                    Folha1.virg.Text = DB(Mx)
 
 
                     pontos_tx = Replace(Folha1.virg.Text, ",", ".")
 
 
-                    Folha1.virg.Text = -1 * Es(Mx)
+                    Folha1.virg.Text = Es(Mx)
                     pontos_ty = Replace(Folha1.virg.Text, ",", ".")
 
                     data = data + pontos_tx + "," + pontos_ty + Environment.NewLine
@@ -473,7 +476,7 @@ Module GROB_DESB
                         sw.WriteLine("8")
                         sw.WriteLine("0")
                         sw.WriteLine("10")
-                        Folha1.virg.Text = DB(k)
+                        Folha1.virg.Text = DBflanco
 
 
                         pontos_tx = Replace(Folha1.virg.Text, ",", ".")
@@ -481,7 +484,7 @@ Module GROB_DESB
 
 
                         sw.WriteLine("20")
-                        Folha1.virg.Text = Es(k)
+                        Folha1.virg.Text = Esflanco
 
 
                         pontos_ty = Replace(Folha1.virg.Text, ",", ".")
@@ -511,7 +514,7 @@ Module GROB_DESB
                         sw.WriteLine("8")
                         sw.WriteLine("0")
                         sw.WriteLine("10")
-                        Folha1.virg.Text = DB(k)
+                        Folha1.virg.Text = DBflanco
 
 
                         pontos_tx = Replace(Folha1.virg.Text, ",", ".")
@@ -519,7 +522,7 @@ Module GROB_DESB
 
 
                         sw.WriteLine("20")
-                        Folha1.virg.Text = -1 * Es(k)
+                        Folha1.virg.Text = -1 * Esflanco
 
 
                         pontos_ty = Replace(Folha1.virg.Text, ",", ".")
@@ -1055,7 +1058,7 @@ Module GROB_DESB
                     txprog = txprog + "G0 Y" + FormatNumber(X1a, 3) + " Z" + FormatNumber(Z1a, 3) + " X" + FormatNumber(PosiZaltc, 3) + Environment.NewLine
                     ' The feed radius adds the tool radius to DRV, putting the tool centre in the
                     ' middle of the drawn rectangle DRV..DRV+DferrDc.
-                    txprog = txprog + "G1 Y" + FormatNumber(PR_tmpDV(cg) + Diametrofresa_desb, 3) + " Z" + FormatNumber(pontos_ty, 3) + Definicoes.EixoNome + Environment.NewLine
+                    txprog = txprog + "G1 Y" + FormatNumber(PR_tmpDV(cg) + Diametrofresa_desb, 3) + " Z" + FormatNumber(Val(pontos_ty), 3) + Definicoes.EixoNome + Environment.NewLine
                     txprog = txprog + "G1 X" + FormatNumber(PosiZinic - LarguraCorpoRodaGV - Afastc, 3) + Environment.NewLine
                     txprog = txprog + "G0 Z" + FormatNumber(X3a, 3) + Environment.NewLine
 
@@ -1064,7 +1067,7 @@ Module GROB_DESB
                     txprog = txprog + "G0 X" + FormatNumber(X4a, 3) + " Y" + FormatNumber(PosiZaltc, 3) + Environment.NewLine
                     txprog = txprog + "G0 Z" + FormatNumber(X3a, 3) + Environment.NewLine
                     txprog = txprog + "G0 X" + FormatNumber(X1a, 3) + " Z" + FormatNumber(Z1a, 3) + " Y" + FormatNumber(PosiZaltc, 3) + Environment.NewLine
-                    txprog = txprog + "G1 X" + FormatNumber(PR_tmpDV(cg) + Diametrofresa_desb, 3) + " Z" + FormatNumber(pontos_ty, 3) + Definicoes.EixoNome + Environment.NewLine
+                    txprog = txprog + "G1 X" + FormatNumber(PR_tmpDV(cg) + Diametrofresa_desb, 3) + " Z" + FormatNumber(Val(pontos_ty), 3) + Definicoes.EixoNome + Environment.NewLine
                     txprog = txprog + "G1 Y" + FormatNumber(PosiZinic - LarguraCorpoRodaGV - Afastc, 3) + Environment.NewLine
                     txprog = txprog + "G0 Z" + FormatNumber(X3a, 3) + Environment.NewLine
 
