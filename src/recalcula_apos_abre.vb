@@ -273,12 +273,12 @@ Module recalcula_apos_abre
 
         Dim xxx(DivF) As Double
         ' VB array bounds are upper indices, so each array holds DivF + 1 points, indices 0
-        ' through DivF.
+        ' through DivF. zzz, zz, zzz2 and zz2 have one extra slot, DivF + 1, for the root point.
         Dim yyy(DivF) As Double
-        Dim zzz(DivF) As Double
-        Dim zz(DivF) As Double
-        Dim zzz2(DivF) As Double
-        Dim zz2(DivF) As Double
+        Dim zzz(DivF + 1) As Double
+        Dim zz(DivF + 1) As Double
+        Dim zzz2(DivF + 1) As Double
+        Dim zz2(DivF + 1) As Double
 
         Dim zzz1 As String = ""
         Dim contax As Integer = 0
@@ -460,12 +460,12 @@ Module recalcula_apos_abre
                         ' Atan(x / y) is the angle measured from the tooth axis. It relies on zz
                         ' being positive, which holds while bb1 stays below 90 degrees.
                         beta_oc1 = Math.Atan(zzz(cont) / zz(cont))
-                        zzz(DivF) = (DI1 / 2) * Math.Sin(beta_oc1)
-                        zz(DivF) = (DI1 / 2) * Math.Cos(beta_oc1)
-                        Folha1.virg.Text = zzz(DivF)
+                        zzz(DivF + 1) = (DI1 / 2) * Math.Sin(beta_oc1)
+                        zz(DivF + 1) = (DI1 / 2) * Math.Cos(beta_oc1)
+                        Folha1.virg.Text = zzz(DivF + 1)
                         auxzz = Folha1.virg.Text
                         auxzz = Replace(auxzz, ",", ".")
-                        Folha1.virg.Text = zz(DivF)
+                        Folha1.virg.Text = zz(DivF + 1)
                         auxzz2 = Folha1.virg.Text
                         auxzz2 = Replace(auxzz2, ",", ".")
                         zzz1 = zzz1 & auxzz & "," & auxzz2 & Environment.NewLine
@@ -492,12 +492,12 @@ Module recalcula_apos_abre
                             auxzz2 = Replace(auxzz2, ",", ".")
                             vb2.WriteLine(auxzz2)
                             vb2.WriteLine("11")
-                            Folha1.virg.Text = zzz(DivF)
+                            Folha1.virg.Text = zzz(DivF + 1)
                             auxyy = Folha1.virg.Text
                             auxyy = Replace(auxyy, ",", ".")
                             vb2.WriteLine(auxyy)
                             vb2.WriteLine("21")
-                            Folha1.virg.Text = zz(DivF)
+                            Folha1.virg.Text = zz(DivF + 1)
                             auxyy2 = Folha1.virg.Text
                             auxyy2 = Replace(auxyy2, ",", ".")
                             vb2.WriteLine(auxyy2)
@@ -525,12 +525,12 @@ Module recalcula_apos_abre
                             auxzz2 = Replace(auxzz2, ",", ".")
                             vb2.WriteLine(auxzz2)
                             vb2.WriteLine("11")
-                            Folha1.virg.Text = -1 * zzz(DivF)
+                            Folha1.virg.Text = -1 * zzz(DivF + 1)
                             auxyy = Folha1.virg.Text
                             auxyy = Replace(auxyy, ",", ".")
                             vb2.WriteLine(auxyy)
                             vb2.WriteLine("21")
-                            Folha1.virg.Text = zz(DivF)
+                            Folha1.virg.Text = zz(DivF + 1)
                             auxyy2 = Folha1.virg.Text
                             auxyy2 = Replace(auxyy2, ",", ".")
                             vb2.WriteLine(auxyy2)
@@ -673,11 +673,11 @@ Module recalcula_apos_abre
 
                         If contax2 = 1 Then  'junta os dois pontos adicionando o ponto mínimo
                             beta_oc2 = Math.Atan(zzz2(cont) / zz2(cont))
-                            zzz2(DivF) = (DI2 / 2) * Math.Sin(beta_oc2)
-                            zz2(DivF) = (DI2 / 2) * Math.Cos(beta_oc2)
+                            zzz2(DivF + 1) = (DI2 / 2) * Math.Sin(beta_oc2)
+                            zz2(DivF + 1) = (DI2 / 2) * Math.Cos(beta_oc2)
                             ' CStr formats in the current culture just like the virg buffer, hence
                             ' the same comma replacement.
-                            zzz1 = zzz1 & Replace(CStr(zzz2(DivF)), ",", ".") & "," & Replace(CStr(zz2(DivF)), ",", ".") & Environment.NewLine
+                            zzz1 = zzz1 & Replace(CStr(zzz2(DivF + 1)), ",", ".") & "," & Replace(CStr(zz2(DivF + 1)), ",", ".") & Environment.NewLine
 
                             If cont > 1 Then
                                 vb2.WriteLine("0")
@@ -701,12 +701,12 @@ Module recalcula_apos_abre
                                 auxzz2 = Replace(auxzz2, ",", ".")
                                 vb2.WriteLine(auxzz2)
                                 vb2.WriteLine("11")
-                                Folha1.virg.Text = zzz2(DivF) + ECReal
+                                Folha1.virg.Text = zzz2(DivF + 1) + ECReal
                                 auxyy = Folha1.virg.Text
                                 auxyy = Replace(auxyy, ",", ".")
                                 vb2.WriteLine(auxyy)
                                 vb2.WriteLine("21")
-                                Folha1.virg.Text = zz2(DivF)
+                                Folha1.virg.Text = zz2(DivF + 1)
                                 auxyy2 = Folha1.virg.Text
                                 auxyy2 = Replace(auxyy2, ",", ".")
                                 vb2.WriteLine(auxyy2)
@@ -734,12 +734,12 @@ Module recalcula_apos_abre
                                 auxzz2 = Replace(auxzz2, ",", ".")
                                 vb2.WriteLine(auxzz2)
                                 vb2.WriteLine("11")
-                                Folha1.virg.Text = -1 * zzz2(DivF) + ECReal
+                                Folha1.virg.Text = -1 * zzz2(DivF + 1) + ECReal
                                 auxyy = Folha1.virg.Text
                                 auxyy = Replace(auxyy, ",", ".")
                                 vb2.WriteLine(auxyy)
                                 vb2.WriteLine("21")
-                                Folha1.virg.Text = zz2(DivF)
+                                Folha1.virg.Text = zz2(DivF + 1)
                                 auxyy2 = Folha1.virg.Text
                                 auxyy2 = Replace(auxyy2, ",", ".")
                                 vb2.WriteLine(auxyy2)
