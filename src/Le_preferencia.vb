@@ -1,6 +1,6 @@
 Module Le_preferencia
 ''' <summary>
-''' Loads up to 30 lines from ajuda\rodav2.ini under caminho and applies them to the Preferencias
+''' Loads up to 30 lines from rodav2.ini in caminhoajuda and applies them to the Preferencias
 ''' form and the display colors.
 ''' </summary>
 Sub Le_preferencia_1()
@@ -9,7 +9,7 @@ Sub Le_preferencia_1()
         ' Any error while opening or reading is swallowed. The Preferencia variables then keep
         ' whatever they held before, and the code below still applies them.
         Try
-            Using Minhaleitura As System.IO.StreamReader = System.IO.File.OpenText(caminho & "\ajuda\rodav2.ini")
+            Using Minhaleitura As System.IO.StreamReader = System.IO.File.OpenText(caminhoajuda & "rodav2.ini")
                 Preferencia1 = Minhaleitura.ReadLine
                 Preferencia2 = Minhaleitura.ReadLine
                 Preferencia3 = Minhaleitura.ReadLine

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Preferences window. It edits the shared values in Definicoes, applies colours and visibility to
-''' Folha1, Preview and LOGONOFFFORM, and saves to rodav2.ini under the ajuda folder of
-''' Definicoes.caminho.
+''' Folha1, Preview and LOGONOFFFORM, and saves to rodav2.ini in the help folder
+''' Definicoes.caminhoajuda.
 ''' </summary>
 Public Class Preferencias
     ''' <summary>
@@ -69,7 +69,7 @@ Public Class Preferencias
         '-salvar dados na pasta ajuda documento rodav2.ini
         Try
             ' Create a file to write to. 
-            Using sw As IO.StreamWriter = IO.File.CreateText(Definicoes.caminho & "\ajuda\" & "rodav2.ini")
+            Using sw As IO.StreamWriter = IO.File.CreateText(Definicoes.caminhoajuda & "rodav2.ini")
 
                 sw.WriteLine(Definicoes.logonoff)
                 sw.WriteLine(Definicoes.Preferencia2)

@@ -238,12 +238,12 @@ Public Class Folha1_janelas_Tests
                   End Sub)
     End Sub
 
-    ' Job 10. Sair e Salvar writes caminho\ajuda\rodav2.ini; Le_preferencia_1, as Folha1_Load calls it
+    ' Job 10. Sair e Salvar writes rodav2.ini into the help folder caminhoajuda; Le_preferencia_1, as Folha1_Load calls it
     ' at the next start, reads the colours and options back over whatever was set since.
     <Fact>
     Public Sub Preferencias_salvas_sao_lidas_de_volta()
         Na_janela(Sub()
-                      Dim pr = Forms.Preferencias, arquivo = caminho & "\ajuda\rodav2.ini"
+                      Dim pr = Forms.Preferencias, arquivo = caminhoajuda & "rodav2.ini"
                       Dim fundo = fundocolor, texto = Textocolor
                       Dim p2 = Preferencia2, p3 = Preferencia3, p8 = Preferencia8, p11 = Preferencia11
                       Try

@@ -115,9 +115,12 @@ Public Class Janelas_ferramentas2_Tests
     <Fact>
     Public Sub Contrato_de_uso_mostra_o_arquivo_da_ajuda_ou_avisa()
         Na_janela(Sub()
-                      Dim arquivo = caminho & "\ajuda\Contrato_de_uso.txt"
+                      Dim arquivo = caminhoajuda & "Contrato_de_uso.txt", antes = caminho
                       Try
                           File.WriteAllText(arquivo, "Cláusula 1: texto de teste." & vbCrLf)
+                          ' The help folder stays where it was at the start after a file of another
+                          ' folder is opened, which moves caminho.
+                          caminho = antes & "outra\"
                           Forms.Folha1.ToolStripMenuItem2.PerformClick()
                           Assert.Equal("Cláusula 1: texto de teste." & vbCrLf, Forms.Contrato_de_uso.contratoloc.Text)
                           Assert.True(Forms.Contrato_de_uso.contratoloc.ReadOnly)
@@ -128,6 +131,7 @@ Public Class Janelas_ferramentas2_Tests
                           Assert.Equal("", Forms.Contrato_de_uso.contratoloc.Text)
                           Forms.Contrato_de_uso.Close()
                       Finally
+                          caminho = antes
                           File.Delete(arquivo)
                       End Try
                   End Sub)
