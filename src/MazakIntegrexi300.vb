@@ -108,7 +108,7 @@ Module MazakIntegrexi300
         ' prts must hold ")" exactly when EixoNome opened "=IC(". Otherwise it is empty, so
         ' absolute words carry no parenthesis.
         If invo.IncrementalOPT.Checked = True Then
-            prts = prts & ")"
+            prts = ")"
         Else
             prts = ""
         End If
@@ -298,7 +298,7 @@ Module MazakIntegrexi300
                 ' rotation at the far end including overcut. For a spur gear both are 0, so the G1
                 ' is a straight axial cut.
                 ckh = (360 * Zini_rasgo) / passohel1
-                AngvelK1 = (360 * (Zini_ABS + Compr_roda + Sobre_corte)) / passohel1
+                AngvelK1 = (360 * (-Zini_ABS + Compr_roda + Sobre_corte)) / passohel1
 
             Else
                 ckh = 0

@@ -100,8 +100,8 @@ Module MazakIntegrexi300_r2
                     EixoABS = NomeB
                     NegB = -1.0
                 Else
-                    EixoNome = " B=IC(-"
-                    EixoABS = " B-"
+                    EixoNome = NomeBincr
+                    EixoABS = NomeB
                     NegB = -1.0
                 End If
             End If
@@ -178,7 +178,7 @@ Module MazakIntegrexi300_r2
         ' closing ")" after the bracketed angle expression. In absolute mode nothing needs
         ' closing.
         If Invo.IncrementalOPT.Checked = True Then
-            prts = prts + ")"
+            prts = ")"
         Else
             prts = ""
         End If
@@ -345,7 +345,7 @@ Module MazakIntegrexi300_r2
                 ' start at 10 with a lead of 720 gives 5 degrees. For a spur gear both values are
                 ' 0, so the rotary word stays constant along the cut.
                 betaiR = 360.0 * Zini_rasgo / passohel1
-                betafR = 360.0 * (Zini_ABS + Compr_roda + Sobre_corte) / passohel1
+                betafR = 360.0 * (-Zini_ABS + Compr_roda + Sobre_corte) / passohel1
 
             Else
                 betaiR = 0.0

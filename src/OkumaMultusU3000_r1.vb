@@ -331,7 +331,7 @@ Module OkumaMultusU3000_r1
                 ' Zini_rasgo 5 with lead 863.2 gives about 2.085°. For straight gears both values
                 ' are 0, so C stays fixed during the cut.
                 corhel = 360 * Zini_rasgo / passo132
-                corhel2 = 360 * (Zini_ABS + Compr_roda + Sobre_corte) / passo132
+                corhel2 = 360 * (-Zini_ABS + Compr_roda + Sobre_corte) / passo132
             Else
                 corhel = 0
                 corhel2 = 0
