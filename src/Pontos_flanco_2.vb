@@ -177,6 +177,10 @@ Module Pontos_flanco_2
                             Dim raio3gap As Double
                             Dim alfa2p As Double
 
+                            ' The flank point is kept before slot DivF takes the root point, since i may
+                            ' be DivF.
+                            Dim xflanco As Double = xDE0p(i)
+                            Dim yflanco As Double = yDE0p(i)
                             alfa2p = Math.Atan(xDE0p(i) / yDE0p(i))
                             xDE0p(Definicoes.DivF) = Definicoes.DI1 / 2 * Math.Sin(alfa2p)
                             yDE0p(Definicoes.DivF) = Definicoes.DI1 / 2 * Math.Cos(alfa2p)
@@ -298,11 +302,11 @@ Module Pontos_flanco_2
                                 outputFileS.WriteLine("8")
                                 outputFileS.WriteLine("0")
                                 outputFileS.WriteLine("10")
-                                Folha1.virg.Text = CStr(xDE0p(i))
+                                Folha1.virg.Text = CStr(xflanco)
                                 xDE0pp = Replace(Folha1.virg.Text, ",", ".")
                                 outputFileS.WriteLine(xDE0pp)
                                 outputFileS.WriteLine("20")
-                                Folha1.virg.Text = CStr(yDE0p(i))
+                                Folha1.virg.Text = CStr(yflanco)
                                 yDE0pp = Replace(Folha1.virg.Text, ",", ".")
                                 outputFileS.WriteLine(yDE0pp)
                                 outputFileS.WriteLine("11")
@@ -322,11 +326,11 @@ Module Pontos_flanco_2
                                 outputFileS.WriteLine("8")
                                 outputFileS.WriteLine("0")
                                 outputFileS.WriteLine("10")
-                                Folha1.virg.Text = CStr((-1) * xDE0p(i))
+                                Folha1.virg.Text = CStr((-1) * xflanco)
                                 xDE0pp = Replace(Folha1.virg.Text, ",", ".")
                                 outputFileS.WriteLine(xDE0pp)
                                 outputFileS.WriteLine("20")
-                                Folha1.virg.Text = CStr(yDE0p(i))
+                                Folha1.virg.Text = CStr(yflanco)
                                 yDE0pp = Replace(Folha1.virg.Text, ",", ".")
                                 outputFileS.WriteLine(yDE0pp)
                                 outputFileS.WriteLine("11")
@@ -469,6 +473,10 @@ Module Pontos_flanco_2
                                 Dim raio3gap As Double
                                 Dim alfa2p As Double
 
+                                ' The flank point is kept before slot DivF takes the root point, since i may
+                                ' be DivF.
+                                Dim xflanco As Double = xDIp(i)
+                                Dim yflanco As Double = yDIp(i)
                                 alfa2p = Math.Atan(xDIp(i) / yDIp(i))
                                 xDIp(Definicoes.DivF) = Definicoes.DI2 / 2 * Math.Sin(alfa2p)
                                 yDIp(Definicoes.DivF) = Definicoes.DI2 / 2 * Math.Cos(alfa2p)
@@ -575,7 +583,7 @@ Module Pontos_flanco_2
                                 Dim i2cn As String = Replace(Folha1.virg.Text, ",", ".")
                                 outputFileS.WriteLine(i2cn)
 
-                                pntlista = pntlista & xDIp(Definicoes.DivF) & "," & yDIp(Definicoes.DivF) & Environment.NewLine
+                                pntlista = pntlista & Replace(CStr(xDIp(Definicoes.DivF)), ",", ".") & "," & Replace(CStr(yDIp(Definicoes.DivF)), ",", ".") & Environment.NewLine
 
                                 If i > 1 Then
                                     'desenha evolvente
@@ -586,11 +594,11 @@ Module Pontos_flanco_2
                                     outputFileS.WriteLine("8")
                                     outputFileS.WriteLine("0")
                                     outputFileS.WriteLine("10")
-                                    Folha1.virg.Text = CStr(xDIp(i) + Definicoes.ECReal)
+                                    Folha1.virg.Text = CStr(xflanco + Definicoes.ECReal)
                                     Dim xDIp0pa As String = Replace(Folha1.virg.Text, ",", ".")
                                     outputFileS.WriteLine(xDIp0pa)
                                     outputFileS.WriteLine("20")
-                                    Folha1.virg.Text = CStr(yDIp(i))
+                                    Folha1.virg.Text = CStr(yflanco)
                                     Dim yDIp0pa As String = Replace(Folha1.virg.Text, ",", ".")
                                     outputFileS.WriteLine(yDIp0pa)
                                     outputFileS.WriteLine("11")
@@ -610,11 +618,11 @@ Module Pontos_flanco_2
                                     outputFileS.WriteLine("8")
                                     outputFileS.WriteLine("0")
                                     outputFileS.WriteLine("10")
-                                    Folha1.virg.Text = CStr((-1) * xDIp(i) + Definicoes.ECReal)
+                                    Folha1.virg.Text = CStr((-1) * xflanco + Definicoes.ECReal)
                                     Dim xDIp0pan As String = Replace(Folha1.virg.Text, ",", ".")
                                     outputFileS.WriteLine(xDIp0pan)
                                     outputFileS.WriteLine("20")
-                                    Folha1.virg.Text = CStr(yDIp(i))
+                                    Folha1.virg.Text = CStr(yflanco)
                                     Dim yDIp0pan As String = Replace(Folha1.virg.Text, ",", ".")
                                     outputFileS.WriteLine(yDIp0pan)
                                     outputFileS.WriteLine("11")

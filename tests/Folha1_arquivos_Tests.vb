@@ -57,6 +57,33 @@ Public Class Folha1_arquivos_Tests
                               .ptos_evo_CkBox1.Checked = False
                           End Try
                           Assert.False(Forms.LOGform.Visible)
+
+                          ' Without the generated profile, DivF 8 steps gear 1 down by 1,0835 from its tip 64:
+                          ' the seventh point, 56,415, is still above the base circle 56,382, so the root
+                          ' point is the eighth, the last.
+                          ' A line still joins that last flank point, on the base circle (r 28,191), to the
+                          ' root circle (r 27,666), and every x,y pair of the list (gear 2's root point too)
+                          ' keeps its point decimal.
+                          Folha1_calculo_Tests.Digita(.DivFc, "8")
+                          .PerfGer.Checked = False : .PerfGer2.Checked = False
+                          Try
+                              .Button5.PerformClick()
+                          Finally
+                              .PerfGer.Checked = True : .PerfGer2.Checked = True
+                          End Try
+                          linhas = File.ReadAllLines(dxf)
+                          pares = Enumerable.Range(0, linhas.Length \ 2).Select(Function(i) (Integer.Parse(linhas(2 * i).Trim()), linhas(2 * i + 1).Trim())).ToList()
+                          Dim raios As New List(Of (Double, Double))
+                          For k = 0 To pares.Count - 1
+                              If pares(k).Equals((0, "LINE")) Then
+                                  Dim c = pares.Skip(k + 1).TakeWhile(Function(p) p.Item1 <> 0).Where(Function(p) {10, 20, 11, 21}.Contains(p.Item1)).ToDictionary(Function(p) p.Item1, Function(p) Double.Parse(p.Item2, Globalization.CultureInfo.InvariantCulture))
+                                  raios.Add((Math.Sqrt(c(10) ^ 2 + c(20) ^ 2), Math.Sqrt(c(11) ^ 2 + c(21) ^ 2)))
+                              End If
+                          Next
+                          Assert.Contains(raios, Function(r) Math.Abs(r.Item1 - 28.191) < 0.001 AndAlso Math.Abs(r.Item2 - 27.666) < 0.001)
+                          For Each ponto In Forms.LOGform.Lista_de_pontos.Lines.Where(Function(l) l.Contains(","))
+                              Assert.Equal(2, ponto.Split(","c).Length)
+                          Next
                       End With
                   End Sub)
     End Sub
