@@ -191,6 +191,7 @@ Public Class Folha1_calculo_Tests
                       With Forms.Folha1
                           .Ajustar.PerformClick()
                           Assert.False(.DE1c.ReadOnly)
+                          .DE1c.Text = ""
                           .DE1c.Text = "64,5"
                           Assert.Equal("1,125", .AD1c.Text)
                           .DI1c.Text = "55"
@@ -206,6 +207,21 @@ Public Class Folha1_calculo_Tests
                           Assert.Equal(Color.Blue, .MM1c.ForeColor)
                           Assert.Equal(Color.Blue, .W1c.ForeColor)
                           Assert.False(.Recalcular.Visible)
+                      End With
+                  End Sub)
+    End Sub
+
+    ' A module typed as 2,5 resets the factors to the preferences; the addendum typed after it, 1,1,
+    ' stays when Calcular rounds the module's text to 2,500: da1 = 2,5·30 + 2·1,1·2,5 = 80,5.
+    <Fact>
+    Public Sub Calcular_guarda_o_fator_digitado_depois_do_modulo()
+        Na_janela(Sub()
+                      Calcula_par("30", "20")
+                      With Forms.Folha1
+                          Digita(.MNc, "2,5")
+                          Digita(.AD1c, "1,1")
+                          .Calcular.PerformClick()
+                          Assert.Equal({"2,500", "80,500"}, { .MNc.Text, .DE1c.Text})
                       End With
                   End Sub)
     End Sub
