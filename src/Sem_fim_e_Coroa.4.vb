@@ -102,7 +102,7 @@ Partial Public Class Sem_fim_e_Coroa
     ''' Like the other boxes, this one logs on a double-click. Each double-click on Alfac while
     ''' logging is on appends one "Ângulo de pressão" line.
     ''' </summary>
-    Private Sub Alfac_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Alfac.MouseDoubleClick
+    Private Sub Alfac_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Alfac.MouseDoubleClick
         If logonoff = 1 Then
             logrd = logrd & "Sem Fim e Coroa - Ângulo de pressão = " & Alfac.Text & Environment.NewLine
             LOGONOFFFORM.LOGRDC.Text = logrd
