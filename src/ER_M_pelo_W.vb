@@ -22,7 +22,7 @@ Public Class ER_M_pelo_W
             Exit Sub
         End If
 
-        Dim Z As Double = CType(TextBox1.Text, String)       'Número de dentes
+        Dim Z As Double = TextBox1.Text       'Número de dentes
 
         If TextBox2.Text = "" Then
             MsgBox("Ângulo de pressão faltando.")
@@ -34,7 +34,7 @@ Public Class ER_M_pelo_W
             Exit Sub
         End If
 
-        Dim AP As Double = CType(TextBox2.Text, String)      'Ângulo de pressão
+        Dim AP As Double = TextBox2.Text      'Ângulo de pressão
 
         Dim n2 As Single
 
@@ -118,8 +118,8 @@ Public Class ER_M_pelo_W
                 Exit Sub
             End If
 
-            Dim MS1 As Double = CType(TextBox6.Text, String)
-            Dim MS2 As Double = CType(TextBox7.Text, String)
+            Dim MS1 As Double = TextBox6.Text
+            Dim MS2 As Double = TextBox7.Text
 
             ' The span over more teeth must not be the shorter one. Equal values still pass and
             ' give a module of 0.
@@ -132,10 +132,10 @@ Public Class ER_M_pelo_W
 
         Ms = MS1 - MS2
 
-        Dim Z As Double = CType(TextBox1.Text, String)       'Número de dentes
-        Dim AP As Double = CType(TextBox2.Text, String)      'Ângulo de pressão
-        Dim n1 As Single = CType(TextBox3.Text, String)      'Número de dentes
-        Dim n2 As Single = CType(TextBox8.Text, String)
+        Dim Z As Double = TextBox1.Text       'Número de dentes
+        Dim AP As Double = TextBox2.Text      'Ângulo de pressão
+        Dim n1 As Single = TextBox3.Text      'Número de dentes
+        Dim n2 As Single = TextBox8.Text
 
         Dim MC As Double
 
