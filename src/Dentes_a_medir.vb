@@ -50,7 +50,6 @@ Public Class Dentes_a_medir
             ' This uses the same rounding as Button1_Click, on the values just copied from
             ' Medida_sobre_dentes.
             Dim m As Single = TextBox2.Text * TextBox1.Text / 180 + 1 / 2
-            m = TextBox2.Text * TextBox1.Text / 180 + 1 / 2
             If (m - Int(m)) >= 1 / 2 Then
                 m = Int(m) + 1
             Else
