@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 4 to 6 of the main window Folha1: involute points and the DXF drawing, the .rdt files
+''' The main window Folha1: involute points and the DXF drawing, the .rdt files
 ''' (Novo, Salvar, Salvar como, Abrir, Abrir Modelo) and the results report (.txt). The program's
 ''' folder caminho is Documents\roda\, under Mono a part of the file names beside $HOME.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 1 to 3 of the main window Folha1: calculating a pair (Calcular), adjusting and
+''' The main window Folha1: calculating a pair (Calcular), adjusting and
 ''' recalculating (Ajustar dados, Recalcular com ajustes) and the contact ratio with or without
 ''' tip chamfer (Sem chanfro), through Folha1's own handlers as a user drives them.
 ''' </summary>

@@ -85,7 +85,7 @@ Public Class Folha1_janelas_Tests
         Return If(linhas.Count = 0, 0, linhas.Last() - linhas.First() + 1)
     End Function
 
-    ' Job 7. The preview shows PrintDocument1 with its own Print button hidden, leaves the document's
+    ' The preview shows PrintDocument1 with its own Print button hidden, leaves the document's
     ' print controller as it was (Mono's preview swaps in its own, and a later Imprimir then printed
     ' nothing), and the pages hold the report: page 1 the pair, page 2 only its footer.
     <Fact>
@@ -142,7 +142,7 @@ Public Class Folha1_janelas_Tests
                   End Sub)
     End Sub
 
-    ' Job 8. "Janela Preview" opens Preview; Desenhar draws gear 1 green and gear 2 blue. Gear 2's tip
+    ' "Janela Preview" opens Preview; Desenhar draws gear 1 green and gear 2 blue. Gear 2's tip
     ' circle, 44 mm at scale 1 and 3,837 px/mm, is 44 x 3,837 = 169 px high. Salvar Imagem writes it.
     <Fact>
     Public Sub Janela_Preview_desenha_as_duas_rodas_e_salva_a_imagem()
@@ -195,7 +195,7 @@ Public Class Folha1_janelas_Tests
                   End Sub)
     End Sub
 
-    ' Job 9. "Notas do cálculo" shows the log; double-clicking a field appends its value; Copiar puts
+    ' "Notas do cálculo" shows the log; double-clicking a field appends its value; Copiar puts
     ' the selection on the clipboard; the log prints on one page. Off, nothing is appended.
     <Fact>
     Public Sub Notas_do_calculo_registram_os_campos_clicados()
@@ -238,8 +238,9 @@ Public Class Folha1_janelas_Tests
                   End Sub)
     End Sub
 
-    ' Job 10. Sair e Salvar writes rodav2.ini into the help folder caminhoajuda; Le_preferencia_1, as Folha1_Load calls it
-    ' at the next start, reads the colours and options back over whatever was set since.
+    ' Sair e Salvar writes rodav2.ini into the help folder caminhoajuda; Le_preferencia_1, as
+    ' Folha1_Load calls it at the next start, reads the colours and options back over whatever was
+    ' set since.
     <Fact>
     Public Sub Preferencias_salvas_sao_lidas_de_volta()
         Na_janela(Sub()
@@ -281,7 +282,7 @@ Public Class Folha1_janelas_Tests
                   End Sub)
     End Sub
 
-    ' Job 11. Ajuda > Licenças shows the licence file's DEMO serial; "Cadastrar nova Licença" with
+    ' Ajuda > Licenças shows the licence file's DEMO serial; "Cadastrar nova Licença" with
     ' DEMO rewrites rdsys.dll (serial, licence, client) and stays in demonstration mode. Ajuda >
     ' Legenda de cores shows the colour key.
     <Fact>
