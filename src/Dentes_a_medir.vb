@@ -10,11 +10,11 @@ Public Class Dentes_a_medir
             MsgBox("Ângulo de pressão faltando.")
             Exit Sub
         End If
-        Dim Alfa As Double
-        If Not Double.TryParse(TextBox2.Text, Alfa) Then
+        If Not IsNumeric(TextBox2.Text) Then
             MsgBox("Ângulo de pressão inválido.")
             Exit Sub
         End If
+        Dim Alfa As Double = TextBox2.Text
         ' Adds one half, and the fraction test below rounds half up. Example: Alfa 20, N 30 gives
         ' 3.333 + 0.5 = 3.833, which becomes 4.
         Dim m As Single = Alfa * N / 180 + 1 / 2

@@ -9,13 +9,13 @@ Public Class EvolventeANG
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim angr As Double
-        If ANGTextBox2.Text = "" Then
+        If Not IsNumeric(ANGTextBox2.Text) Then
             angr = 0
         Else
-            If Not Double.TryParse(ANGTextBox2.Text, angr) Then angr = 0
+            angr = ANGTextBox2.Text
         End If
-        ' An empty field becomes 0, so it gets the range message. 90 is excluded because the
-        ' tangent diverges there.
+        ' An empty or non-numeric field becomes 0, so it gets the range message. 90 is excluded
+        ' because the tangent diverges there.
         If angr <= 0 Or angr >= 90 Then
             MsgBox("Valor da evolvente deve ser maior que 0 e menor de 90")
         Else

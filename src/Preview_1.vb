@@ -78,10 +78,10 @@ Module Preview_1
 
             ' Parametros de escala dos preview
 
-            DXform = LerSingle(Preview.DXformc.Text, DXform)
-            DYform = LerSingle(Preview.DYformc.Text, DYform)
-            escform = LerSingle(Preview.escformc.Text, escform)
-            FatorAjEsc = LerSingle(Preview.FatorAjEscc.Text, FatorAjEsc)
+            If IsNumeric(Preview.DXformc.Text) Then DXform = CSng(Preview.DXformc.Text)
+            If IsNumeric(Preview.DYformc.Text) Then DYform = CSng(Preview.DYformc.Text)
+            If IsNumeric(Preview.escformc.Text) Then escform = CSng(Preview.escformc.Text)
+            If IsNumeric(Preview.FatorAjEscc.Text) Then FatorAjEsc = CSng(Preview.FatorAjEscc.Text)
             ' Pixels per drawing unit. Example: escform = 2 and FatorAjEsc = 1.5 draw 1 unit as 3
             ' px. A box that holds non-numeric text keeps its previous value.
             escformdes = escform * FatorAjEsc
@@ -674,13 +674,5 @@ Module Preview_1
         End If
 
     End Sub
-
-    Private Function LerSingle(ByVal texto As String, ByVal atual As Single) As Single
-        Dim valor As Single
-        If Single.TryParse(texto, valor) Then
-            Return valor
-        End If
-        Return atual
-    End Function
 
 End Module

@@ -66,10 +66,11 @@ Module Preview_generico
         Dim numberofpointsprofile As Integer
         Dim desloftoolsign As Single
         numberofpointsprofile = 100
-        DXform = LerValor(Preview.DXformc.Text, DXform)  'DXform is in the graphics horizontal direction
-        DYform = LerValor(Preview.DYformc.Text, DYform)  'DYform is in the graphics vertical direction
-        escform = LerValor(Preview.escformc.Text, escform)
-        FatorAjEsc = LerValor(Preview.FatorAjEscc.Text, FatorAjEsc)
+        ' A box that holds non-numeric text keeps the previous value.
+        If IsNumeric(Preview.DXformc.Text) Then DXform = Preview.DXformc.Text  'DXform is in the graphics horizontal direction
+        If IsNumeric(Preview.DYformc.Text) Then DYform = Preview.DYformc.Text  'DYform is in the graphics vertical direction
+        If IsNumeric(Preview.escformc.Text) Then escform = Preview.escformc.Text
+        If IsNumeric(Preview.FatorAjEscc.Text) Then FatorAjEsc = Preview.FatorAjEscc.Text
         ' The final preview scale is the product of both fields. escform = 2 and FatorAjEsc = 1.5
         ' give 3.
         escformdes = escform * FatorAjEsc
@@ -506,10 +507,4 @@ Module Preview_generico
         If CorTranspgreen IsNot Nothing Then CorTranspgreen.Dispose()
         contag3 = 1.0
     End Sub
-
-    Private Function LerValor(ByVal texto As String, ByVal atual As Double) As Double
-        Dim valor As Double
-        If Double.TryParse(texto, valor) Then Return valor
-        Return atual
-    End Function
 End Module
