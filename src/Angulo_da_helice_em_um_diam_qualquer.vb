@@ -247,6 +247,7 @@ Public Class Angulo_da_helice_em_um_diam_qualquer
         casaint = TextBox10.Text
         ' Setting TextBox1 here raises TextBox1_TextChanged, which turns the results red.
         TextBox1.Text = FormatNumber(DP1, casaint, , , TriState.False)
+        DIAMETRO = TextBox1.Text
 
         If RadioButton1.Checked = True Then
             PP = (DP1 * Math.PI) / Math.Tan(Betarad)
