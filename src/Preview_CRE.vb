@@ -147,21 +147,21 @@ Public Class Preview_CRE
         ' chamar sub rotina que executa as variáveis usadas após o click Enviar_Click   
         If CheckBox1_CRE.Checked = True Then
             MG4 = Mnpc
-            ZG4 = Z2pc
-            DPG4 = DP2pc
-            DEG4 = DE2pc
-            DIG4 = DI2pc
-            DBG4 = DB2pc
-            SSoG4 = SSo2pc
-            RPG4 = RP2pc
-            XG4 = X2pc
+            ZG4 = Z1pc
+            DPG4 = DP1pc
+            DEG4 = DE1pc
+            DIG4 = DI1pc
+            DBG4 = DB1pc
+            SSoG4 = SSo1pc
+            RPG4 = RP1pc
+            XG4 = X1pc
             RODAG4 = 1
             AHG4 = Betapc
             AHRADG4 = Betaradpc
             ALFARADG4 = Alfaradpc
             EVOAPFG4 = evoapfpc
-            FE1G4 = FE2pc
-            DPdesloG4 = DPdeslo2pc
+            FE1G4 = FE1pc
+            DPdesloG4 = DPdeslo1pc
             ECRealG4 = ECReal
 
             '################ aqui inverterá pq não foi a coisa inicial
