@@ -58,7 +58,11 @@ Public Class Engrenagens_de_recambio
         Dim Consd As Double
 
         ' Text is turned into Double by implicit conversion in the current culture. An empty or
-        ' unparsable box throws InvalidCastException, and nothing here catches it.
+        ' unparsable box is refused first.
+        If Not IsNumeric(Mrecc.Text) Or Not IsNumeric(Betarecc.Text) Or Not IsNumeric(Zrecc.Text) Or Not IsNumeric(ECaracc.Text) Or Not IsNumeric(Consdivc.Text) Or Not IsNumeric(Consdifc.Text) Or Not IsNumeric(precdivc.Text) Or Not IsNumeric(Numresulc.Text) Or Not IsNumeric(Zminc.Text) Or Not IsNumeric(Zmaxc.Text) Then
+            MsgBox("Valor inválido")
+            Exit Sub
+        End If
         m = Mrecc.Text
         beta = Betarecc.Text
         z = Zrecc.Text
@@ -177,6 +181,10 @@ ultimo:
         Dim Consc As Double
         Dim Consd As Double
 
+        If Not IsNumeric(Mrecc.Text) Or Not IsNumeric(Betarecc.Text) Or Not IsNumeric(Zrecc.Text) Or Not IsNumeric(ECaracc.Text) Or Not IsNumeric(Consdivc.Text) Or Not IsNumeric(Consdifc.Text) Or Not IsNumeric(precdifc.Text) Or Not IsNumeric(Numresulc.Text) Or Not IsNumeric(Zminc.Text) Or Not IsNumeric(Zmaxc.Text) Then
+            MsgBox("Valor inválido")
+            Exit Sub
+        End If
         mn = Mrecc.Text
         beta = Betarecc.Text
         ' Math.Sin takes radians, so the angle typed in degrees is converted here.

@@ -5,7 +5,7 @@ Public Class Medida_sobre_pinos
 
         Dim efp As Double
         Dim m, alfa, beta, Z1, X1, mrodadenteada, dpino, f, cc, rc, nup As Double
-        ' Only empty fields are caught. Every other entry goes on to the conversions below.
+        ' Empty fields, then text that is not a number, are refused before the conversions below.
         If Mlocalc.Text = "" Then
             MsgBox("Módulo está faltando.")
             Exit Sub
@@ -35,10 +35,15 @@ Public Class Medida_sobre_pinos
             MsgBox("Diâmetro do pino está faltando.")
             Exit Sub
         End If
+
+        If Not IsNumeric(Mlocalc.Text) Or Not IsNumeric(alfalocalc.Text) Or Not IsNumeric(betalocalc.Text) Or Not IsNumeric(zlocalc.Text) Or Not IsNumeric(xlocalc.Text) Or Not IsNumeric(dpinolocalc.Text) Then
+            MsgBox("Valor inválido")
+            Exit Sub
+        End If
         Dim a1i, a4i, dfi, rfi, alfatti, bi, gi, ce As Double
 
         ' These are implicit String-to-Double conversions using the current culture. Text that is
-        ' not a number throws here.
+        ' not a number is refused above.
         m = Mlocalc.Text
         beta = betalocalc.Text
         alfa = alfalocalc.Text
@@ -163,7 +168,7 @@ Public Class Medida_sobre_pinos
     End Sub
 
     Private Sub Mlocalc_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Mlocalc.KeyPress
-        ' When pontodecimal = 1 the period (46) is let through, otherwise the comma (44).
+        ' When pontodecimal = 1 the comma (44) is let through, otherwise the period (46).
         ' Backspace (8) passes in both modes because it appears in both tests.
         If Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 8 Then
             If Not pontodecimal = 1 Then Exit Sub

@@ -190,6 +190,11 @@ Public Class Calculadoras_Tests
                       Assert.EndsWith("z1 = 22 z2 = 23 z3 = 38 z4 = 91" & vbNewLine & "Erro relação = 0,00059940" & vbNewLine, j.TextBoxDIV1.Text)
                       Assert.Equal(3, Split(j.TextBoxDIV1.Text, "relação z1/z2").Length - 1)
                       Assert.Empty(Mensagens)
+                      ' An empty box is refused by both searches.
+                      j.ECaracc.Text = ""
+                      j.Button1.PerformClick()
+                      j.Button2.PerformClick()
+                      Assert.Equal({"Valor inválido", "Valor inválido"}, Mensagens)
                   End Sub)
     End Sub
 
@@ -269,6 +274,8 @@ Public Class Calculadoras_Tests
         Na_janela(Sub()
                       Abrir(Forms.Folha1.MedidaSobrePinosToolStripMenuItem)
                       Forms.Medida_sobre_pinos.Button1.PerformClick()
+                      Forms.Medida_sobre_pinos.dpinolocalc.Text = ","
+                      Forms.Medida_sobre_pinos.Button1.PerformClick()
 
                       Abrir(Forms.Folha1.NúmeroDeDentesAMedirToolStripMenuItem)
                       Forms.Dentes_a_medir.TextBox2.Text = ""
@@ -306,7 +313,7 @@ Public Class Calculadoras_Tests
                                  End Sub)
                       Assert.Equal("", d.TextBox6.Text)
 
-                      Assert.Equal({"Diâmetro do pino está faltando.", "Ângulo de pressão faltando.", "Dentes a medir está faltando.",
+                      Assert.Equal({"Diâmetro do pino está faltando.", "Valor inválido", "Ângulo de pressão faltando.", "Dentes a medir está faltando.",
                                     "Medida sobre dentes está faltando.",
                                     "Valor da evolvente deve ser maior que 0 e menor de 90", "Valor da evolvente deve ser maior que 0 e menor de 90",
                                     "Número de dentes faltando.", "Medidas sobre 4 dentes faltando",
