@@ -75,6 +75,7 @@ Partial Public Class Tempo_Caracol
             ' Button1 stays hidden while any result is stale. It only reappears when the results
             ' are recomputed.
             Button1.Visible = False
+            tempoinvalido = 2
 
         End If
     End Sub

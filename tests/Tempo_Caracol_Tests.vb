@@ -195,6 +195,26 @@ Public Class Tempo_Caracol_Tests
                   End Sub)
     End Sub
 
+    ' Times worked out from Folha1's gear 1, then the Livre option: they are stale, and saving is refused.
+    <Fact>
+    Public Sub Passar_para_Livre_depois_do_calculo_invalida_os_tempos()
+        Na_janela(Sub()
+                      Calcula_engrenagem("3", "25", "40", "15")
+                      Dim t = Estudo_A()
+                      t.RadioButton3.Checked = True
+                      t.Button3.PerformClick()
+                      Licenciado(Sub()
+                                     t.Button2.PerformClick()
+                                     t.Button1.PerformClick()
+                                 End Sub)
+                      Assert.Equal(1, tempoinvalido)
+                      t.RadioButton5.Checked = True
+                      Assert.Equal(2, tempoinvalido)
+                      t.SalvarEstudoToolStripMenuItem1.PerformClick()
+                      Assert.Equal({"Dados desatualizados. Atualize os valores do tempo antes de salvar"}, Mensagens)
+                  End Sub)
+    End Sub
+
     <Fact>
     Public Sub Salvar_e_Salvar_como_gravam_o_estudo_em_txt()
         Na_janela(Sub()
