@@ -84,6 +84,12 @@ Public Class Folha1_arquivos_Tests
                           For Each ponto In Forms.LOGform.Lista_de_pontos.Lines.Where(Function(l) l.Contains(","))
                               Assert.Equal(2, ponto.Split(","c).Length)
                           Next
+
+                          ' X1 0,3 takes the centre distance, gear 2's centre in the drawing, off a whole
+                          ' number; it keeps its point decimal too.
+                          Folha1_calculo_Tests.Calcula_par("30", "20", x1:="0,3")
+                          .Button5.PerformClick()
+                          Assert.DoesNotContain(File.ReadAllLines(dxf), Function(l) l.Contains(","))
                       End With
                   End Sub)
     End Sub
