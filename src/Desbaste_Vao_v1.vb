@@ -39,10 +39,7 @@ Module Desbaste_Vao_v1
             quad = 0
             Dim ponto_de_rasgo(Numero_de_pontos) As Double 'maior diametro de ponto
 
-            ' DUI is read before DE1 and DI1 are refreshed from Folha1 below.
             DUI = Invo.DUIc.Text
-
-            Difint = DUI - DI1
 
             ' Clipboard calls need the STA UI thread.
             Clipboard.Clear()
@@ -61,6 +58,7 @@ Module Desbaste_Vao_v1
                         ' numbers.
                         DE1 = Folha1.DE1c.Text
                         DI1 = Folha1.DI1c.Text
+                        Difint = DUI - DI1
                         Dexterno(0) = DE1
                         Dim delta As Double
 
@@ -1007,11 +1005,12 @@ Module Desbaste_Vao_v1
                                 For indd As Integer = 0 To NRAZ
                                     ' Each pass goes 2 * prof162 deeper in diameter. Example: 114,
                                     ' 108, 102, then 96, which is clamped to DUI and ends the
-                                    ' loop. The drawing loop below uses indexes 0 to NRAZ - 1
-                                    ' only.
+                                    ' loop. NRAZ then counts the passes down to DUI, which the
+                                    ' drawing loop below uses as indexes 0 to NRAZ - 1.
                                     DIAM(indd) = DE1 - (indd + 1) * (2 * prof162)
-                                    If DIAM(indd) < DUI Then
+                                    If DIAM(indd) <= DUI Then
                                         DIAM(indd) = DUI
+                                        NRAZ = indd + 1
                                         Exit For
                                     End If
                                 Next
@@ -1408,8 +1407,8 @@ Module Desbaste_Vao_v1
                         End If
 
                         ' MAQCOM 5 and 6 use the same routine. MAQCOM 1 never gets here, and
-                        ' MAQCOM 3 and 4 match no branch, so progrvao keeps the empty string set
-                        ' above.
+                        ' MAQCOM 3 and 4, warned at the start, get the placeholder text.
+                        If MAQCOM = 3 Or MAQCOM = 4 Then progrvao = "máquina não definida"
                         If MAQCOM = 2 Then
                             Call MazakIntegrex_desbaste_1()
 

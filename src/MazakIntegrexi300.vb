@@ -198,7 +198,7 @@ Module MazakIntegrexi300
 
             ' This calls the N100 block Z1 times. That block spans the flank 1 text and the flank
             ' 2 text, because its only M99 is written into fundotextoF2.
-            CabecalhoCNC = CabecalhoCNC & "M98 H100 L" & Z1 & Environment.NewLine
+            If Invo.Canal_central.Checked = True Then CabecalhoCNC = CabecalhoCNC & "M98 H100 L" & Z1 & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & " " & Environment.NewLine
 
             CabecalhoCNC = CabecalhoCNC & "#24= " & FormatNumber(180 / Z1, 3) & " ( MESMO PONTO ZERO DO DESBASTE) " & Environment.NewLine

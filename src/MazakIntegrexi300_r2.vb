@@ -265,7 +265,7 @@ Module MazakIntegrexi300_r2
             CabecalhoCNC = CabecalhoCNC + "G00 C[#24]" & Environment.NewLine
             ' Block N100 is called once per tooth. It ends by adding 360/Z1 to #24, so Z1 calls go
             ' once around the part.
-            CabecalhoCNC = CabecalhoCNC + "M98 H100 L" & Z1 & Environment.NewLine
+            If Invo.Canal_central.Checked = True Then CabecalhoCNC = CabecalhoCNC + "M98 H100 L" & Z1 & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC + " " & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC + "#24= " + FormatNumber(180.0 / Z1, 3) + " ( MESMO PONTO ZERO DO DESBASTE) " & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC + "#23=0 ( INICIO PASSES NO COMPRIMENTO) " & Environment.NewLine

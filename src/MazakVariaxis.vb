@@ -303,9 +303,9 @@ Module MazakVariaxis
             CabecalhoCNC = CabecalhoCNC & " " & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & "G0 B-90." & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & " " & Environment.NewLine
-            ' In the main program, N100 runs Z1 times, then N20 runs Nzeror times. N20 runs N200
-            ' Z1 times per pass and lowers #23 by Rasgo. #5225 starts at 180/Z1 (9.000 for Z1 =
-            ' 20) and is set to 0 before M30.
+            ' In the main program, N100 runs Z1 times when Canal_central is checked, then N20 runs
+            ' Nzeror times. N20 runs N200 Z1 times per pass and lowers #23 by Rasgo. #5225 starts at
+            ' 180/Z1 (9.000 for Z1 = 20) and is set to 0 before M30.
             CabecalhoCNC = CabecalhoCNC & "#5225=" & FormatNumber(180 / Z1, 3) & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & "#23=0 ( INICIO PASSES NO COMPRIMENTO) " & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & " " & Environment.NewLine
@@ -315,7 +315,7 @@ Module MazakVariaxis
             CabecalhoCNC = CabecalhoCNC & " " & Environment.NewLine
 
             CabecalhoCNC = CabecalhoCNC & "G0 C0." & Environment.NewLine
-            CabecalhoCNC = CabecalhoCNC & "M98 H100 L" & Z1 & Environment.NewLine
+            If Invo.Canal_central.Checked = True Then CabecalhoCNC = CabecalhoCNC & "M98 H100 L" & Z1 & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & " " & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & "#5225=" & FormatNumber(180 / Z1, 3) & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & "#23=0 ( INICIO PASSES NO COMPRIMENTO) " & Environment.NewLine
@@ -631,7 +631,7 @@ Module MazakVariaxis
             finalCNC = finalCNC & "( FIM DO PROGRAMA)" & Environment.NewLine
             Dim FinalPrograma As String
             ' N100 and the flank 2 slot are part of the program only when Canal_central is
-            ' checked; the header calls H100 either way.
+            ' checked, as is the header's call of H100.
             If Invo.Canal_central.Checked = False Then
                 FinalPrograma = CabecalhoCNC & (CncMorrB2) & (CncMorrB) & finalCNC
 

@@ -154,7 +154,7 @@ Module MazakVariaxisJ300_r1
             CabecalhoCNC = CabecalhoCNC & " " & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & "G0 C0." & Environment.NewLine
             ' Runs block N100, the central slot, once per tooth gap.
-            CabecalhoCNC = CabecalhoCNC & "M98 H100 L" & Z1 & Environment.NewLine
+            If Invo.Canal_central.Checked = True Then CabecalhoCNC = CabecalhoCNC & "M98 H100 L" & Z1 & Environment.NewLine
             CabecalhoCNC = CabecalhoCNC & " " & Environment.NewLine
             ' The slot phase advanced #5225 and may have changed the offset, so both are set up
             ' again before the flank phase.

@@ -145,6 +145,21 @@ Public Class Invo_Tests
                   End Sub)
     End Sub
 
+    ' Without the central slot, the program has no slot block N100, and no call of it.
+    <Theory>
+    <InlineData("Variaxis")>
+    <InlineData("i300")>
+    Public Sub Acabamento_sem_canal_central_nao_chama_o_bloco_N100(nome As String)
+        Na_janela(Sub()
+                      Atras_da_licenca("2", "30", "20", "0")
+                      Maquina(nome)
+                      Forms.Invo.Canal_central.Checked = False
+                      Forms.Invo.Criar_CNC.PerformClick()
+                      Assert.DoesNotContain("N100", Programa_CNC())
+                      Assert.DoesNotContain("H100", Programa_CNC())
+                  End Sub)
+    End Sub
+
     <Theory>
     <InlineData("Okuma radial", " G52 BA = 104,076|V131 = [ V131 - 3,559]")>
     <InlineData("i300", "G00 B104,076|#25 = #25-[3,559]" & vbCrLf & "#24 = #24+#25")>
@@ -180,6 +195,31 @@ Public Class Invo_Tests
                       Assert.True(File.ReadAllLines(caminho & "Matrix_vao.txt").Length Mod 4 = 0)
                       DXF_legivel(caminho & nomearq & "_vao.DXF")
                       Assert.Equal("Programa criado", Mensagens.Last())
+                  End Sub)
+    End Sub
+
+    ' Gear A, tool 162 on Okuma: each pass goes 2·1,8 deeper from DE1 64, to 60,4 and 56,8, and
+    ' the last is held at DUI 55,332 (Y -70,689). A depth of 0 puts the one pass at DUI too, also
+    ' once the root diameter on the sheet has been changed.
+    <Fact>
+    Public Sub Desbaste_com_a_ferramenta_162_chega_ao_diametro_DUI()
+        Na_janela(Sub()
+                      Try
+                          Atras_da_licenca("2", "30", "20", "0")
+                          Maquina("Okuma radial")
+                          With Forms.Invo
+                              .RBF162desb.Checked = True : .D162Dc.SelectedIndex = 0 : .Prof162c.Text = "1,8"
+                              .Button2.PerformClick()
+                              Assert.Equal({"G1 Y-73,070 X9,087", "G1 Y-71,379 X8,471", "G1 Y-70,689 X8,220"}, Programa_CNC().Split({Environment.NewLine}, StringSplitOptions.None).Where(Function(l) l.StartsWith("G1 Y")))
+                              .Prof162c.Text = "0"
+                              Forms.Folha1.Ajustar.PerformClick()
+                              Forms.Folha1.DI1c.Text = "54"
+                              .Button2.PerformClick()
+                              Assert.Contains("G1 Y-70,689 X8,220" & Environment.NewLine, Programa_CNC())
+                          End With
+                      Finally
+                          Engrenagem("2", "30", "20", "0")
+                      End Try
                   End Sub)
     End Sub
 
