@@ -87,9 +87,16 @@ Public Class Folha1_arquivos_Tests
 
                           ' X1 0,3 takes the centre distance, gear 2's centre in the drawing, off a whole
                           ' number; it keeps its point decimal too.
-                          Folha1_calculo_Tests.Calcula_par("30", "20", x1:="0,3")
-                          .Button5.PerformClick()
-                          Assert.DoesNotContain(File.ReadAllLines(dxf), Function(l) l.Contains(","))
+                          Try
+                              Folha1_calculo_Tests.Calcula_par("30", "20", x1:="0,3")
+                              File.Delete(dxf)
+                              .Button5.PerformClick()
+                              linhas = File.ReadAllLines(dxf)
+                              Assert.Contains(CStr(ECReal).Replace(",", "."), linhas)
+                              Assert.DoesNotContain(linhas, Function(l) l.Contains(","))
+                          Finally
+                              Folha1_calculo_Tests.Calcula_par("30", "20")
+                          End Try
                       End With
                   End Sub)
     End Sub

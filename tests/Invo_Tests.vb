@@ -154,7 +154,9 @@ Public Class Invo_Tests
                       Atras_da_licenca("2", "30", "20", "0")
                       Maquina(nome)
                       Forms.Invo.Canal_central.Checked = False
+                      Forms.LOGform.Lista_de_pontos.Text = ""
                       Forms.Invo.Criar_CNC.PerformClick()
+                      Assert.Contains("N200 ( Inicio corte evolvente Flanco 1 )", Programa_CNC())
                       Assert.DoesNotContain("N100", Programa_CNC())
                       Assert.DoesNotContain("H100", Programa_CNC())
                   End Sub)
@@ -215,7 +217,7 @@ Public Class Invo_Tests
                               Forms.Folha1.Ajustar.PerformClick()
                               Forms.Folha1.DI1c.Text = "54"
                               .Button2.PerformClick()
-                              Assert.Contains("G1 Y-70,689 X8,220" & Environment.NewLine, Programa_CNC())
+                              Assert.Equal({"G1 Y-70,689 X8,220"}, Programa_CNC().Split({Environment.NewLine}, StringSplitOptions.None).Where(Function(l) l.StartsWith("G1 Y")))
                           End With
                       Finally
                           Engrenagem("2", "30", "20", "0")
